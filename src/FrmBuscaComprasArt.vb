@@ -1,0 +1,64 @@
+Public Class FrmBuscaComprasArt
+    Dim ctrl As New clsBd
+    Public xform As String
+    Private Sub txtdato_KeyDown(sender As Object, e As KeyEventArgs) Handles txtdato.KeyDown
+        ' Focus moves to the grid only when it has rows, so Enter on an empty result leaves the
+        ' user in the search box.
+        If e.KeyCode = Keys.Enter And DataGridView1.Rows.Count > 0 Then
+            DataGridView1.Focus()
+        End If
+    End Sub
+
+    Private Sub txtdato_TextChanged(sender As Object, e As EventArgs) Handles txtdato.TextChanged
+        Dim sql = "Select art_id ArticuloID, art_codigo Codigo, art_nombre Articulo from Articulos"
+        ctrl.LLenarGridview(DataGridView1, sql)
+    End Sub
+
+    Private Sub btncerrar_Click(sender As Object, e As EventArgs) Handles btncerrar.Click
+        Me.Close()
+    End Sub
+
+    Private Sub FrmBuscaInsumo_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        ' Activated fires on every return to this form, not just the first show, so the search box
+        ' regains focus each time.
+        txtdato.Focus()
+    End Sub
+
+    Private Sub FrmBuscaInsumo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
+        If UCase(xform) = "FRMCOMPRAINSUMOS" Then
+        End If
+    End Sub
+
+    Private Sub DataGridView1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DataGridView1.KeyPress
+        If e.KeyChar = ControlChars.Cr Then
+            If UCase(xform) = "FRMCOMPRAINSUMOS" Then
+                With FrmCompras
+                End With
+            End If
+        End If
+    End Sub
+
+    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
+
+    End Sub
+
+    Private Sub txtcodigo_TextChanged(sender As Object, e As EventArgs) Handles txtcodigo.TextChanged
+        Dim Sql As String
+        ' Doubling apostrophes keeps typed quotes inside the SQL literal, and the trailing % makes
+        ' this a prefix match on the code, so an empty box lists every supply.
+        Sql = "select ins_id,Codigo,Nombre,Color,PrecioCompra,Stock from v_Insumos Where codigo like '" & txtcodigo.Text.Replace("'", "''") & "%'"
+        ctrl.LLenarGridview(DataGridView1, Sql)
+    End Sub
+
+    Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            ' Enter in the grid goes through the double-click handler, so keyboard and mouse picks
+            ' follow one path.
+            DataGridView1_DoubleClick(sender, e)
+        End If
+    End Sub
+End Class
