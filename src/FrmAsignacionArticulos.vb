@@ -264,10 +264,10 @@ Public Class FrmAsignacionArticulos
             FrmBuscaArticulos.ShowDialog()
             FrmBuscaArticulos.Dispose()
         ElseIf NroMov = 2 Then
-            FRMBuscarArticulo.xfrom = "ASIGNA"
-            FRMBuscarArticulo.almao = CboalmacenO.Text
-            FRMBuscarArticulo.ShowDialog()
-            FRMBuscarArticulo.Dispose()
+            FrmBuscaArticulos.xfrom = "ASIGNA"
+            FrmBuscaArticulos.almao = CboalmacenO.Text
+            FrmBuscaArticulos.ShowDialog()
+            FrmBuscaArticulos.Dispose()
         End If
     End Sub
 
@@ -330,10 +330,10 @@ Public Class FrmAsignacionArticulos
                 FrmBuscaArticulos.ShowDialog()
                 FrmBuscaArticulos.Dispose()
             ElseIf NroMov = 2 Then
-                FRMBuscarArticulo.xfrom = "ASIGNA"
-                FRMBuscarArticulo.almao = CboalmacenO.Text
-                FRMBuscarArticulo.ShowDialog()
-                FRMBuscarArticulo.Dispose()
+                FrmBuscaArticulos.xfrom = "ASIGNA"
+                FrmBuscaArticulos.almao = CboalmacenO.Text
+                FrmBuscaArticulos.ShowDialog()
+                FrmBuscaArticulos.Dispose()
             End If
         End If
     End Sub

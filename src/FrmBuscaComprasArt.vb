@@ -1,6 +1,8 @@
 Public Class FrmBuscaComprasArt
     Dim ctrl As New clsBd
     Public xform As String
+    Public prod_id As Long, prod_codigo As String, prod_nombre As String, prod_marca_id As Long, prod_marca As String
+    Public prod_ctrlMarca As Integer, prod_unidad As String, cantidad As Double, costo As Double, descuento As Double
     Private Sub txtdato_KeyDown(sender As Object, e As KeyEventArgs) Handles txtdato.KeyDown
         ' Focus moves to the grid only when it has rows, so Enter on an empty result leaves the
         ' user in the search box.

@@ -27,7 +27,7 @@ Public Class FrmLogin
 
 
         Try
-            cadenasql = "Data Source=db.example,1433;Initial Catalog=" & baseDatos & "; User Id=sa; Password=<password>"
+            cadenasql = "Data Source=" & Configuration.ConfigurationManager.AppSettings("ServidorSql") & ";Initial Catalog=" & baseDatos & "; User Id=sa; Password=<password>"
 
             Dim sqlocal As String = "Select loc_id,loc_Actividad,Loc_Nombre from Locales Where  loc_estado='Activo'"
             clasegen.LlenarArea(cbolocal, sqlocal)
@@ -40,7 +40,7 @@ Public Class FrmLogin
     Private Sub optremoto_CheckedChanged(sender As Object, e As EventArgs) Handles optremoto.CheckedChanged
 
         Dim sqlocal As String
-        cadenasql = "Data Source=db.example,1433;Initial Catalog=" & baseDatos & "; User Id=sa; Password=<password>"
+        cadenasql = "Data Source=" & Configuration.ConfigurationManager.AppSettings("ServidorSql") & ";Initial Catalog=" & baseDatos & "; User Id=sa; Password=<password>"
         sqlocal = "Select loc_id,loc_Actividad,Loc_Nombre from Locales Where  loc_estado='Activo'"
         Try
             clasegen.LlenarArea(cbolocal, sqlocal)

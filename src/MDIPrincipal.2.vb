@@ -78,11 +78,11 @@ Partial Public Class MDIPrincipal
                 lbldist.Text = ""
                 Linkcomollegar.Text = ""
                 ' The typed phone is copied into the registration form before it opens.
-                FrmClienteNew.txtTelf.Text = txtTelefono.Text
-                FrmClienteNew.ShowDialog()
+                Frmclientefact.txtTelf.Text = txtTelefono.Text
+                Frmclientefact.ShowDialog()
                 ' Disposing the form after its dialog closes means the next new caller gets a
                 ' fresh form rather than the previous entries.
-                FrmClienteNew.Dispose()
+                Frmclientefact.Dispose()
                 txtTelefono.Focus()
             End If
             ' The "T1" check ignores case; it shows an empty free-text customer name box, and any

@@ -295,8 +295,8 @@ Partial Public Class MDIPrincipal
     Private Sub btnnuevoCli_Click(sender As Object, e As EventArgs) Handles btnnuevoCli.Click
         ' Disposing the default instance makes the next ShowDialog open a fresh form instead of
         ' reusing the old field values.
-        FrmClienteNew.ShowDialog()
-        FrmClienteNew.Dispose()
+        Frmclientefact.ShowDialog()
+        Frmclientefact.Dispose()
 
 
     End Sub

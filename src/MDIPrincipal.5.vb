@@ -379,10 +379,10 @@ Partial Public Class MDIPrincipal
     End Sub
 
     Private Sub BtnClientes_Click(sender As Object, e As EventArgs) Handles BtnClientes.Click
-        FrmClienteNew.ShowDialog()
+        Frmclientefact.ShowDialog()
         ' Disposing the default instance makes the next open build a fresh form instead of reusing
         ' old field values.
-        FrmClienteNew.Dispose()
+        Frmclientefact.Dispose()
     End Sub
 
     Private Sub LiquidacionDeTerminalesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LiquidacionDeTerminalesToolStripMenuItem.Click

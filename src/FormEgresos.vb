@@ -1,0 +1,3 @@
+Public Class FormEgresos
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FrmConsultaVentadetalle
+
+End Class

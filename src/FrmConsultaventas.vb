@@ -1,0 +1,3 @@
+Public Class FrmConsultaventas
+
+End Class

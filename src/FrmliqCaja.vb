@@ -1,0 +1,3 @@
+Public Class FrmliqCaja
+
+End Class

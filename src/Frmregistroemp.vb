@@ -1,0 +1,3 @@
+Public Class Frmregistroemp
+
+End Class

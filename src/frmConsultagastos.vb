@@ -1,0 +1,3 @@
+Public Class frmConsultagastos
+
+End Class

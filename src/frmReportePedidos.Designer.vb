@@ -1,0 +1,224 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class frmReportePedidos
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'Plantilla de impresion de la guia de despacho: Frmguiasdespacho.PrintDocument1_PrintPage
+    'dibuja cada texto en la posicion de su control; el formulario no se muestra.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.LabelEmpresa = New System.Windows.Forms.Label()
+        Me.LabelFecha = New System.Windows.Forms.Label()
+        Me.lbFecha = New System.Windows.Forms.Label()
+        Me.LabelEstudiante = New System.Windows.Forms.Label()
+        Me.lbAlmacen = New System.Windows.Forms.Label()
+        Me.LineaTop = New System.Windows.Forms.Label()
+        Me.LineaFondo = New System.Windows.Forms.Label()
+        Me.LabelCursadas = New System.Windows.Forms.Label()
+        Me.lbCursadas = New System.Windows.Forms.Label()
+        Me.Labelresponsable = New System.Windows.Forms.Label()
+        Me.Labellineafirma = New System.Windows.Forms.Label()
+        Me.LabelPagina = New System.Windows.Forms.Label()
+        Me.lbNumeroPagina = New System.Windows.Forms.Label()
+        Me.Punto1 = New System.Windows.Forms.Label()
+        Me.Punto2 = New System.Windows.Forms.Label()
+        Me.Punto3 = New System.Windows.Forms.Label()
+        Me.Punto4 = New System.Windows.Forms.Label()
+        Me.Punto5 = New System.Windows.Forms.Label()
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'LabelEmpresa
+        '
+        Me.LabelEmpresa.Location = New System.Drawing.Point(40, 20)
+        Me.LabelEmpresa.Name = "LabelEmpresa"
+        Me.LabelEmpresa.Size = New System.Drawing.Size(500, 30)
+        Me.LabelEmpresa.Text = "EVTALIN CHICKEN - GUIA DE DESPACHO"
+        '
+        'LabelFecha
+        '
+        Me.LabelFecha.Location = New System.Drawing.Point(40, 60)
+        Me.LabelFecha.Name = "LabelFecha"
+        Me.LabelFecha.Size = New System.Drawing.Size(60, 20)
+        Me.LabelFecha.Text = "Fecha :"
+        '
+        'lbFecha
+        '
+        Me.lbFecha.Location = New System.Drawing.Point(110, 60)
+        Me.lbFecha.Name = "lbFecha"
+        Me.lbFecha.Size = New System.Drawing.Size(200, 20)
+        Me.lbFecha.Text = ""
+        '
+        'LabelEstudiante
+        '
+        Me.LabelEstudiante.Location = New System.Drawing.Point(40, 85)
+        Me.LabelEstudiante.Name = "LabelEstudiante"
+        Me.LabelEstudiante.Size = New System.Drawing.Size(80, 20)
+        Me.LabelEstudiante.Text = "Almacen :"
+        '
+        'lbAlmacen
+        '
+        Me.lbAlmacen.Location = New System.Drawing.Point(130, 85)
+        Me.lbAlmacen.Name = "lbAlmacen"
+        Me.lbAlmacen.Size = New System.Drawing.Size(250, 20)
+        Me.lbAlmacen.Text = ""
+        '
+        'LineaTop
+        '
+        Me.LineaTop.Location = New System.Drawing.Point(40, 130)
+        Me.LineaTop.Name = "LineaTop"
+        Me.LineaTop.Size = New System.Drawing.Size(700, 20)
+        Me.LineaTop.Text = "______________________________________________________________________________________________________"
+        '
+        'LineaFondo
+        '
+        Me.LineaFondo.Location = New System.Drawing.Point(40, 400)
+        Me.LineaFondo.Name = "LineaFondo"
+        Me.LineaFondo.Size = New System.Drawing.Size(700, 20)
+        Me.LineaFondo.Text = "______________________________________________________________________________________________________"
+        '
+        'LabelCursadas
+        '
+        Me.LabelCursadas.Location = New System.Drawing.Point(40, 420)
+        Me.LabelCursadas.Name = "LabelCursadas"
+        Me.LabelCursadas.Size = New System.Drawing.Size(110, 20)
+        Me.LabelCursadas.Text = "Nro. de items :"
+        '
+        'lbCursadas
+        '
+        Me.lbCursadas.Location = New System.Drawing.Point(160, 420)
+        Me.lbCursadas.Name = "lbCursadas"
+        Me.lbCursadas.Size = New System.Drawing.Size(60, 20)
+        Me.lbCursadas.Text = "0"
+        '
+        'Labelresponsable
+        '
+        Me.Labelresponsable.Location = New System.Drawing.Point(440, 440)
+        Me.Labelresponsable.Name = "Labelresponsable"
+        Me.Labelresponsable.Size = New System.Drawing.Size(200, 20)
+        Me.Labelresponsable.Text = "Responsable del despacho"
+        '
+        'Labellineafirma
+        '
+        Me.Labellineafirma.Location = New System.Drawing.Point(440, 420)
+        Me.Labellineafirma.Name = "Labellineafirma"
+        Me.Labellineafirma.Size = New System.Drawing.Size(220, 20)
+        Me.Labellineafirma.Text = "______________________________"
+        '
+        'LabelPagina
+        '
+        Me.LabelPagina.Location = New System.Drawing.Point(560, 470)
+        Me.LabelPagina.Name = "LabelPagina"
+        Me.LabelPagina.Size = New System.Drawing.Size(60, 20)
+        Me.LabelPagina.Text = "Pagina :"
+        '
+        'lbNumeroPagina
+        '
+        Me.lbNumeroPagina.Location = New System.Drawing.Point(620, 470)
+        Me.lbNumeroPagina.Name = "lbNumeroPagina"
+        Me.lbNumeroPagina.Size = New System.Drawing.Size(40, 20)
+        Me.lbNumeroPagina.Text = "0"
+        '
+        'Punto1
+        '
+        Me.Punto1.Location = New System.Drawing.Point(40, 160)
+        Me.Punto1.Name = "Punto1"
+        Me.Punto1.Size = New System.Drawing.Size(10, 20)
+        '
+        'Punto2
+        '
+        Me.Punto2.Location = New System.Drawing.Point(140, 160)
+        Me.Punto2.Name = "Punto2"
+        Me.Punto2.Size = New System.Drawing.Size(10, 20)
+        '
+        'Punto3
+        '
+        Me.Punto3.Location = New System.Drawing.Point(420, 160)
+        Me.Punto3.Name = "Punto3"
+        Me.Punto3.Size = New System.Drawing.Size(10, 20)
+        '
+        'Punto4
+        '
+        Me.Punto4.Location = New System.Drawing.Point(510, 160)
+        Me.Punto4.Name = "Punto4"
+        Me.Punto4.Size = New System.Drawing.Size(10, 20)
+        '
+        'Punto5
+        '
+        Me.Punto5.Location = New System.Drawing.Point(610, 160)
+        Me.Punto5.Name = "Punto5"
+        Me.Punto5.Size = New System.Drawing.Size(10, 20)
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.Location = New System.Drawing.Point(40, 190)
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.Size = New System.Drawing.Size(700, 200)
+        '
+        'frmReportePedidos
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(780, 500)
+        Me.Controls.Add(Me.LabelEmpresa)
+        Me.Controls.Add(Me.LabelFecha)
+        Me.Controls.Add(Me.lbFecha)
+        Me.Controls.Add(Me.LabelEstudiante)
+        Me.Controls.Add(Me.lbAlmacen)
+        Me.Controls.Add(Me.LineaTop)
+        Me.Controls.Add(Me.LineaFondo)
+        Me.Controls.Add(Me.LabelCursadas)
+        Me.Controls.Add(Me.lbCursadas)
+        Me.Controls.Add(Me.Labelresponsable)
+        Me.Controls.Add(Me.Labellineafirma)
+        Me.Controls.Add(Me.LabelPagina)
+        Me.Controls.Add(Me.lbNumeroPagina)
+        Me.Controls.Add(Me.Punto1)
+        Me.Controls.Add(Me.Punto2)
+        Me.Controls.Add(Me.Punto3)
+        Me.Controls.Add(Me.Punto4)
+        Me.Controls.Add(Me.Punto5)
+        Me.Controls.Add(Me.DataGridView1)
+        Me.Name = "frmReportePedidos"
+        Me.Text = "Guia de despacho"
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents LabelEmpresa As Label
+    Friend WithEvents LabelFecha As Label
+    Friend WithEvents lbFecha As Label
+    Friend WithEvents LabelEstudiante As Label
+    Friend WithEvents lbAlmacen As Label
+    Friend WithEvents LineaTop As Label
+    Friend WithEvents LineaFondo As Label
+    Friend WithEvents LabelCursadas As Label
+    Friend WithEvents lbCursadas As Label
+    Friend WithEvents Labelresponsable As Label
+    Friend WithEvents Labellineafirma As Label
+    Friend WithEvents LabelPagina As Label
+    Friend WithEvents lbNumeroPagina As Label
+    Friend WithEvents Punto1 As Label
+    Friend WithEvents Punto2 As Label
+    Friend WithEvents Punto3 As Label
+    Friend WithEvents Punto4 As Label
+    Friend WithEvents Punto5 As Label
+    Friend WithEvents DataGridView1 As DataGridView
+End Class

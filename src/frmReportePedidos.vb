@@ -1,0 +1,3 @@
+Public Class frmReportePedidos
+
+End Class
