@@ -30,7 +30,7 @@ Partial Public Class MDIPrincipal
     Private Sub MDIPrincipal_Activated(ByVal sender As Object, ByVal e As EventArgs)
 
     End Sub
-    Private Sub MDIPrincipal_Load(sender As Object, e As EventArgs)
+    Private Sub MDIPrincipal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Centres the logo on the form, e.g. form width 800 and logo width 200 give Left = 300.
         Picturelogo.Left = (Me.Width / 2) - (Picturelogo.Width / 2)
         Picturelogo.Top = (Me.Height / 2) - (Picturelogo.Height / 2)

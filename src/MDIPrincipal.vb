@@ -110,7 +110,7 @@ Partial Public Class MDIPrincipal
     ''' <summary>
     ''' Starts as Nothing; members on ctrl can only be used after it has been assigned.
     ''' </summary>
-    Private ctrl As clsBd
+    Private ctrl As New clsBd
     ''' <summary>
     ''' The running order total starts at 0.0. Because it is a Double, sums of decimal prices are
     ''' binary approximations, so exact equality tests on it can fail.

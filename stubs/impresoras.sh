@@ -1,0 +1,15 @@
+#!/usr/bin/env bash
+# Reemplazo de las impresoras de tickets: CUPS con cups-pdf (paquete printer-driver-cups-pdf).
+# TICKETS es la impresora predeterminada (ticket del cliente, vale, boleta); IMPCOCINA e IMPHORNO
+# las de produccion. Cada una deja sus PDF en ~/PDF/<impresora>/ (se leen con pdftotext).
+set -eu
+if ! lpstat -r >/dev/null 2>&1; then
+  mkdir -p /run/cups
+  cupsd
+  for i in $(seq 50); do lpstat -r >/dev/null 2>&1 && break; sleep 0.2; done
+fi
+for p in TICKETS IMPCOCINA IMPHORNO; do
+  echo "Out \${HOME}/PDF/$p" > /etc/cups/cups-pdf-$p.conf
+  lpstat -v $p 2>/dev/null | grep -q "cups-pdf:/$p" || lpadmin -p $p -E -v cups-pdf:/$p -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+done
+lpadmin -d TICKETS
