@@ -588,71 +588,71 @@ Partial Class MDIPrincipal
         '
         Me.btnPollos.Location = New System.Drawing.Point(8, 172)
         Me.btnPollos.Name = "btnPollos"
-        Me.btnPollos.Size = New System.Drawing.Size(100, 36)
+        Me.btnPollos.Size = New System.Drawing.Size(106, 32)
         Me.btnPollos.TabIndex = 1
         Me.btnPollos.Text = "Pollos"
         '
         'btnofertas
         '
-        Me.btnofertas.Location = New System.Drawing.Point(112, 172)
+        Me.btnofertas.Location = New System.Drawing.Point(120, 172)
         Me.btnofertas.Name = "btnofertas"
-        Me.btnofertas.Size = New System.Drawing.Size(100, 36)
+        Me.btnofertas.Size = New System.Drawing.Size(106, 32)
         Me.btnofertas.TabIndex = 2
         Me.btnofertas.Text = "Ofertas"
         '
         'btnbebidas
         '
-        Me.btnbebidas.Location = New System.Drawing.Point(216, 172)
+        Me.btnbebidas.Location = New System.Drawing.Point(232, 172)
         Me.btnbebidas.Name = "btnbebidas"
-        Me.btnbebidas.Size = New System.Drawing.Size(100, 36)
+        Me.btnbebidas.Size = New System.Drawing.Size(106, 32)
         Me.btnbebidas.TabIndex = 3
         Me.btnbebidas.Text = "Bebidas"
         '
         'btncarta
         '
-        Me.btncarta.Location = New System.Drawing.Point(320, 172)
+        Me.btncarta.Location = New System.Drawing.Point(344, 172)
         Me.btncarta.Name = "btncarta"
-        Me.btncarta.Size = New System.Drawing.Size(100, 36)
+        Me.btncarta.Size = New System.Drawing.Size(106, 32)
         Me.btncarta.TabIndex = 4
         Me.btncarta.Text = "Carta"
         '
         'btnparrilla
         '
-        Me.btnparrilla.Location = New System.Drawing.Point(424, 172)
+        Me.btnparrilla.Location = New System.Drawing.Point(456, 172)
         Me.btnparrilla.Name = "btnparrilla"
-        Me.btnparrilla.Size = New System.Drawing.Size(100, 36)
+        Me.btnparrilla.Size = New System.Drawing.Size(106, 32)
         Me.btnparrilla.TabIndex = 5
         Me.btnparrilla.Text = "Parrillas"
         '
         'btnPostres
         '
-        Me.btnPostres.Location = New System.Drawing.Point(528, 172)
+        Me.btnPostres.Location = New System.Drawing.Point(8, 208)
         Me.btnPostres.Name = "btnPostres"
-        Me.btnPostres.Size = New System.Drawing.Size(100, 36)
+        Me.btnPostres.Size = New System.Drawing.Size(106, 32)
         Me.btnPostres.TabIndex = 6
         Me.btnPostres.Text = "Postres"
         '
         'btnAdicional
         '
-        Me.btnAdicional.Location = New System.Drawing.Point(632, 172)
+        Me.btnAdicional.Location = New System.Drawing.Point(120, 208)
         Me.btnAdicional.Name = "btnAdicional"
-        Me.btnAdicional.Size = New System.Drawing.Size(100, 36)
+        Me.btnAdicional.Size = New System.Drawing.Size(106, 32)
         Me.btnAdicional.TabIndex = 7
         Me.btnAdicional.Text = "Adicional"
         '
         'btnMenu
         '
-        Me.btnMenu.Location = New System.Drawing.Point(736, 172)
+        Me.btnMenu.Location = New System.Drawing.Point(232, 208)
         Me.btnMenu.Name = "btnMenu"
-        Me.btnMenu.Size = New System.Drawing.Size(100, 36)
+        Me.btnMenu.Size = New System.Drawing.Size(106, 32)
         Me.btnMenu.TabIndex = 8
         Me.btnMenu.Text = "Menú"
         '
         'btnotros
         '
-        Me.btnotros.Location = New System.Drawing.Point(840, 172)
+        Me.btnotros.Location = New System.Drawing.Point(344, 208)
         Me.btnotros.Name = "btnotros"
-        Me.btnotros.Size = New System.Drawing.Size(100, 36)
+        Me.btnotros.Size = New System.Drawing.Size(106, 32)
         Me.btnotros.TabIndex = 9
         Me.btnotros.Text = "Otros"
         '
@@ -662,10 +662,10 @@ Partial Class MDIPrincipal
         Me.LstVCatalogo.FullRowSelect = True
         Me.LstVCatalogo.GridLines = True
         Me.LstVCatalogo.HideSelection = False
-        Me.LstVCatalogo.Location = New System.Drawing.Point(8, 214)
+        Me.LstVCatalogo.Location = New System.Drawing.Point(8, 246)
         Me.LstVCatalogo.MultiSelect = False
         Me.LstVCatalogo.Name = "LstVCatalogo"
-        Me.LstVCatalogo.Size = New System.Drawing.Size(560, 250)
+        Me.LstVCatalogo.Size = New System.Drawing.Size(560, 218)
         Me.LstVCatalogo.TabIndex = 10
         Me.LstVCatalogo.View = System.Windows.Forms.View.Details
         '
@@ -1183,151 +1183,126 @@ Partial Class MDIPrincipal
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Name = "ColumnHeader9"
         Me.ColumnHeader9.Text = "Id"
         Me.ColumnHeader9.Width = 50
         '
         'ordenPedido
         '
-        Me.ordenPedido.Name = "ordenPedido"
         Me.ordenPedido.Text = "Pedido"
         Me.ordenPedido.Width = 80
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Name = "ColumnHeader10"
         Me.ColumnHeader10.Text = "Cliente"
         Me.ColumnHeader10.Width = 180
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Name = "ColumnHeader11"
         Me.ColumnHeader11.Text = "Dirección"
         Me.ColumnHeader11.Width = 220
         '
         'ColumnHeader12
         '
-        Me.ColumnHeader12.Name = "ColumnHeader12"
         Me.ColumnHeader12.Text = "Referencia"
         Me.ColumnHeader12.Width = 160
         '
         'ColumnHeader13
         '
-        Me.ColumnHeader13.Name = "ColumnHeader13"
         Me.ColumnHeader13.Text = "Monto"
         Me.ColumnHeader13.Width = 70
         '
         'ColumnHeader14
         '
-        Me.ColumnHeader14.Name = "ColumnHeader14"
         Me.ColumnHeader14.Text = "Hora"
         Me.ColumnHeader14.Width = 70
         '
         'ColumnHeader15
         '
-        Me.ColumnHeader15.Name = "ColumnHeader15"
         Me.ColumnHeader15.Text = "Paga con"
         Me.ColumnHeader15.Width = 80
         '
         'ColumnHeader16
         '
-        Me.ColumnHeader16.Name = "ColumnHeader16"
         Me.ColumnHeader16.Text = "Estado V"
         Me.ColumnHeader16.Width = 80
         '
         'ColumnHeader17
         '
-        Me.ColumnHeader17.Name = "ColumnHeader17"
         Me.ColumnHeader17.Text = "Estado P"
         Me.ColumnHeader17.Width = 80
         '
         'ColumnHeader18
         '
-        Me.ColumnHeader18.Name = "ColumnHeader18"
         Me.ColumnHeader18.Text = "Descto"
         Me.ColumnHeader18.Width = 60
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Name = "ColumnHeader1"
         Me.ColumnHeader1.Text = "Id"
         Me.ColumnHeader1.Width = 45
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Name = "ColumnHeader2"
         Me.ColumnHeader2.Text = "Nombre"
         Me.ColumnHeader2.Width = 150
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Name = "ColumnHeader3"
         Me.ColumnHeader3.Text = "Precio"
         Me.ColumnHeader3.Width = 60
         '
         'colArea
         '
-        Me.colArea.Name = "colArea"
         Me.colArea.Text = "Área"
         Me.colArea.Width = 70
         '
         'ColumnHeader19
         '
-        Me.ColumnHeader19.Name = "ColumnHeader19"
         Me.ColumnHeader19.Text = "Descripción"
         Me.ColumnHeader19.Width = 160
         '
         'ColumnHeader20
         '
-        Me.ColumnHeader20.Name = "ColumnHeader20"
         Me.ColumnHeader20.Text = "P. descto"
         Me.ColumnHeader20.Width = 70
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Name = "ColumnHeader4"
         Me.ColumnHeader4.Text = "Id"
         Me.ColumnHeader4.Width = 45
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Name = "ColumnHeader5"
         Me.ColumnHeader5.Text = "Producto"
         Me.ColumnHeader5.Width = 150
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Name = "ColumnHeader6"
         Me.ColumnHeader6.Text = "Cant"
         Me.ColumnHeader6.Width = 45
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Name = "ColumnHeader7"
         Me.ColumnHeader7.Text = "Precio"
         Me.ColumnHeader7.Width = 60
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Name = "ColumnHeader8"
         Me.ColumnHeader8.Text = "Importe"
         Me.ColumnHeader8.Width = 65
         '
         'ColumnHeader21
         '
-        Me.ColumnHeader21.Name = "ColumnHeader21"
         Me.ColumnHeader21.Text = "Área"
         Me.ColumnHeader21.Width = 60
         '
         'Estado
         '
-        Me.Estado.Name = "Estado"
         Me.Estado.Text = "Estado"
         Me.Estado.Width = 55
         '
         'ColumnHeader22
         '
-        Me.ColumnHeader22.Name = "ColumnHeader22"
         Me.ColumnHeader22.Text = "Descripción"
         Me.ColumnHeader22.Width = 120
         '
@@ -1682,14 +1657,9 @@ Partial Class MDIPrincipal
         Me.ClientesFacturacionToolStripMenuItem.Name = "ClientesFacturacionToolStripMenuItem"
         Me.ClientesFacturacionToolStripMenuItem.Text = "Clientes de facturación"
         '
-        'ToolTip
-        '
-        Me.ToolTip.Name = "ToolTip"
-        '
         'MDIPrincipal
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1280, 760)
         Me.Controls.Add(Me.Grpconsulta)
         Me.Controls.Add(Me.grpPedido)

@@ -108,7 +108,7 @@ Partial Public Class MDIPrincipal
     Friend WithEvents Label6 As Label
 
     ''' <summary>
-    ''' Starts as Nothing; members on ctrl can only be used after it has been assigned.
+    ''' Its methods read modgen.cadenasql when they run, so it can be created before the login.
     ''' </summary>
     Private ctrl As New clsBd
     ''' <summary>
