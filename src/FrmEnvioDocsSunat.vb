@@ -28,15 +28,15 @@ Public Class FrmEnvioDocsSunat
         Select Case UCase(Strings.Left(serie, 1))
             Case "F"
                 doc = serie & "-" & Strings.Right("00000000" & nro, 8)
-                nombretxt = "D:\SistemaEvtalin\Facturador\" & ruc & "-" & doc & ".txt"
+                nombretxt = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & ruc & "-" & doc & ".txt"
                 nombredoc = ruc & "-" & doc
             Case "B"
                 doc = serie & "-" & Strings.Right("00000000" & nro, 8)
-                nombretxt = "D:\sistemaEvtalin\Facturador\" & ruc & "-" & doc & ".txt"
+                nombretxt = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & ruc & "-" & doc & ".txt"
                 nombredoc = ruc & "-" & doc
             Case "FA"
                 doc = serie & "-" & Strings.Right("00000000" & nro, 8)
-                nombretxt = "D:\sistemaEvtalin\Facturador\" & ruc & "-" & doc & ".txt"
+                nombretxt = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & ruc & "-" & doc & ".txt"
                 nombredoc = ruc & "-" & doc
             Case Else
                 txtdocEnvio.Text = "Error de serie"
@@ -168,7 +168,7 @@ Public Class FrmEnvioDocsSunat
         Dim sql As String
 
         nombredoc = Serie & "-" & Strings.Right("00000000" & Doc, 8)
-        Dim nombretxt As String = "D:\sistemaEvtalin\Facturador\" & ruc & "-" & nombredoc & ".txt"
+        Dim nombretxt As String = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & ruc & "-" & nombredoc & ".txt"
 
         ' The procedure runs here on every call, whatever btntxt_Click found.
         sql = "spGeneraFactElectronicaNubeFact " & NroVenta

@@ -363,15 +363,15 @@ Public Class FrmopcionesPedido
             newDoc = numSerie & "-" & Microsoft.VisualBasic.Right("00000000" & numDoc, 8)
             ' Windows paths ignore case, so this branch and the B branch name the same folder that
             ' GeneraTXT writes to.
-            rutaFile = "D:\SistemaEvtalin\Facturador\" & rucEmisor & "-" & newDoc & ".txt"
+            rutaFile = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & rucEmisor & "-" & newDoc & ".txt"
             identificador = rucEmisor & "-" & newDoc
         ElseIf das = "B" Then
             newDoc = numSerie & "-" & Microsoft.VisualBasic.Right("00000000" & numDoc, 8)
-            rutaFile = "D:\sistemaEvtalin\Facturador\" & rucEmisor & "-" & newDoc & ".txt"
+            rutaFile = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & rucEmisor & "-" & newDoc & ".txt"
             identificador = rucEmisor & "-" & newDoc
         ElseIf das = "FA" Then
             newDoc = numSerie & "-" & Microsoft.VisualBasic.Right("00000000" & numDoc, 8)
-            rutaFile = "D:\sistemaEvtalin\Facturador\" & rucEmisor & "-" & newDoc & ".txt"
+            rutaFile = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & rucEmisor & "-" & newDoc & ".txt"
             identificador = rucEmisor & "-" & newDoc
         Else
             Return "Error| Serie  no valida Verifica"
@@ -465,7 +465,7 @@ Public Class FrmopcionesPedido
         Dim rucEmisor As String = "20100000001"
         Dim newDoc As String = Serie & "-" & Microsoft.VisualBasic.Right("00000000" & Doc, 8)
         ' The name must match the one VerificarFile builds from the same series and number.
-        rutaFile = "D:\sistemaEvtalin\Facturador\" & rucEmisor & "-" & newDoc & ".txt"
+        rutaFile = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & rucEmisor & "-" & newDoc & ".txt"
 
         'generar un Txt de cada Documento
         ctrl.LLenarGridview(dgSunat, "Select  operacion,tipo_de_comprobante,serie,numero,sunat_transaction,cliente_tipo_de_documento,cliente_numero_de_documento,cliente_denominacion,cliente_direccion,cliente_email,cliente_email_1,cliente_email_2,fecha_de_emision,fecha_de_vencimiento,moneda,	tipo_de_cambio,	porcentaje_de_igv,descuento_global,total_descuento,total_anticipo,total_gravada,total_inafecta,	total_exonerada,total_igv,total_gratuita,total_otros_cargos,total,percepcion_tipo,percepcion_base_imponible,total_percepcion,total_incluido_percepcion,detraccion,observaciones,documento_que_se_modifica_tipo,documento_que_se_modifica_serie,documento_que_se_modifica_numero,tipo_de_nota_de_credito,tipo_de_nota_de_debito,enviar_automaticamente_a_la_sunat,enviar_automaticamente_al_cliente,codigo_unico,condiciones_de_pago,medio_de_pago,placa_vehiculo,orden_compra_servicio,formato_de_pdf From NUBEFACT Where Estado='" & NroVta & "'")

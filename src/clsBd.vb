@@ -531,8 +531,8 @@ Public Class clsBd
     End Function
 
     Public Function consultaRUCNubefact(ruc) As DataTable
-        Dim url As String = "https://ruc.com.pe/api/v1/consultas"
-        Dim token As String = "YOUR_API_TOKEN"
+        Dim url As String = System.Configuration.ConfigurationManager.AppSettings("UrlConsultaRuc")
+        Dim token As String = System.Configuration.ConfigurationManager.AppSettings("TokenConsultaRuc")
         Dim nofacturar As String = ""
         Dim dt As New DataTable
 
@@ -697,7 +697,7 @@ Public Class clsBd
                     consultaRUCNubefact = dt
                     Exit Function
                 Else
-                    'No se Hace Nada
+                    dt.Rows.Add("rucInvalido") : Return dt
                 End If
             End If
         Catch ex As WebException
@@ -722,8 +722,8 @@ Public Class clsBd
     End Function
 
     Public Function consultaDNINubefact(dni) As DataTable
-        Dim url As String = "https://ruc.com.pe/api/v1/consultas"
-        Dim token As String = "YOUR_API_TOKEN"
+        Dim url As String = System.Configuration.ConfigurationManager.AppSettings("UrlConsultaRuc")
+        Dim token As String = System.Configuration.ConfigurationManager.AppSettings("TokenConsultaRuc")
         Dim nofacturar As String = ""
         Dim dt As New DataTable
 
@@ -776,7 +776,7 @@ Public Class clsBd
                     consultaDNINubefact = dt
                     Exit Function
                 Else
-                    'No se Hace Nada
+                    dt.Rows.Add("DNI Invalido") : Return dt
                 End If
             End If
         Catch ex As WebException
