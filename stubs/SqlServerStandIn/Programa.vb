@@ -14,6 +14,7 @@ Imports Npgsql
 '   --pg CADENA   (SELLATEC_PG, Host=127.0.0.1;Port=5433;Username=postgres)  servidor PostgreSQL
 '   --db CARPETA  (SELLATEC_DB_DIR, la carpeta db/ del repositorio)  archivos *.sql de la base
 '   --base NOMBRE (BDSEBAS)                         el Initial Catalog que se acepta
+'   (con Database=... en --pg la base de PostgreSQL es otra; si no, la del Initial Catalog)
 '   --nueva       (SELLATEC_DB_NUEVA=1)             borra la base y la crea de nuevo desde db/
 ' Si la base no existe (o db/*.sql cambio), la crea y corre db/*.sql en orden de nombre, lote por
 ' lote (separados por GO); un error para el programa con el archivo y el lote.
@@ -45,7 +46,9 @@ Public Module Programa
             End While
             dirDb = If(d Is Nothing, "db", Path.Combine(d.FullName, "db"))
         End If
-        PgBase = New NpgsqlConnectionStringBuilder(pg) With {.Database = BaseNombre.ToLowerInvariant()}.ConnectionString
+        Dim pgb = New NpgsqlConnectionStringBuilder(pg)   ' Database=... en --pg elige otra base de PostgreSQL
+        If String.IsNullOrEmpty(pgb.Database) Then pgb.Database = BaseNombre.ToLowerInvariant()
+        PgBase = pgb.ConnectionString
         PrepararBase(pg, dirDb, nueva)
         Dim escucha As New TcpListener(IPAddress.Loopback, puerto)
         escucha.Start()
@@ -90,7 +93,7 @@ CREATE OPERATOR <> (LEFTARG = citext, RIGHTARG = int, FUNCTION = tsql_distinto, 
 
     ' La base lleva como comentario la huella de db/*.sql: si falta o cambio, se crea de nuevo.
     Sub PrepararBase(pg As String, dirDb As String, nueva As Boolean)
-        Dim nombre = BaseNombre.ToLowerInvariant(), archivos = If(Directory.Exists(dirDb), Directory.GetFiles(dirDb, "*.sql"), {})
+        Dim nombre = New NpgsqlConnectionStringBuilder(PgBase).Database, archivos = If(Directory.Exists(dirDb), Directory.GetFiles(dirDb, "*.sql"), {})
         Array.Sort(archivos, StringComparer.Ordinal)
         Dim textos = archivos.Select(AddressOf File.ReadAllText).ToArray()
         For Each t In textos
