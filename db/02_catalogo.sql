@@ -1,4 +1,4 @@
--- Catalogo de platos y precios por local, y los productos (insumos) con sus tipos, clases y unidades.
+-- Catalogo de platos, precios por local y recetas; los productos (insumos) con sus tipos, clases, unidades, marcas, costo y stock.
 
 CREATE TABLE Unidad (
     uni_id int IDENTITY(1,1) PRIMARY KEY,
@@ -54,6 +54,32 @@ CREATE TABLE Producto (
     prod_estado varchar(10) NOT NULL
 );
 GO
+-- Costo y stock general de cada producto (V_Productos Costo, Stockgen); los movimientos de inventario los actualizan.
+CREATE TABLE ProductoSaldo (
+    ps_prod_id int PRIMARY KEY,
+    ps_costo decimal(12,4) NOT NULL DEFAULT 0,
+    ps_stock decimal(12,3) NOT NULL DEFAULT 0
+);
+GO
+CREATE TABLE Receta (
+    rec_id int IDENTITY(1,1) PRIMARY KEY,
+    rec_cat_id int NOT NULL,
+    rec_prod_id int NOT NULL,
+    rec_cantidad decimal(10,3) NOT NULL
+);
+GO
+CREATE TABLE Marca (
+    mar_id int IDENTITY(1,1) PRIMARY KEY,
+    mar_nombre varchar(40) NOT NULL
+);
+GO
+CREATE TABLE ProductoMarca (
+    prodm_id int IDENTITY(1,1) PRIMARY KEY,
+    prodm_prod_id int NOT NULL,
+    prodm_mar_id int NOT NULL,
+    prodm_codigo_barra varchar(30) NOT NULL DEFAULT ''
+);
+GO
 -- Precio del plato en cada local; PrecioDescto aplica el descuento (%) del catalogo.
 CREATE VIEW V_CatalogoPrecio AS
 SELECT c.cat_id, c.cat_nombre AS Nombre, p.prec_precio AS Precio, c.cat_area AS Area,
@@ -65,6 +91,94 @@ INNER JOIN Precios p ON p.prec_cat_id = c.cat_id
 INNER JOIN FamiliaCat f ON f.fam_id = c.cat_fam_id
 INNER JOIN Locales l ON l.loc_id = p.prec_loc_id
 WHERE c.cat_estado = 'Activo';
+GO
+CREATE VIEW V_Catalogo AS
+SELECT c.cat_id, c.cat_codigo AS Codigo, c.cat_nombre AS Nombre, c.cat_descripcion AS Descripcion, c.cat_precio AS Precio,
+       f.fam_nombre AS Familia, u.uni_nombre AS Unidad, c.cat_descto AS Descto, c.cat_area AS Area, c.cat_estado AS Estado
+FROM Catalogo c
+INNER JOIN FamiliaCat f ON f.fam_id = c.cat_fam_id
+INNER JOIN Unidad u ON u.uni_id = c.cat_uni_id;
+GO
+CREATE VIEW V_Precios AS
+SELECT p.prec_id, l.loc_nombre AS nombrelocal, c.cat_codigo AS codigo, c.cat_nombre AS producto, p.prec_precio AS precio, p.prec_cat_id AS cat_id
+FROM Precios p
+INNER JOIN Locales l ON l.loc_id = p.prec_loc_id
+INNER JOIN Catalogo c ON c.cat_id = p.prec_cat_id;
+GO
+CREATE VIEW v_Receta AS
+SELECT r.rec_id, isnull(p.prod_nombre, '') AS Insumo, r.rec_cantidad AS Cantidad, isnull(u.uni_nombre, '') AS Unidad, r.rec_cat_id AS cat_id
+FROM Receta r
+LEFT JOIN Producto p ON p.prod_id = r.rec_prod_id
+LEFT JOIN Unidad u ON u.uni_id = p.prod_uni_id;
+GO
+-- CtrlMarca queda tinyint (FrmProducto lo lee As Byte); Marca es la primera marca asociada.
+CREATE VIEW V_Productos AS
+SELECT p.prod_id AS Prod_id, p.prod_codigo AS Codigo, p.prod_nombre AS Producto, isnull(t.tipo_nombre, '') AS TipoProducto,
+       isnull((SELECT min(m.mar_nombre) FROM ProductoMarca pm INNER JOIN Marca m ON m.mar_id = pm.prodm_mar_id WHERE pm.prodm_prod_id = p.prod_id), '') AS Marca,
+       isnull(c.clas_nombre, '') AS NombreClase, isnull(u.uni_nombre, '') AS UnidadMedida, p.prod_ctrlStock AS CtrlStock,
+       p.prod_controlMarca AS CtrlMarca, p.prod_estado AS Estado, isnull(s.ps_costo, 0) AS Costo, isnull(s.ps_stock, 0) AS Stockgen
+FROM Producto p
+LEFT JOIN TipoProducto t ON t.tipo_id = p.prod_tipo_id
+LEFT JOIN ClaseProducto c ON c.clas_id = p.prod_clas_id
+LEFT JOIN Unidad u ON u.uni_id = p.prod_uni_id
+LEFT JOIN ProductoSaldo s ON s.ps_prod_id = p.prod_id;
+GO
+CREATE PROCEDURE spCatalogo_insert @codigo varchar(20), @nombre varchar(80), @descripcion varchar(200), @fam_id int, @uni_id int,
+    @precio decimal(10,2), @descto decimal(6,2), @area varchar(20)
+AS
+SET NOCOUNT ON;
+INSERT INTO Catalogo (cat_codigo, cat_nombre, cat_descripcion, cat_fam_id, cat_uni_id, cat_precio, cat_descto, cat_area)
+VALUES (@codigo, @nombre, @descripcion, @fam_id, @uni_id, @precio, @descto, @area);
+SELECT CAST(SCOPE_IDENTITY() AS int) AS cat_id;
+GO
+CREATE PROCEDURE spCatalogo_update @cat_id int, @codigo varchar(20), @nombre varchar(80), @descripcion varchar(200), @fam_id int,
+    @uni_id int, @precio decimal(10,2), @descto decimal(6,2), @area varchar(20), @estado varchar(10)
+AS
+UPDATE Catalogo SET cat_codigo = @codigo, cat_nombre = @nombre, cat_descripcion = @descripcion, cat_fam_id = @fam_id, cat_uni_id = @uni_id,
+       cat_precio = @precio, cat_descto = @descto, cat_area = @area, cat_estado = @estado
+WHERE cat_id = @cat_id;
+GO
+CREATE PROCEDURE spPrecio_insert @loc_id int, @cat_id int, @precio decimal(10,2)
+AS
+INSERT INTO Precios (prec_loc_id, prec_cat_id, prec_precio) VALUES (@loc_id, @cat_id, @precio);
+GO
+CREATE PROCEDURE spPrecio_update @prec_id int, @loc_id int, @cat_id int, @precio decimal(10,2)
+AS
+UPDATE Precios SET prec_loc_id = @loc_id, prec_cat_id = @cat_id, prec_precio = @precio WHERE prec_id = @prec_id;
+GO
+-- rec_id 0: linea nueva; si no, cambia esa linea.
+CREATE PROCEDURE spReceta_Insert @rec_id int, @cat_id int, @prod_id int, @cantidad decimal(10,3)
+AS
+IF @rec_id = 0
+BEGIN
+    INSERT INTO Receta (rec_cat_id, rec_prod_id, rec_cantidad) VALUES (@cat_id, @prod_id, @cantidad);
+END
+ELSE
+BEGIN
+    UPDATE Receta SET rec_cat_id = @cat_id, rec_prod_id = @prod_id, rec_cantidad = @cantidad WHERE rec_id = @rec_id;
+END
+GO
+-- La carta con los precios de cada local, para la hoja MenuGeneral.
+CREATE PROCEDURE spCatalogo
+AS
+SELECT nombrelocal AS Local, Familia, Nombre, Descripcion, Precio, PrecioDescto
+FROM V_CatalogoPrecio
+ORDER BY nombrelocal, Familia, Nombre;
+GO
+CREATE PROCEDURE spProductos_Listar @NombreProducto nvarchar(80) = NULL
+AS
+SELECT Prod_id, Codigo, Producto, TipoProducto, Marca, NombreClase, UnidadMedida, CtrlStock, CtrlMarca, Estado
+FROM V_Productos
+WHERE @NombreProducto IS NULL OR Producto LIKE '%' + @NombreProducto + '%'
+ORDER BY Producto;
+GO
+CREATE PROCEDURE spmarca
+AS
+SELECT mar_id AS MarcaID, mar_nombre AS Marca FROM Marca ORDER BY mar_nombre;
+GO
+CREATE PROCEDURE spProductoMarca_Insert @prodm_prod_id bigint, @prodm_mar_id int, @prodm_codigo_barra nvarchar(30)
+AS
+INSERT INTO ProductoMarca (prodm_prod_id, prodm_mar_id, prodm_codigo_barra) VALUES (@prodm_prod_id, @prodm_mar_id, @prodm_codigo_barra);
 GO
 
 INSERT INTO Unidad (uni_nombre) VALUES ('Unid');
@@ -109,3 +223,11 @@ INSERT INTO Producto VALUES ('I0002', 'PAPA AMARILLA', 1, 2, 5.0, 'Si', 2, 0, 'A
 INSERT INTO Producto VALUES ('I0003', 'ACEITE VEGETAL', 1, 3, 5.0, 'Si', 2, 1, 'Activo');
 INSERT INTO Producto VALUES ('I0004', 'GASEOSA INCA KOLA 1.5L', 2, 1, 5.0, 'Si', 2, 1, 'Activo');
 INSERT INTO Producto VALUES ('I0005', 'CAJA PARA POLLO', 3, 1, 5.0, 'Si', 3, 0, 'Activo');
+INSERT INTO ProductoSaldo (ps_prod_id, ps_costo, ps_stock) VALUES (1, 9.50, 40), (2, 2.80, 60), (3, 8.90, 20), (4, 6.50, 48), (5, 0.60, 300);
+
+INSERT INTO Marca (mar_nombre) VALUES ('Primor');
+INSERT INTO Marca (mar_nombre) VALUES ('Cil');
+INSERT INTO Marca (mar_nombre) VALUES ('Inca Kola');
+INSERT INTO ProductoMarca (prodm_prod_id, prodm_mar_id, prodm_codigo_barra) VALUES (3, 1, '7750243000123'), (3, 2, '7750243000456'), (4, 3, '7750182000017');
+
+INSERT INTO Receta (rec_cat_id, rec_prod_id, rec_cantidad) VALUES (1, 1, 1), (1, 2, 0.5), (1, 5, 1), (2, 1, 0.5), (2, 2, 0.25), (3, 1, 0.25), (11, 2, 0.3);
