@@ -61,9 +61,9 @@ Public Class FrmCatalogo
             lblproducto.Text = UCase(dgvDatos.Item(2, dgvDatos.CurrentCell.RowIndex).Value)
             txtnombre.Text = dgvDatos.Item(2, dgvDatos.CurrentCell.RowIndex).Value
             Txtdescripcion.Text = dgvDatos.Item(3, dgvDatos.CurrentCell.RowIndex).Value
-            txtprecio.Text = dgvDatos.Item(4, dgvDatos.CurrentCell.RowIndex).Value
-            cbofamilia.Text = dgvDatos.Item(5, dgvDatos.CurrentCell.RowIndex).Value
-            cbounidad.Text = dgvDatos.Item(6, dgvDatos.CurrentCell.RowIndex).Value
+            txtprecio.Text = dgvDatos.Item(6, dgvDatos.CurrentCell.RowIndex).Value
+            cbofamilia.Text = dgvDatos.Item(4, dgvDatos.CurrentCell.RowIndex).Value
+            cbounidad.Text = dgvDatos.Item(5, dgvDatos.CurrentCell.RowIndex).Value
             txtdescto.Text = dgvDatos.Item(7, dgvDatos.CurrentCell.RowIndex).Value
             cboarea.Text = dgvDatos.Item(8, dgvDatos.CurrentCell.RowIndex).Value
             cboestado.Text = dgvDatos.Item(9, dgvDatos.CurrentCell.RowIndex).Value
