@@ -32,6 +32,15 @@ Partial Class FrmBuscaComprasArt
         Me.Codigo = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Insumo = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Stock = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.txtcantidad = New System.Windows.Forms.TextBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.txtcosto = New System.Windows.Forms.TextBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.txtdescuento = New System.Windows.Forms.TextBox()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.cboMarca = New System.Windows.Forms.ComboBox()
+        Me.btnaceptar = New System.Windows.Forms.Button()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -137,11 +146,86 @@ Partial Class FrmBuscaComprasArt
         Me.Stock.ReadOnly = True
         Me.Stock.Width = 60
         '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(8, 414)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Text = "Cantidad :"
+        '
+        'txtcantidad
+        '
+        Me.txtcantidad.Location = New System.Drawing.Point(80, 411)
+        Me.txtcantidad.Name = "txtcantidad"
+        Me.txtcantidad.Size = New System.Drawing.Size(60, 22)
+        Me.txtcantidad.TabIndex = 5
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(150, 414)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Text = "Costo :"
+        '
+        'txtcosto
+        '
+        Me.txtcosto.Location = New System.Drawing.Point(205, 411)
+        Me.txtcosto.Name = "txtcosto"
+        Me.txtcosto.Size = New System.Drawing.Size(70, 22)
+        Me.txtcosto.TabIndex = 6
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(285, 414)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Text = "Descto :"
+        '
+        'txtdescuento
+        '
+        Me.txtdescuento.Location = New System.Drawing.Point(345, 411)
+        Me.txtdescuento.Name = "txtdescuento"
+        Me.txtdescuento.Size = New System.Drawing.Size(60, 22)
+        Me.txtdescuento.TabIndex = 7
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(415, 414)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Text = "Marca :"
+        '
+        'cboMarca
+        '
+        Me.cboMarca.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboMarca.Location = New System.Drawing.Point(470, 411)
+        Me.cboMarca.Name = "cboMarca"
+        Me.cboMarca.Size = New System.Drawing.Size(140, 24)
+        Me.cboMarca.TabIndex = 8
+        '
+        'btnaceptar
+        '
+        Me.btnaceptar.Location = New System.Drawing.Point(620, 409)
+        Me.btnaceptar.Name = "btnaceptar"
+        Me.btnaceptar.Size = New System.Drawing.Size(89, 28)
+        Me.btnaceptar.TabIndex = 9
+        Me.btnaceptar.Text = "&Aceptar"
+        Me.btnaceptar.UseVisualStyleBackColor = True
+        '
         'FrmBuscaComprasArt
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(715, 405)
+        Me.ClientSize = New System.Drawing.Size(715, 445)
+        Me.Controls.Add(Me.btnaceptar)
+        Me.Controls.Add(Me.cboMarca)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.txtdescuento)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.txtcosto)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.txtcantidad)
+        Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.txtcodigo)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.btncerrar)
@@ -168,4 +252,13 @@ Partial Class FrmBuscaComprasArt
     Friend WithEvents Codigo As DataGridViewTextBoxColumn
     Friend WithEvents Insumo As DataGridViewTextBoxColumn
     Friend WithEvents Stock As DataGridViewTextBoxColumn
+    Friend WithEvents Label3 As Label
+    Friend WithEvents txtcantidad As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents txtcosto As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents txtdescuento As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents cboMarca As ComboBox
+    Friend WithEvents btnaceptar As Button
 End Class

@@ -1,3 +1,5 @@
+Imports System.Data.SqlClient
+
 Public Class FrmBuscaComprasArt
     Dim ctrl As New clsBd
     Public xform As String
@@ -12,8 +14,13 @@ Public Class FrmBuscaComprasArt
     End Sub
 
     Private Sub txtdato_TextChanged(sender As Object, e As EventArgs) Handles txtdato.TextChanged
-        Dim sql = "Select art_id ArticuloID, art_codigo Codigo, art_nombre Articulo from Articulos"
-        ctrl.LLenarGridview(DataGridView1, sql)
+        Buscar()
+    End Sub
+    Private Sub Buscar()
+        Dim param As New List(Of SqlParameter)
+        param.Add(New SqlParameter("@Nombre", txtdato.Text))
+        param.Add(New SqlParameter("@Codigo", txtcodigo.Text))
+        ctrl.LLenarGridview2(DataGridView1, "spBuscaComprasArt", param)
     End Sub
 
     Private Sub btncerrar_Click(sender As Object, e As EventArgs) Handles btncerrar.Click
@@ -27,12 +34,36 @@ Public Class FrmBuscaComprasArt
     End Sub
 
     Private Sub FrmBuscaInsumo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-
+        ctrl.LlenarCBO2(cboMarca, "spmarca")
+        Buscar()
     End Sub
 
     Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
         If UCase(xform) = "FRMCOMPRAINSUMOS" Then
+            If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+            txtcosto.Text = DataGridView1.CurrentRow.Cells("Costo").Value
+            cboMarca.Enabled = DataGridView1.CurrentRow.Cells("CtrlMarca").Value = 1
+            txtcantidad.Focus()
         End If
+    End Sub
+
+    Private Sub btnaceptar_Click(sender As Object, e As EventArgs) Handles btnaceptar.Click
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        Dim fila As DataGridViewRow = DataGridView1.CurrentRow
+        prod_id = fila.Cells("ins_id").Value
+        prod_codigo = fila.Cells("Codigo").Value
+        prod_nombre = fila.Cells("Insumo").Value
+        prod_unidad = fila.Cells("Unidad").Value
+        prod_ctrlMarca = fila.Cells("CtrlMarca").Value
+        ' Solo los productos con control de marca llevan la marca elegida.
+        If prod_ctrlMarca = 1 Then
+            prod_marca_id = cboMarca.SelectedValue
+            prod_marca = cboMarca.Text
+        End If
+        cantidad = Val(txtcantidad.Text)
+        costo = Val(txtcosto.Text)
+        descuento = Val(txtdescuento.Text)
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub DataGridView1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DataGridView1.KeyPress
@@ -49,11 +80,7 @@ Public Class FrmBuscaComprasArt
     End Sub
 
     Private Sub txtcodigo_TextChanged(sender As Object, e As EventArgs) Handles txtcodigo.TextChanged
-        Dim Sql As String
-        ' Doubling apostrophes keeps typed quotes inside the SQL literal, and the trailing % makes
-        ' this a prefix match on the code, so an empty box lists every supply.
-        Sql = "select ins_id,Codigo,Nombre,Color,PrecioCompra,Stock from v_Insumos Where codigo like '" & txtcodigo.Text.Replace("'", "''") & "%'"
-        ctrl.LLenarGridview(DataGridView1, Sql)
+        Buscar()
     End Sub
 
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown

@@ -79,6 +79,7 @@ Public Class FrmCompras
 
     Private Sub BtnAgregarproducto_Click(sender As Object, e As EventArgs) Handles BtnAgregarproducto.Click
         Dim fm As New FrmBuscaComprasArt
+        fm.xform = "FrmCompraInsumos"
         If fm.ShowDialog() = DialogResult.OK Then
             For Each fila As DataGridViewRow In DgvDetalle.Rows
                 ' A line matches only on both product ID and brand ID, so the same product under
