@@ -13,6 +13,8 @@ Public Class Dialogos
 
     Private WithEvents reloj As New Timer With {.Interval = 100}
     Public ReadOnly Mensajes As New List(Of String)
+    ''' <summary>La respuesta cuando ya no quedan respuestas en la cola.</summary>
+    Public Property PorDefecto As DialogResult = DialogResult.OK
     Private ReadOnly respuestas As New Queue(Of DialogResult)
     Private ReadOnly acciones As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly vistos As New Dictionary(Of Form, Date)
@@ -42,7 +44,7 @@ Public Class Dialogos
                 If vistos.ContainsKey(f) Then Continue For
                 vistos(f) = Now
                 Mensajes.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                f.DialogResult = If(respuestas.Count > 0, respuestas.Dequeue(), DialogResult.OK)
+                f.DialogResult = If(respuestas.Count > 0, respuestas.Dequeue(), PorDefecto)
                 Continue For
             End If
             Dim i = acciones.FindIndex(Function(a) a.Key Is f.GetType())
