@@ -1,3 +1,5 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
 Imports SellaTec.My
 
 ''' <summary>
@@ -40,5 +42,55 @@ Public Module Sesion
         Next
         Application.DoEvents()
     End Sub
+
+    ''' <summary>Corre SQL en la base de la sesión, con los valores como parámetros @p0, @p1...; devuelve la tabla.</summary>
+    Public Function Consultar(sql As String, ParamArray valores() As Object) As DataTable
+        Using da As New SqlDataAdapter(sql, modgen.cadenasql)
+            For i = 0 To valores.Length - 1
+                da.SelectCommand.Parameters.AddWithValue("@p" & i, valores(i))
+            Next
+            Dim dt As New DataTable
+            da.Fill(dt)
+            Return dt
+        End Using
+    End Function
+
+    ''' <summary>Primera columna de la primera fila (Nothing sin filas).</summary>
+    Public Function Valor(sql As String, ParamArray valores() As Object) As Object
+        Dim dt = Consultar(sql, valores)
+        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
+    End Function
+
+    ''' <summary>Lanza el evento de un control como lo haría Windows, p. ej. Disparar(txt, "OnKeyDown", New KeyEventArgs(Keys.Enter)).</summary>
+    Public Sub Disparar(control As Control, metodo As String, args As EventArgs)
+        GetType(Control).GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {args})
+    End Sub
+
+    ''' <summary>Texto (pdftotext) del PDF de la impresora hecho desde esa hora que contiene el texto dado; espera hasta 60 s, si no "".</summary>
+    Public Function TextoPdf(impresora As String, desde As Date, contiene As String) As String
+        Dim carpeta = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF", impresora)
+        For intento = 1 To 120
+            If IO.Directory.Exists(carpeta) Then
+                For Each f In New IO.DirectoryInfo(carpeta).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= desde.AddSeconds(-1))
+                    Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                    Dim texto = p.StandardOutput.ReadToEnd()
+                    p.WaitForExit()
+                    If texto.Contains(contiene) Then Return texto
+                Next
+            End If
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>Graba un pedido del local de la sesión (serie de pedidos, pago en efectivo) con una unidad de cada cat_id a su precio de catálogo; devuelve ped_id.</summary>
+    Public Function NuevoPedido(cli_id As Integer, dir_id As Integer, ParamArray cat_ids() As Integer) As Long
+        Dim serie = Valor("Select serie_nro From Series Where serie_tpdoc_id=5 And serie_loc_id=@p0", modgen.xloc_id)
+        Dim id = CLng(Valor("spPedidos_insert @p0,@p1,@p2,@p3,5,'0',@p4,1,'Efectivo','Delivery Telf','','',0", cli_id, dir_id, modgen.xloc_id, modgen.xus_id, serie))
+        For Each cat In cat_ids
+            Consultar("Declare @pr decimal(10,2); Select @pr = cat_precio From Catalogo Where cat_id=@p1; Exec spDTPedidos_insert @p0,@p1,1,@pr,'Nuevo'", id, cat)
+        Next
+        Return id
+    End Function
 
 End Module
