@@ -360,6 +360,7 @@ Public Class clsBd
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+        CNN1.Close()
     End Sub
     Public Sub actualizaDato(ByVal sql As String)
 
@@ -378,6 +379,7 @@ Public Class clsBd
         Dim retornar As String
         Dim cmd As New SqlCommand(sql, Cn)
         retornar = cmd.ExecuteScalar
+        Cn.Close()
         Return retornar
 
 

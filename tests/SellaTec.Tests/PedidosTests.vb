@@ -249,6 +249,19 @@ Public Class PedidosTests
         End Using
     End Sub
 
+    ' Grabar pedidos, clientes y direcciones devuelve la conexión: más de 100 seguidas (el tope del pool) no se quedan esperando.
+    <Fact>
+    Public Sub Grabar_MasDeCienVeces_NoAgotaLasConexiones()
+        Using d = Ingresar("Admin", "456", "Local Central")
+            Dim bd As New clsBd
+            For i = 1 To 101
+                bd.actualizaDato2("Select 1")
+                bd.GuardarDatos("Update Mesas Set mesa_estado='Libre' Where mesa_id=0")
+            Next
+            Assert.Empty(d.Mensajes)
+        End Using
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         CerrarTodo()
     End Sub
