@@ -1,28 +1,10 @@
 -- Proveedores (con su ubigeo) y las listas de la pantalla de compras.
 
--- Ubigeo es de 03_pedidos.sql (distritos de Lima y Callao); esta copia sirve hasta que se unan las dos ramas.
-CREATE TABLE Ubigeo (
-    ubigeo_id int IDENTITY(1,1) PRIMARY KEY,
-    ubigeo_Departamento varchar(40) NOT NULL,
-    ubigeo_Provincia varchar(40) NOT NULL,
-    ubigeo_Distrito varchar(60) NOT NULL
-);
-GO
-INSERT INTO Ubigeo (ubigeo_Departamento, ubigeo_Provincia, ubigeo_Distrito)
-VALUES ('Lima', 'Lima', 'Lima'), ('Lima', 'Lima', 'Ate'), ('Lima', 'Lima', 'Breña'), ('Lima', 'Lima', 'Chorrillos'),
-       ('Lima', 'Lima', 'La Victoria'), ('Lima', 'Lima', 'Los Olivos'), ('Lima', 'Lima', 'Miraflores'),
-       ('Lima', 'Lima', 'San Isidro'), ('Lima', 'Lima', 'San Miguel'), ('Lima', 'Lima', 'Surquillo'),
-       ('Callao', 'Callao', 'Callao'), ('Callao', 'Callao', 'Bellavista'), ('Callao', 'Callao', 'La Perla'),
-       ('Callao', 'Callao', 'Ventanilla');
-GO
--- dep_id: codigo INEI del departamento (FrmProveedor lista los de Dep_id < 25).
-CREATE TABLE Departamento (
-    dep_id int PRIMARY KEY,
-    dep_nombre varchar(40) NOT NULL
-);
-GO
+-- Dep_id: el codigo INEI del departamento (los dos primeros digitos del ubigeo); FrmProveedor lista los de Dep_id < 25.
 CREATE VIEW V_Departamentos AS
-SELECT dep_id AS Dep_id, dep_nombre AS Departamento FROM Departamento;
+SELECT ubigeo_Departamento AS Departamento, max(CAST(Left(ubigeo_codigo, 2) AS int)) AS Dep_id
+FROM Ubigeo
+GROUP BY ubigeo_Departamento;
 GO
 -- Ubigeo = 'Departamento-Provincia-Distrito', como lo arma FrmProveedor para buscar el ubigeo_id.
 CREATE VIEW V_Ubigeo AS
@@ -94,8 +76,10 @@ WHERE Estado = 'Activo' AND Producto LIKE '%' + @Nombre + '%' AND Codigo LIKE @C
 ORDER BY Producto;
 GO
 
-INSERT INTO Departamento (dep_id, dep_nombre) VALUES (7, 'Callao'), (15, 'Lima');
 INSERT INTO TipoCompra (tpcompra_nombre) VALUES ('Insumos'), ('Mercaderia'), ('Suministros'), ('Activos');
 INSERT INTO Proveedor (prov_nombre, prov_nroruc, prov_contacto, prov_ubigeo_id, prov_direccion, prov_telefono, prov_correo)
-VALUES ('AVICOLA SAN FERNANDO S.A.', '20100154308', 'Jorge Ramos', 2, 'Av. Republica de Panama 4295', '012135300', 'ventas@sanfernando.example'),
-       ('DISTRIBUIDORA LIMA NORTE SAC', '20512345671', 'Rosa Quispe', 6, 'Av. Alfredo Mendiola 1200', '015281234', 'pedidos@limanorte.example');
+SELECT 'AVICOLA SAN FERNANDO S.A.', '20100154308', 'Jorge Ramos', ubigeo_id, 'Av. Republica de Panama 4295', '012135300', 'ventas@sanfernando.example'
+FROM Ubigeo WHERE ubigeo_codigo = '150103';
+INSERT INTO Proveedor (prov_nombre, prov_nroruc, prov_contacto, prov_ubigeo_id, prov_direccion, prov_telefono, prov_correo)
+SELECT 'DISTRIBUIDORA LIMA NORTE SAC', '20512345671', 'Rosa Quispe', ubigeo_id, 'Av. Alfredo Mendiola 1200', '015281234', 'pedidos@limanorte.example'
+FROM Ubigeo WHERE ubigeo_codigo = '150117';

@@ -4,8 +4,6 @@ Imports SellaTec.My
 Public Class CatalogoTests
     Implements IDisposable
 
-    Private ReadOnly bd As New SellaTec.clsBd
-
     Private Function AbrirCatalogo() As SellaTec.FrmCatalogo
         Principal.BtnCatalogo.PerformClick()
         Return MyProject.Forms.FrmCatalogo
@@ -37,7 +35,7 @@ Public Class CatalogoTests
             f.txtdescto.Text = "7.5"
             f.cbounidad.Text = "Unid"
             f.btnguardar.PerformClick()
-            Dim r = bd.LlenarDT("Select Nombre, Descripcion, Familia, Unidad, Precio, Descto, Area, Estado From V_Catalogo Where cat_id=" & id).Rows(0)
+            Dim r = Consultar("Select Nombre, Descripcion, Familia, Unidad, Precio, Descto, Area, Estado From V_Catalogo Where cat_id=@p0", id).Rows(0)
             Assert.Equal({nombre & " ESPECIAL", "De prueba", "Pollos", "Unid", "0.00", "7.50", "COCINA", "Activo"}, r.ItemArray.Select(Function(v) CStr(v)).ToArray())
         End Using
     End Sub
@@ -52,7 +50,7 @@ Public Class CatalogoTests
             f.cboLocal.Text = "AlmacenGeneral" : f.txtprecioventa.Text = "18" : f.btnagregar.PerformClick()
             Elegir(f.DGVPrecios, 1, "Local Central")
             f.txtprecioventa.Text = "22.5" : f.btnagregar.PerformClick()
-            Dim precios = Function() String.Join(";", bd.LlenarDT("Select nombrelocal, precio From V_Precios Where cat_id=" & id & " Order by nombrelocal").Rows.Cast(Of DataRow).Select(Function(x) x(0) & "=" & x(1)))
+            Dim precios = Function() String.Join(";", Consultar("Select nombrelocal, precio From V_Precios Where cat_id=@p0 Order by nombrelocal", id).Rows.Cast(Of DataRow).Select(Function(x) x(0) & "=" & x(1)))
             Assert.Equal("AlmacenGeneral=18.00;Local Central=22.50", precios())
             ' Quitar el precio de otro local se rechaza; el del propio local se quita tras confirmar.
             Elegir(f.DGVPrecios, 1, "AlmacenGeneral")
@@ -73,7 +71,7 @@ Public Class CatalogoTests
             f.TabControl1.SelectedTab = f.TabPage2
             f.cboproductos.Text = "PAPA AMARILLA" : f.txtcantidad.Text = "0.35"
             f.btnagregarinsumo.PerformClick()
-            Dim receta = Function() bd.LlenarDT("Select Insumo, Cantidad, Unidad From v_Receta Where cat_id=" & id)
+            Dim receta = Function() Consultar("Select Insumo, Cantidad, Unidad From v_Receta Where cat_id=@p0", id)
             Assert.Equal({"PAPA AMARILLA", "0.350", "Kilo"}, receta().Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray())
             Elegir(f.datareceta, 1, "PAPA AMARILLA")
             Disparar(f.datareceta, "OnDoubleClick", EventArgs.Empty)

@@ -24,8 +24,7 @@ Public Class ComprasTests
         Using d = Ingresar("Admin", "456", "Local Central", New Dialogos() With {.PorDefecto = DialogResult.Yes})
             Principal.RegistroDeComprasToolStripMenuItem.PerformClick()
             Dim f = MyProject.Forms.FrmCompras
-            Dim bd As New SellaTec.clsBd
-            Assert.Equal(bd.LlenarDT("Select count(*) From Proveedor Where prov_estado='Activo'").Rows(0)(0), f.CboProveedor.Items.Count)
+            Assert.Equal(Valor("Select count(*) From Proveedor Where prov_estado='Activo'"), f.CboProveedor.Items.Count)
             Assert.Equal({"Insumos", "Boleta Electronica", 2}, {f.CboTipoCompra.Text, f.cboTipoDocumento.Text, f.CboAlmacen.Items.Count})
             Agregar(d, f, "pollo ent", "2", "20")
             Agregar(d, f, "pollo ent", "3", "20")

@@ -4,8 +4,6 @@ Imports SellaTec.My
 Public Class ProductoTests
     Implements IDisposable
 
-    Private ReadOnly bd As New SellaTec.clsBd
-
     Private Function AbrirProductos() As SellaTec.FrmProducto
         Principal.btnInsumos.PerformClick()
         Return MyProject.Forms.FrmProducto
@@ -15,7 +13,7 @@ Public Class ProductoTests
     Public Sub Productos_SeListanYSeBuscanPorNombre()
         Using d = Ingresar("Admin", "456", "Local Central")
             Dim f = AbrirProductos()
-            Assert.Equal(CInt(bd.LlenarDT("Select count(*) From Producto").Rows(0)(0)), f.dataproducto.Rows.Count)
+            Assert.Equal(CInt(Valor("Select count(*) From Producto")), f.dataproducto.Rows.Count)
             f.txtdato1.Text = "papa"
             Assert.Equal(1, f.dataproducto.Rows.Count)
             Assert.Equal({"PAPA AMARILLA", "I0002", "Insumo", "Abarrotes", "Kilo"}, {f.txtnombre.Text, f.txtcodigo.Text, f.cbotipo.Text, f.CboClase.Text, f.cboUMedida.Text})
@@ -36,7 +34,7 @@ Public Class ProductoTests
             f.cbotipo.Text = "Insumo" : f.CboClase.Text = "Abarrotes" : f.cboUMedida.Text = "Litro"
             f.optSi.Checked = True : f.OptMarcaNo.Checked = True
             f.btnguardar.PerformClick()
-            Dim producto = Function() bd.LlenarDT("Select Codigo, TipoProducto, NombreClase, UnidadMedida, CtrlStock, CtrlMarca, Estado, Marca From V_Productos Where Producto='" & nombre & "'").Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray()
+            Dim producto = Function() Consultar("Select Codigo, TipoProducto, NombreClase, UnidadMedida, CtrlStock, CtrlMarca, Estado, Marca From V_Productos Where Producto=@p0", nombre).Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray()
             Assert.Equal({"Z001", "Insumo", "Abarrotes", "Litro", "Si", "0", "Activo", ""}, producto())
             Elegir(f.dataproducto, 2, nombre)
             f.BtnEditar.PerformClick()
@@ -55,7 +53,7 @@ Public Class ProductoTests
                 End Sub)
             f.BtnAgregarMarca.PerformClick()
             Assert.Equal({"Z001", "Insumo", "Envases", "Litro", "No", "1", "Activo", "Primor"}, producto())
-            Assert.Equal(barra, bd.LlenarDT("Select prodm_codigo_barra From ProductoMarca pm inner join Producto p on p.prod_id=pm.prodm_prod_id Where p.prod_nombre='" & nombre & "'").Rows(0)(0))
+            Assert.Equal(barra, Valor("Select prodm_codigo_barra From ProductoMarca pm inner join Producto p on p.prod_id=pm.prodm_prod_id Where p.prod_nombre=@p0", nombre))
             Assert.Contains("Operación realizada correctamente.", d.Mensajes)
         End Using
     End Sub

@@ -38,11 +38,6 @@ Public Module Sesion
         g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(columna).Value) = valor).Cells(columna)
     End Sub
 
-    ''' <summary>Lanza un evento de un control como lo haría el usuario (por ejemplo "OnDoubleClick", "OnKeyDown").</summary>
-    Public Sub Disparar(control As Control, metodo As String, e As EventArgs)
-        control.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
-    End Sub
-
     ''' <summary>Cierra todos los formularios abiertos y suelta las instancias por defecto.</summary>
     Public Sub CerrarTodo()
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
