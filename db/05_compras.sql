@@ -68,12 +68,12 @@ AS
 SELECT loc_id AS AlmacenID, loc_nombre AS Almacen FROM Locales WHERE loc_estado = 'Activo' ORDER BY loc_nombre;
 GO
 -- El buscador de compras: productos activos por nombre y codigo, con su stock y ultimo costo.
-CREATE PROCEDURE spBuscaComprasArt @Nombre nvarchar(80) = '', @Codigo nvarchar(20) = ''
-AS
-SELECT Prod_id, Codigo, Producto, Stockgen AS Stock, UnidadMedida AS Unidad, Costo, CtrlMarca
-FROM V_Productos
-WHERE Estado = 'Activo' AND Producto LIKE '%' + @Nombre + '%' AND Codigo LIKE @Codigo + '%'
-ORDER BY Producto;
+-- Lo que busca FrmBuscaComprasArt: los productos activos, por nombre o por codigo.
+CREATE VIEW Articulos AS
+SELECT prod_id AS art_id, prod_codigo AS art_codigo, prod_nombre AS art_nombre FROM Producto WHERE prod_estado = 'Activo';
+GO
+CREATE VIEW v_Insumos AS
+SELECT Prod_id AS ins_id, Codigo, Producto AS Nombre, Marca AS Color, Costo AS PrecioCompra, Stockgen AS Stock FROM V_Productos WHERE Estado = 'Activo';
 GO
 
 INSERT INTO TipoCompra (tpcompra_nombre) VALUES ('Insumos'), ('Mercaderia'), ('Suministros'), ('Activos');

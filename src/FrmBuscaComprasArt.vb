@@ -5,6 +5,7 @@ Public Class FrmBuscaComprasArt
     Public xform As String
     Public prod_id As Long, prod_codigo As String, prod_nombre As String, prod_marca_id As Long, prod_marca As String
     Public prod_ctrlMarca As Integer, prod_unidad As String, cantidad As Double, costo As Double, descuento As Double
+    Dim producto As DataTable
     Private Sub txtdato_KeyDown(sender As Object, e As KeyEventArgs) Handles txtdato.KeyDown
         ' Focus moves to the grid only when it has rows, so Enter on an empty result leaves the
         ' user in the search box.
@@ -14,13 +15,8 @@ Public Class FrmBuscaComprasArt
     End Sub
 
     Private Sub txtdato_TextChanged(sender As Object, e As EventArgs) Handles txtdato.TextChanged
-        Buscar()
-    End Sub
-    Private Sub Buscar()
-        Dim param As New List(Of SqlParameter)
-        param.Add(New SqlParameter("@Nombre", txtdato.Text))
-        param.Add(New SqlParameter("@Codigo", txtcodigo.Text))
-        ctrl.LLenarGridview2(DataGridView1, "spBuscaComprasArt", param)
+        Dim sql = "Select art_id ArticuloID, art_codigo Codigo, art_nombre Articulo from Articulos"
+        ctrl.LLenarGridview(DataGridView1, sql)
     End Sub
 
     Private Sub btncerrar_Click(sender As Object, e As EventArgs) Handles btncerrar.Click
@@ -35,26 +31,30 @@ Public Class FrmBuscaComprasArt
 
     Private Sub FrmBuscaInsumo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ctrl.LlenarCBO2(cboMarca, "spmarca")
-        Buscar()
     End Sub
 
     Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
         If UCase(xform) = "FRMCOMPRAINSUMOS" Then
             If DataGridView1.CurrentRow Is Nothing Then Exit Sub
-            txtcosto.Text = DataGridView1.CurrentRow.Cells("Costo").Value
-            cboMarca.Enabled = DataGridView1.CurrentRow.Cells("CtrlMarca").Value = 1
+            ' La primera columna de la busqueda (ArticuloID o ins_id) es el prod_id.
+            Dim da As New SqlDataAdapter("Select Prod_id,Codigo,Producto,UnidadMedida,Costo,CtrlMarca From V_Productos Where Prod_id=@id", cadenasql)
+            da.SelectCommand.Parameters.AddWithValue("@id", CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView)(0))
+            producto = New DataTable
+            da.Fill(producto)
+            txtcosto.Text = producto.Rows(0)("Costo")
+            cboMarca.Enabled = producto.Rows(0)("CtrlMarca") = 1
             txtcantidad.Focus()
         End If
     End Sub
 
     Private Sub btnaceptar_Click(sender As Object, e As EventArgs) Handles btnaceptar.Click
-        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
-        Dim fila As DataGridViewRow = DataGridView1.CurrentRow
-        prod_id = fila.Cells("ins_id").Value
-        prod_codigo = fila.Cells("Codigo").Value
-        prod_nombre = fila.Cells("Insumo").Value
-        prod_unidad = fila.Cells("Unidad").Value
-        prod_ctrlMarca = fila.Cells("CtrlMarca").Value
+        If producto Is Nothing Then Exit Sub
+        Dim fila As DataRow = producto.Rows(0)
+        prod_id = fila("Prod_id")
+        prod_codigo = fila("Codigo")
+        prod_nombre = fila("Producto")
+        prod_unidad = fila("UnidadMedida")
+        prod_ctrlMarca = fila("CtrlMarca")
         ' Solo los productos con control de marca llevan la marca elegida.
         If prod_ctrlMarca = 1 Then
             prod_marca_id = cboMarca.SelectedValue
@@ -80,7 +80,11 @@ Public Class FrmBuscaComprasArt
     End Sub
 
     Private Sub txtcodigo_TextChanged(sender As Object, e As EventArgs) Handles txtcodigo.TextChanged
-        Buscar()
+        Dim Sql As String
+        ' Doubling apostrophes keeps typed quotes inside the SQL literal, and the trailing % makes
+        ' this a prefix match on the code, so an empty box lists every supply.
+        Sql = "select ins_id,Codigo,Nombre,Color,PrecioCompra,Stock from v_Insumos Where codigo like '" & txtcodigo.Text.Replace("'", "''") & "%'"
+        ctrl.LLenarGridview(DataGridView1, Sql)
     End Sub
 
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown

@@ -4,12 +4,12 @@ Imports SellaTec.My
 Public Class ComprasTests
     Implements IDisposable
 
-    ' Agrega una línea con el buscador: busca el nombre, elige la primera fila (doble clic trae su
+    ' Agrega una línea con el buscador: busca el código, elige la primera fila (doble clic trae su
     ' último costo) y da cantidad, costo y marca.
-    Private Sub Agregar(d As Dialogos, f As SellaTec.FrmCompras, nombre As String, cantidad As String, costo As String, Optional marca As String = Nothing)
+    Private Sub Agregar(d As Dialogos, f As SellaTec.FrmCompras, codigo As String, cantidad As String, costo As String, Optional marca As String = Nothing)
         d.AlAbrir(Of SellaTec.FrmBuscaComprasArt)(
             Sub(b)
-                b.txtdato.Text = nombre
+                b.txtcodigo.Text = codigo
                 Disparar(b.Controls("DataGridView1"), "OnDoubleClick", EventArgs.Empty)
                 If marca IsNot Nothing Then b.cboMarca.SelectedIndex = b.cboMarca.FindStringExact(marca)
                 b.txtcantidad.Text = cantidad
@@ -26,9 +26,9 @@ Public Class ComprasTests
             Dim f = MyProject.Forms.FrmCompras
             Assert.Equal(Valor("Select count(*) From Proveedor Where prov_estado='Activo'"), f.CboProveedor.Items.Count)
             Assert.Equal({"Insumos", "Boleta Electronica", 2}, {f.CboTipoCompra.Text, f.cboTipoDocumento.Text, f.CboAlmacen.Items.Count})
-            Agregar(d, f, "pollo ent", "2", "20")
-            Agregar(d, f, "pollo ent", "3", "20")
-            Agregar(d, f, "aceite", "2", "", "Primor")
+            Agregar(d, f, "I0001", "2", "20")
+            Agregar(d, f, "i0001", "3", "20")
+            Agregar(d, f, "I0003", "2", "", "Primor")
             Dim lineas = Function() f.DgvDetalle.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells("colProducto").Value, r.Cells("colMarca").Value, r.Cells("colUnidad").Value, r.Cells("colCantidad").Value, r.Cells("colSubtotal").Value)).ToArray()
             Assert.Equal({"POLLO ENTERO||Kilo|5|100", "ACEITE VEGETAL|Primor|Litro|2|17.8"}, lineas())
             Assert.Equal({"99.83", "17.97", "117.80"}, {f.lblSubtotal.Text, f.lblIGV.Text, f.lblTotal.Text})
