@@ -41,4 +41,17 @@ Public Module Sesion
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Lanza un evento de un control como lo haría el usuario (OnDoubleClick, OnKeyDown...).</summary>
+    Public Sub Disparar(c As Control, metodo As String, e As EventArgs)
+        c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Filas del CSV más nuevo que el reemplazo de Excel escribió desde "desde" (Nothing si no hay).</summary>
+    Public Function CsvNuevo(desde As Date) As String()
+        Dim carpeta = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Excel")
+        If Not IO.Directory.Exists(carpeta) Then Return Nothing
+        Dim f = IO.Directory.GetFiles(carpeta, "*.csv").Where(Function(x) IO.Path.GetFileName(x) >= desde.ToString("yyyyMMdd_HHmmss_fff")).Max()
+        Return If(f Is Nothing, Nothing, IO.File.ReadAllLines(f))
+    End Function
+
 End Module
