@@ -2,7 +2,8 @@
 -- Los locales son tambien los almacenes. El stock sale de las lineas (Inventario): no hay otra tabla
 -- que mantener, porque el programa borra y vuelve a escribir las lineas de un movimiento.
 
--- TipoInv_Mov: 1 ingreso, 2 salida. Los ids 1 (Compra) y 2 (Venta) son de otros documentos; los
+-- TipoInv_Mov: 1 ingreso, 2 salida; 0 (Pedido) no sale en las listas de ingresos ni de salidas, sus
+-- lineas llevan su propio sentido. Los ids 1 (Compra) y 2 (Venta) son de otros documentos; los
 -- movimientos de FrmMovInventario y los pedidos usan ids > 2 (inv_doc_id = movinv_id).
 CREATE TABLE TipoInventario (
     TipoInv_id int PRIMARY KEY,
@@ -211,9 +212,9 @@ ORDER BY l.loc_nombre, p.prod_nombre;
 GO
 
 INSERT INTO TipoInventario (TipoInv_id, TipoInv_Nombre, TipoInv_Mov, tipoinv_codSunat, agrupacion)
-VALUES (1, 'Compra', 1, '02', 'Compra'), (2, 'Venta', 2, '01', 'Venta'), (3, 'Saldo Inicial', 1, '16', 'Ingreso'),
+VALUES (1, 'Compra', 1, '02', 'Compra'), (2, 'Venta', 2, '10', 'Venta'), (3, 'Saldo Inicial', 1, '16', 'Ingreso'),
        (4, 'Devolucion', 1, '05', 'Ingreso'), (5, 'Merma', 2, '13', 'Salida'), (6, 'Consumo Interno', 2, '99', 'Salida'),
-       (7, 'Transferencia', 2, '11', 'Transferencia'), (8, 'Pedido', 1, '11', 'Pedido');
+       (7, 'Transferencia', 2, '11', 'Transferencia'), (8, 'Pedido', 0, '11', 'Pedido');
 INSERT INTO MovInventario (movinv_fecha, movinv_tipoinv_id, movinv_tpdoc_id, movinv_almO_id, movinv_almD_id, movinv_usuario, movinv_local, movinv_observa)
 VALUES ('20250101 08:00', 3, 13, 2, 2, 'Admin', 'AlmacenGeneral', 'Saldo Inicial'),
        ('20250101 08:00', 3, 13, 1, 1, 'Admin', 'Local Central', 'Saldo Inicial');

@@ -41,7 +41,7 @@ Public Class InventarioTests
         Return id
     End Function
 
-    ' Con "nombre|id" por el autocompletado; si no, por el buscador de artículos (F: primeras letras).
+    ' Con "nombre|id" por el autocompletado; si no, por el buscador de artículos (primeras letras del nombre).
     Private Sub Agregar(d As Dialogos, f As SellaTec.FrmAsignacionArticulos, producto As String, cantidad As String)
         If producto.Contains("|") Then
             f.TxtArticulo.Text = producto
