@@ -99,4 +99,12 @@ Public Module Sesion
         Return id
     End Function
 
+    ''' <summary>Filas del CSV más nuevo que el reemplazo de Excel escribió desde "desde" (Nothing si no hay).</summary>
+    Public Function CsvNuevo(desde As Date) As String()
+        Dim carpeta = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Excel")
+        If Not IO.Directory.Exists(carpeta) Then Return Nothing
+        Dim f = IO.Directory.GetFiles(carpeta, "*.csv").Where(Function(x) IO.Path.GetFileName(x) >= desde.ToString("yyyyMMdd_HHmmss_fff")).Max()
+        Return If(f Is Nothing, Nothing, IO.File.ReadAllLines(f))
+    End Function
+
 End Module
