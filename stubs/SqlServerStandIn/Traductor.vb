@@ -15,8 +15,9 @@ Imports System.Text.RegularExpressions
 '   sin CLUSTERED/NONCLUSTERED.
 ' En la base (Programa.Preludio): columnas de texto citext (comparan sin mayusculas), operador + para
 ' texto, getdate(), len(), format(fecha,'yyyyMMdd..'), round(float,n), scope_identity(), citext = / <> int.
-' Los nombres de columna del resultado vuelven escritos como en db/ (Nombres), o como el alias de la
-' consulta; una expresion sin alias (funcion, CASE) vuelve sin nombre, como en SQL Server.
+' Los nombres de columna del resultado vuelven escritos como el alias de la consulta, o como la lista
+' del SELECT escribe la columna, o si no como en db/ (Nombres); una expresion sin alias (funcion, CASE)
+' vuelve sin nombre, como en SQL Server.
 ' No maneja: WHILE, cursores, tablas #temporales y @tabla, CONVERT, DATEADD/DATEDIFF, TRY/CATCH,
 ' parametros OUTPUT; BEGIN TRAN/COMMIT/ROLLBACK se ignoran (cada sentencia se confirma sola).
 Public Class Tok
@@ -181,6 +182,8 @@ Public Module Traductor
                 End If
             End If
             If Es(t, "CASE") OrElse (t.T = "p"c AndAlso Not t.Q AndAlso i < ts.Count AndAlso ts(i).S = "(") Then al.TryAdd(t.S.ToLowerInvariant(), "")   ' sin alias: sin nombre
+            If t.T = "p"c AndAlso (Not EsClave(t) OrElse t.Q) AndAlso i < ts.Count AndAlso (ts(i).S = "," OrElse Es(ts(i), "FROM")) AndAlso
+               prev IsNot Nothing AndAlso (prev.S = "," OrElse prev.S = "." OrElse Es(prev, "SELECT", "DISTINCT")) Then al.TryAdd(t.S.ToLowerInvariant(), t.S)   ' columna de la lista
             If t.T = "p"c AndAlso (Not EsClave(t) OrElse t.Q) AndAlso prev IsNot Nothing AndAlso (Es(prev, "AS") OrElse (EsAlias(prev) AndAlso prev.T <> "c"c AndAlso prev.T <> "n"c)) Then
                 If Not al.ContainsKey(t.S.ToLowerInvariant()) Then al(t.S.ToLowerInvariant()) = t.S
             End If
