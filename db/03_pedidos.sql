@@ -108,25 +108,7 @@ SELECT d.dir_id, d.dir_cli_id, cast(d.dir_id AS varchar(10)) + '|' + d.dir_direc
        d.dir_comollegar AS comollegar, d.dir_estado AS Estado
 FROM DireccionCli d LEFT JOIN Ubigeo u ON u.ubigeo_id = d.dir_ubigeo_id;
 GO
--- Delivery y DocSunat quedan en '' hasta que existan empleados y cobranza.
-CREATE VIEW V_Pedidos AS
-SELECT p.ped_id, p.ped_serie AS Serie, p.ped_nrodoc AS Nrodoc, p.ped_meza AS NroOrden, p.ped_fecha AS Fecha,
-       format(p.ped_fecha, 'HH:mm') AS HoraP, c.cli_id, c.cli_Nombre AS Cliente, c.cli_telefono AS Telefono,
-       c.cli_doc AS Ruc_Dni, p.ped_mcliente AS Mcliente, p.ped_dir_id AS dir_id,
-       isnull(d.dir_direccion, '') AS Direccion, isnull(d.dir_referencia, '') AS Referencia,
-       isnull(d.dir_comollegar, '') AS Comollegar, isnull(u.ubigeo_Distrito, '') AS Distrito,
-       p.ped_monto AS Monto, p.ped_pagacon AS PagaCon, isnull(f.fpago_nombre, '') AS FormaPago, p.ped_fpago_id AS fpago_id,
-       p.ped_estadoV AS EstadoV, p.ped_estadoP AS EstadoP, p.ped_aplicadescto AS Aplicadescto, p.ped_fcobro AS TipoServicio,
-       p.ped_observa AS Observacion, isnull(t.tpdoc_nombre, '') AS TpDocumento, '' AS DocSunat, p.ped_mozo_id AS emp_id,
-       '' AS Delivery, p.ped_loc_id AS loc_id, l.loc_nombre AS Nlocal, p.ped_us_id AS us_id
-FROM Pedidos p
-INNER JOIN CLIENTES c ON c.cli_id = p.ped_cli_id
-INNER JOIN Locales l ON l.loc_id = p.ped_loc_id
-LEFT JOIN DireccionCli d ON d.dir_id = p.ped_dir_id
-LEFT JOIN Ubigeo u ON u.ubigeo_id = d.dir_ubigeo_id
-LEFT JOIN FormaPago f ON f.fpago_id = p.ped_fpago_id
-LEFT JOIN TipoDocumento t ON t.tpdoc_id = p.ped_tpdoc_id;
-GO
+-- V_Pedidos esta en 04_cobranza.sql: Delivery y DocSunat salen de los empleados y la cobranza.
 -- PosibleDescto: el precio con el descuento del catalogo, para aplicarlo al editar el pedido.
 CREATE VIEW V_DTPedidos AS
 SELECT t.dtp_ped_id AS ped_id, t.dtp_id, t.dtp_cat_id AS cat_id, c.cat_nombre AS Producto, t.dtp_cantidad AS Cant,

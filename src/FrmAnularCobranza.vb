@@ -20,7 +20,7 @@ Public Class FrmAnularCobranza
 
         cad = "Select cob_id,cob_serie 'Serie', cob_corre 'NumDoc',cob_monto 'Monto',cob_estadodoc 'Estado',Cl.cli_Nombre 'Cliente', cob_ped_id 'NroVenta' from Cobranza C"
         cad += " Inner Join CLIENTES CL on C.cob_cli_id=CL.cli_id"
-        cad += " Where cast(cob_fechaReg as date)='" & fe & "' And cob_loc_id=" & idLoc
+        cad += " Where cast(cob_fechaReg as date)='" & Format(fe, "yyyyMMdd") & "' And cob_loc_id=" & idLoc
 
         cls.LLenarGridview(DataGridView1, cad)
         DataGridView1.Columns(0).Visible = False

@@ -80,6 +80,7 @@ Public Class FrmEnvioDocsSunat
                 client.Headers.Add(HttpRequestHeader.Authorization, "Token token=" & token)
                 Return client.UploadString(ruta, "POST", response)
             Catch e As WebException
+                If e.Response Is Nothing Then Return "ERROR: " & e.Message
                 Return (New StreamReader(e.Response.GetResponseStream())).ReadToEnd
             End Try
         End Using

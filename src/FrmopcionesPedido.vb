@@ -237,9 +237,8 @@ Public Class FrmopcionesPedido
             fpago_id = ctrl.buscarDato("Select fpago_id From FormaPago Where fpago_nombre='Otras Formas'")
             f1 = ctrl.buscarDato("Select fpago_id From FormaPago Where fpago_nombre='" & Replace(cboof1.Text, "'", "''") & "'")
             f2 = ctrl.buscarDato("Select fpago_id From FormaPago Where fpago_nombre='" & Replace(cboof2.Text, "'", "''") & "'")
-            ' This assignment converts the text with the current culture, unlike Val above.
-            montof1 = txtmonto1.Text
-            montof2 = txtmonto2.Text
+            montof1 = Val(txtmonto1.Text)
+            montof2 = Val(txtmonto2.Text)
         End If
 
         'Terminar la. Seleccion de Forma de pago
@@ -439,7 +438,7 @@ Public Class FrmopcionesPedido
                 Dim myReader2 As System.IO.StreamReader
                 Dim xerror As String
 
-                ' Only errors that carry an HTTP response have a body to read and store here.
+                If ex.Response Is Nothing Then Return "ERROR:" & ex.Message
                 myReader2 = New System.IO.StreamReader(ex.Response.GetResponseStream())
                 xerror = myReader2.ReadToEnd
                 sql = "Update Cobranza Set cob_estadoSunat='" & Replace(xerror, "'", "''") & "' Where cob_ped_id=" & Ped_id
@@ -689,7 +688,7 @@ Public Class FrmopcionesPedido
         e.Graphics.DrawString("Representación impresa Documento Electrónico", f, Brushes.Black, iY, alto)
         e.Graphics.DrawString("Visita:https://f1perucloud.pse.pe/buscar", f, Brushes.Black, iY, alto + 15)
         e.Graphics.DrawString(Me.lblhash.Text, f, Brushes.Black, (iY + 50), alto + 60)
-        e.Graphics.DrawImage(Me.imgQR.Image, iY + 100, alto + 70, 100, 100)
+        If Me.imgQR.Image IsNot Nothing Then e.Graphics.DrawImage(Me.imgQR.Image, iY + 100, alto + 70, 100, 100)
 
     End Sub
 

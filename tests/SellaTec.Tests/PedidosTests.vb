@@ -18,10 +18,6 @@ Public Class PedidosTests
         Principal.btnagregar.PerformClick()
     End Sub
 
-    Private Shared Sub Seleccionar(ped_id As Long)
-        Principal.lstvPedidos.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = ped_id.ToString()).Selected = True
-    End Sub
-
     Private Shared Function Listados() As List(Of String)
         Return Principal.lstvPedidos.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToList()
     End Function

@@ -66,16 +66,30 @@ Public Module Sesion
         GetType(Control).GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {args})
     End Sub
 
+    ''' <summary>El último PDF que encontró TextoPdf.</summary>
+    Public UltimoPdf As String
+
+    ''' <summary>Lo que un programa escribe en su salida estándar.</summary>
+    Public Function Salida(programa As String, argumentos As String) As String
+        Dim p = Process.Start(New ProcessStartInfo(programa, argumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Dim texto = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return texto
+    End Function
+
+    ''' <summary>Selecciona el pedido en la lista de pedidos de la ventana principal.</summary>
+    Public Sub Seleccionar(ped_id As Long)
+        Principal.lstvPedidos.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = ped_id.ToString()).Selected = True
+    End Sub
+
     ''' <summary>Texto (pdftotext) del PDF de la impresora hecho desde esa hora que contiene el texto dado; espera hasta 60 s, si no "".</summary>
     Public Function TextoPdf(impresora As String, desde As Date, contiene As String) As String
         Dim carpeta = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF", impresora)
         For intento = 1 To 120
             If IO.Directory.Exists(carpeta) Then
                 For Each f In New IO.DirectoryInfo(carpeta).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= desde.AddSeconds(-1))
-                    Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-                    Dim texto = p.StandardOutput.ReadToEnd()
-                    p.WaitForExit()
-                    If texto.Contains(contiene) Then Return texto
+                    Dim texto = Salida("pdftotext", "-layout """ & f.FullName & """ -")
+                    If texto.Contains(contiene) Then UltimoPdf = f.FullName : Return texto
                 Next
             End If
             Threading.Thread.Sleep(500)
