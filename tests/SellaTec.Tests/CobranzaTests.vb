@@ -10,6 +10,15 @@ Public Class CobranzaTests
 
     Private Shared ReadOnly Intro As New KeyPressEventArgs(ChrW(13))
 
+    ' Facturación con boleta al cliente genérico (Intro en el documento lo busca y habilita Cobrar).
+    Private Shared ReadOnly Boleta As Action(Of FrmopcionesPedido) =
+        Sub(f)
+            f.btncobrarmesa.PerformClick()
+            f.optBoleta.Checked = True
+            Disparar(f.txtDocumento, "OnKeyPress", Intro)
+            f.btncobrar.PerformClick()
+        End Sub
+
     ' Lista los pedidos con el botón dado y abre FrmopcionesPedido con doble clic en el pedido.
     Private Shared Sub Opciones(d As Dialogos, lista As Button, ped_id As Long, accion As Action(Of FrmopcionesPedido))
         d.AlAbrir(Of FrmopcionesPedido)(accion)
@@ -70,13 +79,7 @@ Public Class CobranzaTests
     Public Sub CobrarConBoleta_EnviaAlOseImprimeConQrYNoSeCobraDosVeces()
         Using d = Ingresar("Admin", "456", "Local Central")
             Dim id = NuevoPedido(4, 4, 7, 5), nro = Siguiente("B001"), desde = Now
-            Opciones(d, Principal.btnConsulta, id,
-                Sub(f)
-                    f.btncobrarmesa.PerformClick()
-                    f.optBoleta.Checked = True
-                    Disparar(f.txtDocumento, "OnKeyPress", Intro)
-                    f.btncobrar.PerformClick()
-                End Sub)
+            Opciones(d, Principal.btnConsulta, id, Boleta)
             Assert.Empty(d.Mensajes)
             Dim cob = Fila("Select cob_corre, cob_monto, cob_tpdoc_id, cob_cli_id, cob_estado, cob_estadoSunat From Cobranza Where cob_ped_id=@p0", id)
             Assert.Equal({nro, "38.00", "1", "1", "OSE"}, cob.Take(5))
@@ -157,17 +160,10 @@ Public Class CobranzaTests
     Public Sub CobrarConBoleta_OseRechazaONoResponde()
         Using d = Ingresar("Admin", "456", "Local Central")
             Dim rechazado = NuevoPedido(4, 4, 7), caido = NuevoPedido(4, 4, 5), desde = Now
-            Dim boleta As Action(Of FrmopcionesPedido) =
-                Sub(f)
-                    f.btncobrarmesa.PerformClick()
-                    f.optBoleta.Checked = True
-                    Disparar(f.txtDocumento, "OnKeyPress", Intro)
-                    f.btncobrar.PerformClick()
-                End Sub
             modgen.tokenApi = "token-vencido"
-            Opciones(d, Principal.btnConsulta, rechazado, boleta)
+            Opciones(d, Principal.btnConsulta, rechazado, Boleta)
             modgen.rutaApi = "http://127.0.0.1:9/api/v1/sellatec"
-            Opciones(d, Principal.btnConsulta, caido, boleta)
+            Opciones(d, Principal.btnConsulta, caido, Boleta)
             Assert.Equal({"No se llego a enviar el Documento", "No se llego a enviar el Documento"}, d.Mensajes)
             Assert.Equal({"TXT", "errors|El token enviado no es valido|" & vbCrLf},
                          Fila("Select cob_estado, cob_estadoSunat From Cobranza Where cob_ped_id=@p0", rechazado))
