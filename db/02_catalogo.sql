@@ -54,13 +54,6 @@ CREATE TABLE Producto (
     prod_estado varchar(10) NOT NULL
 );
 GO
--- Costo y stock general de cada producto (V_Productos Costo, Stockgen); los movimientos de inventario los actualizan.
-CREATE TABLE ProductoSaldo (
-    ps_prod_id int PRIMARY KEY,
-    ps_costo decimal(12,4) NOT NULL DEFAULT 0,
-    ps_stock decimal(12,3) NOT NULL DEFAULT 0
-);
-GO
 CREATE TABLE Receta (
     rec_id int IDENTITY(1,1) PRIMARY KEY,
     rec_cat_id int NOT NULL,
@@ -110,18 +103,6 @@ SELECT r.rec_id, isnull(p.prod_nombre, '') AS Insumo, r.rec_cantidad AS Cantidad
 FROM Receta r
 LEFT JOIN Producto p ON p.prod_id = r.rec_prod_id
 LEFT JOIN Unidad u ON u.uni_id = p.prod_uni_id;
-GO
--- CtrlMarca queda tinyint (FrmProducto lo lee As Byte); Marca es la primera marca asociada.
-CREATE VIEW V_Productos AS
-SELECT p.prod_id AS Prod_id, p.prod_codigo AS Codigo, p.prod_nombre AS Producto, isnull(t.tipo_nombre, '') AS TipoProducto,
-       isnull((SELECT min(m.mar_nombre) FROM ProductoMarca pm INNER JOIN Marca m ON m.mar_id = pm.prodm_mar_id WHERE pm.prodm_prod_id = p.prod_id), '') AS Marca,
-       isnull(c.clas_nombre, '') AS NombreClase, isnull(u.uni_nombre, '') AS UnidadMedida, p.prod_ctrlStock AS CtrlStock,
-       p.prod_controlMarca AS CtrlMarca, p.prod_estado AS Estado, isnull(s.ps_costo, 0) AS Costo, isnull(s.ps_stock, 0) AS Stockgen
-FROM Producto p
-LEFT JOIN TipoProducto t ON t.tipo_id = p.prod_tipo_id
-LEFT JOIN ClaseProducto c ON c.clas_id = p.prod_clas_id
-LEFT JOIN Unidad u ON u.uni_id = p.prod_uni_id
-LEFT JOIN ProductoSaldo s ON s.ps_prod_id = p.prod_id;
 GO
 CREATE PROCEDURE spCatalogo_insert @codigo varchar(20), @nombre varchar(80), @descripcion varchar(200), @fam_id int, @uni_id int,
     @precio decimal(10,2), @descto decimal(6,2), @area varchar(20)
@@ -223,7 +204,6 @@ INSERT INTO Producto VALUES ('I0002', 'PAPA AMARILLA', 1, 2, 5.0, 'Si', 2, 0, 'A
 INSERT INTO Producto VALUES ('I0003', 'ACEITE VEGETAL', 1, 3, 5.0, 'Si', 2, 1, 'Activo');
 INSERT INTO Producto VALUES ('I0004', 'GASEOSA INCA KOLA 1.5L', 2, 1, 5.0, 'Si', 2, 1, 'Activo');
 INSERT INTO Producto VALUES ('I0005', 'CAJA PARA POLLO', 3, 1, 5.0, 'Si', 3, 0, 'Activo');
-INSERT INTO ProductoSaldo (ps_prod_id, ps_costo, ps_stock) VALUES (1, 9.50, 40), (2, 2.80, 60), (3, 8.90, 20), (4, 6.50, 48), (5, 0.60, 300);
 
 INSERT INTO Marca (mar_nombre) VALUES ('Primor');
 INSERT INTO Marca (mar_nombre) VALUES ('Cil');

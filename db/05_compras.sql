@@ -67,13 +67,9 @@ CREATE PROCEDURE spAlmacen
 AS
 SELECT loc_id AS AlmacenID, loc_nombre AS Almacen FROM Locales WHERE loc_estado = 'Activo' ORDER BY loc_nombre;
 GO
--- El buscador de compras: productos activos por nombre y codigo, con su stock y ultimo costo.
--- Lo que busca FrmBuscaComprasArt: los productos activos, por nombre o por codigo.
+-- Lo que busca FrmBuscaComprasArt: los productos activos, por nombre (v_Insumos, por codigo, va en 06_inventario.sql).
 CREATE VIEW Articulos AS
 SELECT prod_id AS art_id, prod_codigo AS art_codigo, prod_nombre AS art_nombre FROM Producto WHERE prod_estado = 'Activo';
-GO
-CREATE VIEW v_Insumos AS
-SELECT Prod_id AS ins_id, Codigo, Producto AS Nombre, Marca AS Color, Costo AS PrecioCompra, Stockgen AS Stock FROM V_Productos WHERE Estado = 'Activo';
 GO
 
 INSERT INTO TipoCompra (tpcompra_nombre) VALUES ('Insumos'), ('Mercaderia'), ('Suministros'), ('Activos');

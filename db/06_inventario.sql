@@ -91,6 +91,21 @@ SELECT p.prod_id,
        isnull((SELECT sum(s.StockReal) FROM V_ArticuloSaldos s WHERE s.prod_id = p.prod_id), 0) AS Stockgen
 FROM Producto p;
 GO
+-- Productos con su costo y stock (V_ProductoStock). CtrlMarca queda tinyint (FrmProducto lo lee As Byte); Marca es la primera marca asociada.
+CREATE VIEW V_Productos AS
+SELECT p.prod_id AS Prod_id, p.prod_codigo AS Codigo, p.prod_nombre AS Producto, isnull(t.tipo_nombre, '') AS TipoProducto,
+       isnull((SELECT min(m.mar_nombre) FROM ProductoMarca pm INNER JOIN Marca m ON m.mar_id = pm.prodm_mar_id WHERE pm.prodm_prod_id = p.prod_id), '') AS Marca,
+       isnull(c.clas_nombre, '') AS NombreClase, isnull(u.uni_nombre, '') AS UnidadMedida, p.prod_ctrlStock AS CtrlStock,
+       p.prod_controlMarca AS CtrlMarca, p.prod_estado AS Estado, isnull(s.Costo, 0) AS Costo, isnull(s.Stockgen, 0) AS Stockgen
+FROM Producto p
+LEFT JOIN TipoProducto t ON t.tipo_id = p.prod_tipo_id
+LEFT JOIN ClaseProducto c ON c.clas_id = p.prod_clas_id
+LEFT JOIN Unidad u ON u.uni_id = p.prod_uni_id
+LEFT JOIN V_ProductoStock s ON s.prod_id = p.prod_id;
+GO
+CREATE VIEW v_Insumos AS
+SELECT Prod_id AS ins_id, Codigo, Producto AS Nombre, Marca AS Color, Costo AS PrecioCompra, Stockgen AS Stock FROM V_Productos WHERE Estado = 'Activo';
+GO
 -- Devuelve el id nuevo, o 0 (sin grabar) si el origen o el destino no es un local.
 CREATE PROCEDURE spMovInventario_insert @fecha datetime, @tipoinv_id int, @tpdoc_id int, @almO_id int, @almD_id int,
     @usuario varchar(30), @local varchar(50), @observa varchar(200)

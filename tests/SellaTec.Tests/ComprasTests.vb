@@ -28,7 +28,7 @@ Public Class ComprasTests
             Assert.Equal({"Insumos", "Boleta Electronica", 2}, {f.CboTipoCompra.Text, f.cboTipoDocumento.Text, f.CboAlmacen.Items.Count})
             Agregar(d, f, "I0001", "2", "20")
             Agregar(d, f, "i0001", "3", "20")
-            Agregar(d, f, "I0003", "2", "", "Primor")
+            Agregar(d, f, "I0003", "2", "8.9", "Primor")
             Dim lineas = Function() f.DgvDetalle.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells("colProducto").Value, r.Cells("colMarca").Value, r.Cells("colUnidad").Value, r.Cells("colCantidad").Value, r.Cells("colSubtotal").Value)).ToArray()
             Assert.Equal({"POLLO ENTERO||Kilo|5|100", "ACEITE VEGETAL|Primor|Litro|2|17.8"}, lineas())
             Assert.Equal({"99.83", "17.97", "117.80"}, {f.lblSubtotal.Text, f.lblIGV.Text, f.lblTotal.Text})
