@@ -10,7 +10,7 @@ Public Class FrmguiaPedido
     Public MovID As Long
     Public almacen As String
     Public estadopedido As String
-    Public fechaped As Date
+    Public fechaped As Date = Today
     Dim cad As String
     Dim cls As New clsBd
 

@@ -52,6 +52,7 @@ Public Class frmPedidosyTraslados
         Dim movid As Long
         Dim estado As String
         FrmguiaPedido.cbolocal.Text = cboAlmacen.Text
+        FrmguiaPedido.almacen = cboAlmacen.Text
         ' AllowUserToAddRows is off, so any row counted here is a real movement.
         If DgvGuiaSalida.Rows.Count > 0 Then
             movid = DgvGuiaSalida.Item("MovID", DgvGuiaSalida.CurrentCell.RowIndex).Value

@@ -5,7 +5,7 @@ Public Class Frmguiasdespacho
     Public movID As Long
     Public almacen As String
     Public estadopedido As String
-    Public fechapedido As Date
+    Public fechapedido As Date = Today
     Dim printLine As Integer = 0
     Dim Contador As Integer = 0
     ''' <summary>
@@ -121,7 +121,7 @@ Public Class Frmguiasdespacho
 
     Private Sub dgvDatos_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvDatos.CellFormatting
         ' Verificar si la columna "cantEntregada" es la que está siendo formateada
-        If e.ColumnIndex = dgvDatos.Columns("CantEntregada").Index Then  ' Cambia esto por el nombre real de tu columna editable
+        If e.ColumnIndex = dgvDatos.Columns("cantEntregada").Index Then  ' Cambia esto por el nombre real de tu columna editable
             ' Verificar si el valor es numérico (cantidad entregada)
             If e.Value IsNot Nothing AndAlso IsNumeric(e.Value) AndAlso Convert.ToInt32(e.Value) > 0 Then
                 ' Si la cantidad es mayor que 0, aplicar el color a la celda
@@ -181,7 +181,8 @@ Public Class Frmguiasdespacho
         cad = "Update MovInventario set movinv_almO_id=" & IDALmO & ",movinv_almD_id=" & IdAlmD & ",movinv_observa='" & Replace(Scoment, "'", "''") & "',movinv_Estado='" & XESt & "' Where movinv_id=" & movID
         cls.actualizaDato(cad)
         cad = "update Preguiadespacho Set preg_estado='Atendido'"
-        cad = " WHERE preg_estado='Programado' and preg_MovID=" & movID
+        cad = cad & " WHERE preg_estado='Programado' and preg_MovID=" & movID
+        cls.actualizaDato(cad)
         cls.actualizaDato("sp_InsertarInventarioxPedidoAlmacen " & movID & ",2")
         Try
             ' The grid is reloaded to show the result. The Try covers only this reload and the
