@@ -18,7 +18,8 @@ Partial Class frmReportePedidos
     Private components As System.ComponentModel.IContainer
 
     'Plantilla de impresion de la guia de despacho: Frmguiasdespacho.PrintDocument1_PrintPage
-    'dibuja cada texto en la posicion de su control; el formulario no se muestra.
+    'dibuja cada texto en la posicion de su control; el formulario no se muestra. Sin autoescala, y todo
+    'dentro de 560 de ancho: Mono imprime cada unidad como un punto (1/72") en vez de 1/100", en A4.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.LabelEmpresa = New System.Windows.Forms.Label()
@@ -45,91 +46,91 @@ Partial Class frmReportePedidos
         '
         'LabelEmpresa
         '
-        Me.LabelEmpresa.Location = New System.Drawing.Point(40, 20)
+        Me.LabelEmpresa.Location = New System.Drawing.Point(40, 40)
         Me.LabelEmpresa.Name = "LabelEmpresa"
         Me.LabelEmpresa.Size = New System.Drawing.Size(500, 30)
         Me.LabelEmpresa.Text = "EVTALIN CHICKEN - GUIA DE DESPACHO"
         '
         'LabelFecha
         '
-        Me.LabelFecha.Location = New System.Drawing.Point(40, 60)
+        Me.LabelFecha.Location = New System.Drawing.Point(40, 80)
         Me.LabelFecha.Name = "LabelFecha"
         Me.LabelFecha.Size = New System.Drawing.Size(60, 20)
         Me.LabelFecha.Text = "Fecha :"
         '
         'lbFecha
         '
-        Me.lbFecha.Location = New System.Drawing.Point(110, 60)
+        Me.lbFecha.Location = New System.Drawing.Point(120, 80)
         Me.lbFecha.Name = "lbFecha"
         Me.lbFecha.Size = New System.Drawing.Size(200, 20)
         Me.lbFecha.Text = ""
         '
         'LabelEstudiante
         '
-        Me.LabelEstudiante.Location = New System.Drawing.Point(40, 85)
+        Me.LabelEstudiante.Location = New System.Drawing.Point(40, 100)
         Me.LabelEstudiante.Name = "LabelEstudiante"
         Me.LabelEstudiante.Size = New System.Drawing.Size(80, 20)
         Me.LabelEstudiante.Text = "Almacen :"
         '
         'lbAlmacen
         '
-        Me.lbAlmacen.Location = New System.Drawing.Point(130, 85)
+        Me.lbAlmacen.Location = New System.Drawing.Point(120, 100)
         Me.lbAlmacen.Name = "lbAlmacen"
         Me.lbAlmacen.Size = New System.Drawing.Size(250, 20)
         Me.lbAlmacen.Text = ""
         '
         'LineaTop
         '
-        Me.LineaTop.Location = New System.Drawing.Point(40, 130)
+        Me.LineaTop.Location = New System.Drawing.Point(40, 140)
         Me.LineaTop.Name = "LineaTop"
-        Me.LineaTop.Size = New System.Drawing.Size(700, 20)
-        Me.LineaTop.Text = "______________________________________________________________________________________________________"
+        Me.LineaTop.Size = New System.Drawing.Size(520, 20)
+        Me.LineaTop.Text = "_____________________________________________________________________________________"
         '
         'LineaFondo
         '
-        Me.LineaFondo.Location = New System.Drawing.Point(40, 400)
+        Me.LineaFondo.Location = New System.Drawing.Point(40, 260)
         Me.LineaFondo.Name = "LineaFondo"
-        Me.LineaFondo.Size = New System.Drawing.Size(700, 20)
-        Me.LineaFondo.Text = "______________________________________________________________________________________________________"
+        Me.LineaFondo.Size = New System.Drawing.Size(520, 20)
+        Me.LineaFondo.Text = "_____________________________________________________________________________________"
         '
         'LabelCursadas
         '
-        Me.LabelCursadas.Location = New System.Drawing.Point(40, 420)
+        Me.LabelCursadas.Location = New System.Drawing.Point(40, 275)
         Me.LabelCursadas.Name = "LabelCursadas"
         Me.LabelCursadas.Size = New System.Drawing.Size(110, 20)
         Me.LabelCursadas.Text = "Nro. de items :"
         '
         'lbCursadas
         '
-        Me.lbCursadas.Location = New System.Drawing.Point(160, 420)
+        Me.lbCursadas.Location = New System.Drawing.Point(150, 275)
         Me.lbCursadas.Name = "lbCursadas"
         Me.lbCursadas.Size = New System.Drawing.Size(60, 20)
         Me.lbCursadas.Text = "0"
         '
         'Labelresponsable
         '
-        Me.Labelresponsable.Location = New System.Drawing.Point(440, 440)
+        Me.Labelresponsable.Location = New System.Drawing.Point(360, 290)
         Me.Labelresponsable.Name = "Labelresponsable"
         Me.Labelresponsable.Size = New System.Drawing.Size(200, 20)
         Me.Labelresponsable.Text = "Responsable del despacho"
         '
         'Labellineafirma
         '
-        Me.Labellineafirma.Location = New System.Drawing.Point(440, 420)
+        Me.Labellineafirma.Location = New System.Drawing.Point(360, 305)
         Me.Labellineafirma.Name = "Labellineafirma"
         Me.Labellineafirma.Size = New System.Drawing.Size(220, 20)
         Me.Labellineafirma.Text = "______________________________"
         '
         'LabelPagina
         '
-        Me.LabelPagina.Location = New System.Drawing.Point(560, 470)
+        Me.LabelPagina.Location = New System.Drawing.Point(420, 330)
         Me.LabelPagina.Name = "LabelPagina"
         Me.LabelPagina.Size = New System.Drawing.Size(60, 20)
         Me.LabelPagina.Text = "Pagina :"
         '
         'lbNumeroPagina
         '
-        Me.lbNumeroPagina.Location = New System.Drawing.Point(620, 470)
+        Me.lbNumeroPagina.Location = New System.Drawing.Point(480, 330)
         Me.lbNumeroPagina.Name = "lbNumeroPagina"
         Me.lbNumeroPagina.Size = New System.Drawing.Size(40, 20)
         Me.lbNumeroPagina.Text = "0"
@@ -142,40 +143,40 @@ Partial Class frmReportePedidos
         '
         'Punto2
         '
-        Me.Punto2.Location = New System.Drawing.Point(140, 160)
+        Me.Punto2.Location = New System.Drawing.Point(110, 160)
         Me.Punto2.Name = "Punto2"
         Me.Punto2.Size = New System.Drawing.Size(10, 20)
         '
         'Punto3
         '
-        Me.Punto3.Location = New System.Drawing.Point(420, 160)
+        Me.Punto3.Location = New System.Drawing.Point(310, 160)
         Me.Punto3.Name = "Punto3"
         Me.Punto3.Size = New System.Drawing.Size(10, 20)
         '
         'Punto4
         '
-        Me.Punto4.Location = New System.Drawing.Point(510, 160)
+        Me.Punto4.Location = New System.Drawing.Point(400, 160)
         Me.Punto4.Name = "Punto4"
         Me.Punto4.Size = New System.Drawing.Size(10, 20)
         '
         'Punto5
         '
-        Me.Punto5.Location = New System.Drawing.Point(610, 160)
+        Me.Punto5.Location = New System.Drawing.Point(470, 160)
         Me.Punto5.Name = "Punto5"
         Me.Punto5.Size = New System.Drawing.Size(10, 20)
         '
         'DataGridView1
         '
         Me.DataGridView1.AllowUserToAddRows = False
-        Me.DataGridView1.Location = New System.Drawing.Point(40, 190)
+        Me.DataGridView1.Location = New System.Drawing.Point(40, 180)
         Me.DataGridView1.Name = "DataGridView1"
-        Me.DataGridView1.Size = New System.Drawing.Size(700, 200)
+        Me.DataGridView1.Size = New System.Drawing.Size(520, 75)
         '
         'frmReportePedidos
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(780, 500)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.ClientSize = New System.Drawing.Size(600, 360)
         Me.Controls.Add(Me.LabelEmpresa)
         Me.Controls.Add(Me.LabelFecha)
         Me.Controls.Add(Me.lbFecha)
