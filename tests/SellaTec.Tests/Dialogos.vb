@@ -31,6 +31,11 @@ Public Class Dialogos
         acciones.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) accion(DirectCast(f, T))))
     End Sub
 
+    ''' <summary>Acepta el próximo PrintDialog (en Mono, un formulario CommonDialog+DialogForm).</summary>
+    Public Sub AceptarImpresion()
+        acciones.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic), Sub(f) f.AcceptButton.PerformClick()))
+    End Sub
+
     Public ReadOnly Property UltimoMensaje As String
         Get
             Return If(Mensajes.Count = 0, "", Mensajes(Mensajes.Count - 1))
