@@ -88,4 +88,12 @@ Module ModControles
         End With
 
     End Sub
+
+    Public Function TotalColumna(dgv As DataGridView, columna As String) As Decimal
+        Dim total As Decimal = 0
+        For Each fila As DataGridViewRow In dgv.Rows
+            total += fila.Cells(columna).Value
+        Next
+        Return total
+    End Function
 End Module

@@ -1,9 +1,17 @@
+Imports System.Data.SqlClient
+
 Public Class frmControlPrestamo
     Dim cls As New clsBd
     Dim cad As String
+    Private Sub frmControlPrestamo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        cls.LlenarCBO2(cboempleador, "Select emp_id, empdatos From V_Empleados Order by empdatos")
+    End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnconsultar.Click
-        ' Value is turned into text in the current culture's date format.
-        Dim fecha1 As String = dtfecha1.Value
-        Dim fecha2 As String = Dtfecha2.Value
+        ' Empleado 0: los adelantos y prestamos de todos.
+        Dim parametros As New List(Of SqlParameter)
+        parametros.Add(New SqlParameter("@emp_id", If(chktodos.Checked, 0, cboempleador.SelectedValue)))
+        parametros.Add(New SqlParameter("@fecha1", dtfecha1.Value.Date))
+        parametros.Add(New SqlParameter("@fecha2", Dtfecha2.Value.Date))
+        cls.LLenarGridview2(dgvDatos, "spPrestamos_Listar", parametros)
     End Sub
 End Class
