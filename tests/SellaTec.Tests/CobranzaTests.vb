@@ -19,20 +19,6 @@ Public Class CobranzaTests
             f.btncobrar.PerformClick()
         End Sub
 
-    ' Lista los pedidos con el botón dado y abre FrmopcionesPedido con doble clic en el pedido.
-    Private Shared Sub Opciones(d As Dialogos, lista As Button, ped_id As Long, accion As Action(Of FrmopcionesPedido))
-        d.AlAbrir(Of FrmopcionesPedido)(accion)
-        lista.PerformClick()
-        Seleccionar(ped_id)
-        Disparar(Principal.lstvPedidos, "OnDoubleClick", EventArgs.Empty)
-    End Sub
-
-    ' Cobra el pedido con boleta de B001 por el procedimiento que usa Cobrar; devuelve el número.
-    Private Shared Function CobradoConBoleta(ped_id As Long) As String
-        Return Valor("Declare @m decimal(12,2); Select @m = ped_monto From Pedidos Where ped_id=@p0; Exec spCobranza_insert @p0,1,1,'B001',@m,@p1,@p2,1,'1',0,0,0,0",
-                     ped_id, modgen.xus_id, modgen.xloc_id).ToString()
-    End Function
-
     Private Shared Function Siguiente(serie As String) As String
         Return (CInt(Valor("Select serie_correlativo From Series Where serie_nro=@p0 And serie_loc_id=1", serie)) + 1).ToString()
     End Function

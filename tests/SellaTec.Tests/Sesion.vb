@@ -113,6 +113,20 @@ Public Module Sesion
         Return id
     End Function
 
+    ''' <summary>Lista los pedidos con el botón dado y abre FrmopcionesPedido con doble clic en el pedido.</summary>
+    Public Sub Opciones(d As Dialogos, lista As Button, ped_id As Long, accion As Action(Of SellaTec.FrmopcionesPedido))
+        d.AlAbrir(accion)
+        lista.PerformClick()
+        Seleccionar(ped_id)
+        Disparar(Principal.lstvPedidos, "OnDoubleClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Cobra el pedido con boleta de B001 en efectivo por el procedimiento que usa Cobrar; devuelve el número.</summary>
+    Public Function CobradoConBoleta(ped_id As Long) As String
+        Return Valor("Declare @m decimal(12,2); Select @m = ped_monto From Pedidos Where ped_id=@p0; Exec spCobranza_insert @p0,1,1,'B001',@m,@p1,@p2,1,'1',0,0,0,0",
+                     ped_id, modgen.xus_id, modgen.xloc_id).ToString()
+    End Function
+
     ''' <summary>Filas del CSV más nuevo que el reemplazo de Excel escribió desde "desde" (Nothing si no hay).</summary>
     Public Function CsvNuevo(desde As Date) As String()
         Dim carpeta = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Excel")
