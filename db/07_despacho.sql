@@ -34,16 +34,18 @@ SELECT p.prod_id, @loc_id, @movinv_id,
 FROM Producto p WHERE p.prod_estado = 'Activo';
 GO
 -- @modo 2: sale del origen (AlmacenGeneral) lo entregado; @modo 1: entra al destino (el local que pidio).
--- Las lineas del pedido en ese sentido se borran y se escriben de nuevo, asi repetirlo no duplica el stock.
+-- Las lineas del pedido en ese sentido se borran y se escriben de nuevo (a la fecha del pedido), asi repetirlo
+-- no duplica el stock.
 CREATE PROCEDURE sp_InsertarInventarioxPedidoAlmacen @movinv_id int, @modo int
 AS
 DECLARE @loc int;
 DECLARE @tipo int;
-SELECT @tipo = movinv_tipoinv_id, @loc = CASE WHEN @modo = 2 THEN movinv_almO_id ELSE movinv_almD_id END
+DECLARE @fecha datetime;
+SELECT @tipo = movinv_tipoinv_id, @fecha = movinv_fecha, @loc = CASE WHEN @modo = 2 THEN movinv_almO_id ELSE movinv_almD_id END
 FROM MovInventario WHERE movinv_id = @movinv_id;
 DELETE FROM Inventario WHERE inv_doc_id = @movinv_id AND inv_tipoinv_id = @tipo AND inv_mov = @modo;
 INSERT INTO Inventario (inv_loc_id, inv_doc_id, inv_fecha, inv_tipoinv_id, inv_prod_id, inv_cantidad, inv_precio, inv_mov)
-SELECT @loc, @movinv_id, getdate(), @tipo, g.preg_prod_id, g.preg_cantEntregada, s.Costo, @modo
+SELECT @loc, @movinv_id, @fecha, @tipo, g.preg_prod_id, g.preg_cantEntregada, s.Costo, @modo
 FROM Preguiadespacho g INNER JOIN V_ProductoStock s ON s.prod_id = g.preg_prod_id
 WHERE g.preg_MovID = @movinv_id AND g.preg_cantEntregada > 0;
 GO
