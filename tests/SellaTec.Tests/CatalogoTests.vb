@@ -2,7 +2,7 @@ Imports SellaTec.My
 
 ' Catálogo (botón Catálogo de la ventana principal): platos, precios por local, recetas y la carta de la web.
 Public Class CatalogoTests
-    Implements IDisposable
+    Inherits PruebaDePantallas
 
     Private Function AbrirCatalogo() As SellaTec.FrmCatalogo
         Principal.BtnCatalogo.PerformClick()
@@ -90,9 +90,5 @@ Public Class CatalogoTests
             Assert.Equal("Local,Familia,Nombre,Descripcion,Precio,PrecioDescto", lineas(0))
             Assert.Contains("Local Central,Pollos,1 POLLO A LA BRASA,Con papas y ensalada,62.00,55.80", lineas)
         End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CerrarTodo()
     End Sub
 End Class

@@ -6,7 +6,7 @@ Imports SellaTec.My
 ' consulta y anulación de cobranzas. Cliente 4: JUAN CARLOS PEREZ HUAMAN; cat 7 LOMO SALTADO
 ' 28.00, cat 5 INCA KOLA 1.5L 10.00. El OSE de stubs/ responde 20100000001|tipo|serie|numero|igv|total|...
 Public Class CobranzaTests
-    Implements IDisposable
+    Inherits PruebaDePantallas
 
     Private Shared ReadOnly Intro As New KeyPressEventArgs(ChrW(13))
 
@@ -312,9 +312,5 @@ Public Class CobranzaTests
             Assert.Equal({"NO SE PUEDE FACTURAR A ESTE CLIENTE SU ESTADO ES BAJA DE OFICIO COMUNIQUESE CON SUNAT",
                           "RUC INGRESADO NO EXISTE ", "RUC INGRESADO NO EXISTE "}, d.Mensajes)
         End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CerrarTodo()
     End Sub
 End Class

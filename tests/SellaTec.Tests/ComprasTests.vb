@@ -2,7 +2,7 @@ Imports SellaTec.My
 
 ' Registro de compras (menú Logística): sus listas, el buscador de productos y los totales con IGV.
 Public Class ComprasTests
-    Implements IDisposable
+    Inherits PruebaDePantallas
 
     ' Agrega una línea con el buscador: busca el código, elige la primera fila (doble clic trae su
     ' último costo) y da cantidad, costo y marca.
@@ -37,9 +37,5 @@ Public Class ComprasTests
             Assert.Equal({"POLLO ENTERO||Kilo|5|100"}, lineas())
             Assert.Equal({"84.75", "15.25", "100.00"}, {f.lblSubtotal.Text, f.lblIGV.Text, f.lblTotal.Text})
         End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CerrarTodo()
     End Sub
 End Class

@@ -4,7 +4,7 @@ Imports SellaTec.My
 ' imprime la guia, el local da conformidad; y la confirmacion de un traslado en Mis Traslados.
 ' Productos: 1 POLLO ENTERO (Insumo), 4 GASEOSA INCA KOLA 1.5L (Bebida). Locales: 1 Local Central, 2 AlmacenGeneral.
 Public Class DespachoTests
-    Implements IDisposable
+    Inherits PruebaDePantallas
 
     Private Shared Function Stock(local As Integer, prod As Integer) As Double
         Return CDbl(Valor("Select StockReal From V_ArticuloSaldos Where loc_id=@p0 And prod_id=@p1", local, prod))
@@ -200,9 +200,5 @@ Public Class DespachoTests
             Assert.Equal("GASEOSA INCA KOLA 1.5L|3", linea)
             Assert.Equal("Confirmado", Estado(id))
         End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CerrarTodo()
     End Sub
 End Class

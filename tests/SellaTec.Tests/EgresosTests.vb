@@ -5,7 +5,7 @@ Imports SellaTec.My
 ' ventas. Las consultas suman lo de otras pruebas del día: se comparan antes y después.
 ' Cliente 4 con su dirección 4; cat 7 LOMO SALTADO 28.00, cat 5 INCA KOLA 1.5L 10.00.
 Public Class EgresosTests
-    Implements IDisposable
+    Inherits PruebaDePantallas
 
     ' El número de una etiqueta "TOTAL: 12.50".
     Private Shared Function Monto(etiqueta As String) As Decimal
@@ -165,9 +165,5 @@ Public Class EgresosTests
                          lineas.Select(Function(r) String.Join("|", {"Producto", "Cantidad", "Precio", "Monto"}.Select(Function(c) r.Cells(c).Value.ToString()))))
             Assert.Equal(antes + 38D, Monto(f.lblTotal.Text))
         End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CerrarTodo()
     End Sub
 End Class

@@ -3,7 +3,7 @@ Imports SellaTec.My
 ' Inventario (Logística > Inventario): movimientos, stock, kardex y conteos, por las pantallas del menú.
 ' La base guarda lo de corridas anteriores: se comparan diferencias, y los conteos del día se borran antes.
 Public Class InventarioTests
-    Implements IDisposable
+    Inherits PruebaDePantallas
 
     ReadOnly bd As New SellaTec.clsBd
     ReadOnly hoy As String = Format(Today, "yyyyMMdd")
@@ -268,9 +268,5 @@ Public Class InventarioTests
             Assert.Equal("Almacen,Codigo,Producto,Conteo,Saldo,Faltante", csv(0))
             Assert.Equal(3, csv.Length)
         End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CerrarTodo()
     End Sub
 End Class

@@ -1,6 +1,6 @@
 ' Entrar al programa: la sesión (usuario, local, series, datos de la empresa) sale de la base.
 Public Class LoginTests
-    Implements IDisposable
+    Inherits PruebaDePantallas
 
     <Fact>
     Public Sub Ingresar_TodosLosLocales_CargaLaSesion()
@@ -33,9 +33,5 @@ Public Class LoginTests
             Assert.Equal("", modgen.Xus)
             Assert.Equal(0, modgen.xloc_id)
         End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CerrarTodo()
     End Sub
 End Class

@@ -4,7 +4,7 @@ Imports SellaTec.My
 ' Pedidos desde la ventana principal: tomar, registrar cliente y dirección, listar, editar y anular;
 ' el vale de sorteo y las mesas. Cliente 4: JUAN CARLOS PEREZ HUAMAN, teléfono 987654321, dirección 4.
 Public Class PedidosTests
-    Implements IDisposable
+    Inherits PruebaDePantallas
 
     Private Shared ReadOnly Enter As New KeyEventArgs(Keys.Enter)
 
@@ -256,9 +256,5 @@ Public Class PedidosTests
             Next
             Assert.Empty(d.Mensajes)
         End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CerrarTodo()
     End Sub
 End Class

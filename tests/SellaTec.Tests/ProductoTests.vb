@@ -2,7 +2,7 @@ Imports SellaTec.My
 
 ' Productos e insumos (botón Insumos de la ventana principal) y sus marcas con código de barras.
 Public Class ProductoTests
-    Implements IDisposable
+    Inherits PruebaDePantallas
 
     Private Function AbrirProductos() As SellaTec.FrmProducto
         Principal.btnInsumos.PerformClick()
@@ -56,9 +56,5 @@ Public Class ProductoTests
             Assert.Equal(barra, Valor("Select prodm_codigo_barra From ProductoMarca pm inner join Producto p on p.prod_id=pm.prodm_prod_id Where p.prod_nombre=@p0", nombre))
             Assert.Contains("Operación realizada correctamente.", d.Mensajes)
         End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CerrarTodo()
     End Sub
 End Class

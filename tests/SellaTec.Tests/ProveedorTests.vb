@@ -2,7 +2,7 @@ Imports SellaTec.My
 
 ' Proveedores (menú Mantenimiento > Proveedores), con departamento, provincia y distrito.
 Public Class ProveedorTests
-    Implements IDisposable
+    Inherits PruebaDePantallas
 
     <Fact>
     Public Sub Proveedor_SeCreaSeEditaYSeBusca()
@@ -29,9 +29,5 @@ Public Class ProveedorTests
             Assert.Equal(1, f.DataGridView1.Rows.Count)
             Assert.Equal(id, f.DataGridView1.Rows(0).Cells(0).Value)
         End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CerrarTodo()
     End Sub
 End Class

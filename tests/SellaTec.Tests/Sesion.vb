@@ -136,3 +136,12 @@ Public Module Sesion
     End Function
 
 End Module
+
+''' <summary>Base de las clases de prueba que abren pantallas: al final de cada prueba cierra todo.</summary>
+Public MustInherit Class PruebaDePantallas
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CerrarTodo()
+    End Sub
+End Class
