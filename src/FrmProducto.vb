@@ -73,7 +73,7 @@ Public Class FrmProducto
         ' While adding, the name mirrors into the search box and reloads the grid. Without this
         ' exit, the new selection would overwrite the fields being typed.
         If xnew = True Then Exit Sub
-        If dataproducto.Rows.Count = 0 Then Exit Sub
+        If dataproducto.Rows.Count = 0 Or dataproducto.CurrentCell Is Nothing Then Exit Sub
         Try
             ' Column indexes follow the grid's column order: 0 id, 1 code, 2 name, 3 type, 5
             ' class, 6 unit, 7 stock flag, 8 brand flag, 9 status. Reordering the grid's columns

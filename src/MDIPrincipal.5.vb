@@ -135,11 +135,11 @@ Partial Public Class MDIPrincipal
                         e.Graphics.DrawString(Format(Val(items.SubItems(3).Text), "##,##0.00"), Font9Negri, Brushes.Black, x + 250, y)
                     End If
 
-                    e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont, Brushes.Black, New RectangleF(x + 10, y + 10, 285, 40))
+                    e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont, Brushes.Black, New RectangleF(x + 10, y + 10, 285, 40), New StringFormat(StringFormatFlags.NoClip))
 
                     ' n0 is a Byte, so a note over 255 characters overflows here. Row height
                     ' follows note length: under 45 characters 20, under 100 characters 30,
-                    ' otherwise 45. The note box is 40 high, so longer text is clipped.
+                    ' otherwise 45.
                     n0 = Len(items.SubItems(7).Text)
 
 
@@ -178,7 +178,7 @@ Partial Public Class MDIPrincipal
                         e.Graphics.DrawString(Format(Val(items.SubItems(3).Text), "##,##0.00"), Font9Negri, Brushes.Black, x + 250, y)
                     End If
 
-                    e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont, Brushes.Black, New RectangleF(x + 5, y + 10, 285, 40))
+                    e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont, Brushes.Black, New RectangleF(x + 5, y + 10, 285, 40), New StringFormat(StringFormatFlags.NoClip))
 
                     n0 = Len(items.SubItems(7).Text)
 
@@ -242,7 +242,7 @@ Partial Public Class MDIPrincipal
 
         e.Graphics.DrawString("CLIENTE : " & UCase(lblcliente.Text) & txtmcliente.Text, sFont5, Brushes.Black, x, y + 105)
 
-        e.Graphics.DrawString("DIRECCION : " & cbodircli.Text, sFont5, Brushes.Black, New RectangleF(x, y + 120, 285, 40))
+        e.Graphics.DrawString("DIRECCION : " & cbodircli.Text, sFont5, Brushes.Black, New RectangleF(x, y + 120, 285, 40), New StringFormat(StringFormatFlags.NoClip))
 
         e.Graphics.DrawString("REFERENCIA : " & lblref.Text, sFont5, Brushes.Black, x, y + 145)
 
@@ -296,7 +296,7 @@ Partial Public Class MDIPrincipal
             End If
 
 
-            e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont3, Brushes.Black, New RectangleF(x + 10, y + 10, 285, 40))
+            e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont3, Brushes.Black, New RectangleF(x + 10, y + 10, 285, 40), New StringFormat(StringFormatFlags.NoClip))
 
             n0 = Len(items.SubItems(7).Text)
 
@@ -316,7 +316,7 @@ Partial Public Class MDIPrincipal
         Next
 
         e.Graphics.DrawString("NOTA : ", sFont3, Brushes.Black, x, y)
-        e.Graphics.DrawString(txtobserva.Text, sFont3, Brushes.Black, New RectangleF(x + 5, y + 10, 260, 40))
+        e.Graphics.DrawString(txtobserva.Text, sFont3, Brushes.Black, New RectangleF(x + 5, y + 10, 260, 40), New StringFormat(StringFormatFlags.NoClip))
 
         Dim fuenteP As New Font("Arial", 12, FontStyle.Bold)
 

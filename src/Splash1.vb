@@ -28,6 +28,8 @@ Public NotInheritable Class Splash1
         ' Closes the main window as well, not just this start screen.
         MDIPrincipal.Close()
         Me.Close()
+        ' Mono no cierra la ventana principal mientras este modal la deshabilita: End termina el programa.
+        End
     End Sub
 
     Private Sub MainLayoutPanel_Paint(sender As Object, e As PaintEventArgs) Handles MainLayoutPanel.Paint

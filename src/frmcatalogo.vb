@@ -52,7 +52,7 @@ Public Class FrmCatalogo
     End Sub
 
     Private Sub dgvDatos_SelectionChanged(sender As Object, e As EventArgs) Handles dgvDatos.SelectionChanged
-
+        If dgvDatos.CurrentCell Is Nothing Then Exit Sub
         Try
             ' The indices are column positions of dgvDatos, so reordering the designer columns
             ' changes which value lands in each control.
@@ -232,6 +232,7 @@ Public Class FrmCatalogo
     End Sub
 
     Private Sub DGVPrecios_SelectionChanged(sender As Object, e As EventArgs) Handles DGVPrecios.SelectionChanged
+        If DGVPrecios.CurrentCell Is Nothing Then Exit Sub
         Try
             lblprec_id.Text = Microsoft.VisualBasic.Right("00000" & DGVPrecios.Item(0, DGVPrecios.CurrentCell.RowIndex).Value, 5)
             cboLocal.Text = DGVPrecios.Item(1, DGVPrecios.CurrentCell.RowIndex).Value

@@ -37,6 +37,9 @@ Public Class CatalogoTests
             f.btnguardar.PerformClick()
             Dim r = Consultar("Select Nombre, Descripcion, Familia, Unidad, Precio, Descto, Area, Estado From V_Catalogo Where cat_id=@p0", id).Rows(0)
             Assert.Equal({nombre & " ESPECIAL", "De prueba", "Pollos", "Unid", "0.00", "7.50", "COCINA", "Activo"}, r.ItemArray.Select(Function(v) CStr(v)).ToArray())
+            ' La grilla se recarga tras cada Guardar: los campos siguen la fila elegida y no sale ningún error.
+            Assert.Equal({CStr(id), nombre & " ESPECIAL"}, {CStr(Val(f.lblid.Text)), f.txtnombre.Text})
+            Assert.Empty(d.Mensajes)
         End Using
     End Sub
 
@@ -60,6 +63,7 @@ Public Class CatalogoTests
             Assert.Equal("AlmacenGeneral=18.00", precios())
             Assert.Contains("El local no le pertenece, seleccioe su Local", d.Mensajes)
             Assert.Contains("Esta seguro de quitar este precio para el Local de : Local Central ?", d.Mensajes)
+            Assert.Equal(2, d.Mensajes.Count)
         End Using
     End Sub
 

@@ -43,6 +43,7 @@ Public Class PedidosTests
             p.chkDescto.Checked = False
             Assert.Equal("96", p.lbltotal.Text)
 
+            p.txtobserva.Text = "Tocar el timbre"
             Dim desde = Now
             p.btnGuardar.PerformClick()
             Dim id = CLng(p.lbl_ped_id.Text)
@@ -59,11 +60,18 @@ Public Class PedidosTests
             Assert.Contains("JUAN CARLOS PEREZ HUAMAN", ticket)
             Assert.Contains("LOMO SALTADO", ticket)
             Assert.Matches("TOTAL A PAGAR : +S/ 96.00", ticket)
+            ' Lo que se escribe dentro de un rectángulo: dirección, descripción de cada plato y nota.
+            Assert.Contains("DIRECCION : 4|", ticket)
+            Assert.Contains("(Con arroz y papas)", ticket)
+            Assert.Contains("Tocar el timbre", ticket)
             Dim cocina = TextoPdf("IMPCOCINA", desde, marca)
             Assert.Contains("COCINA-->", cocina)
             Assert.Contains("LOMO SALTADO", cocina)
+            Assert.Contains("(Con arroz y papas)", cocina)
             Assert.DoesNotContain("POLLO", cocina)
-            Assert.Contains("1/2 POLLO A LA BRASA", TextoPdf("IMPHORNO", desde, marca))
+            Dim horno = TextoPdf("IMPHORNO", desde, marca)
+            Assert.Contains("1/2 POLLO A LA BRASA", horno)
+            Assert.Contains("(Con papas y ensalada)", horno)
         End Using
     End Sub
 

@@ -21,6 +21,9 @@ Public Class ProductoTests
             f.txtdato1.Text = "aceite"
             Assert.Equal("Cil", f.dataproducto.Rows(0).Cells("Marca").Value)
             Assert.True(f.optMarcaSI.Checked)
+            f.btnvertodos.PerformClick()
+            Assert.Equal(f.dataproducto.Rows(0).Cells(2).Value, f.txtnombre.Text)
+            Assert.Empty(d.Mensajes)
         End Using
     End Sub
 
@@ -54,7 +57,7 @@ Public Class ProductoTests
             f.BtnAgregarMarca.PerformClick()
             Assert.Equal({"Z001", "Insumo", "Envases", "Litro", "No", "1", "Activo", "Primor"}, producto())
             Assert.Equal(barra, Valor("Select prodm_codigo_barra From ProductoMarca pm inner join Producto p on p.prod_id=pm.prodm_prod_id Where p.prod_nombre=@p0", nombre))
-            Assert.Contains("Operación realizada correctamente.", d.Mensajes)
+            Assert.Equal({"Se eta actualizando la Propiedad ControlMarca para poder agregar marcas", "Operación realizada correctamente."}, d.Mensajes)
         End Using
     End Sub
 End Class
