@@ -67,10 +67,6 @@ CREATE PROCEDURE spAlmacen
 AS
 SELECT loc_id AS AlmacenID, loc_nombre AS Almacen FROM Locales WHERE loc_estado = 'Activo' ORDER BY loc_nombre;
 GO
--- Lo que busca FrmBuscaComprasArt: los productos activos, por nombre (v_Insumos, por codigo, va en 06_inventario.sql).
-CREATE VIEW Articulos AS
-SELECT prod_id AS art_id, prod_codigo AS art_codigo, prod_nombre AS art_nombre FROM Producto WHERE prod_estado = 'Activo';
-GO
 
 INSERT INTO TipoCompra (tpcompra_nombre) VALUES ('Insumos'), ('Mercaderia'), ('Suministros'), ('Activos');
 INSERT INTO Proveedor (prov_nombre, prov_nroruc, prov_contacto, prov_ubigeo_id, prov_direccion, prov_telefono, prov_correo)

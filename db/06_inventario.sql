@@ -103,6 +103,7 @@ LEFT JOIN ClaseProducto c ON c.clas_id = p.prod_clas_id
 LEFT JOIN Unidad u ON u.uni_id = p.prod_uni_id
 LEFT JOIN V_ProductoStock s ON s.prod_id = p.prod_id;
 GO
+-- Lo que busca FrmBuscaComprasArt, por nombre y por codigo: los productos activos.
 CREATE VIEW v_Insumos AS
 SELECT Prod_id AS ins_id, Codigo, Producto AS Nombre, Marca AS Color, Costo AS PrecioCompra, Stockgen AS Stock FROM V_Productos WHERE Estado = 'Activo';
 GO

@@ -15,8 +15,11 @@ Public Class FrmBuscaComprasArt
     End Sub
 
     Private Sub txtdato_TextChanged(sender As Object, e As EventArgs) Handles txtdato.TextChanged
-        Dim sql = "Select art_id ArticuloID, art_codigo Codigo, art_nombre Articulo from Articulos"
-        ctrl.LLenarGridview(DataGridView1, sql)
+        Dim da As New SqlDataAdapter("Select ins_id Prod_id, Codigo, Nombre Producto, Stock from v_Insumos Where Nombre like '%' + @dato + '%'", cadenasql)
+        da.SelectCommand.Parameters.AddWithValue("@dato", txtdato.Text)
+        Dim dt As New DataTable
+        da.Fill(dt)
+        DataGridView1.DataSource = dt
     End Sub
 
     Private Sub btncerrar_Click(sender As Object, e As EventArgs) Handles btncerrar.Click
@@ -36,7 +39,7 @@ Public Class FrmBuscaComprasArt
     Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
         If UCase(xform) = "FRMCOMPRAINSUMOS" Then
             If DataGridView1.CurrentRow Is Nothing Then Exit Sub
-            ' La primera columna de la busqueda (ArticuloID o ins_id) es el prod_id.
+            ' La primera columna de la busqueda es el prod_id.
             Dim da As New SqlDataAdapter("Select Prod_id,Codigo,Producto,UnidadMedida,Costo,CtrlMarca From V_Productos Where Prod_id=@id", cadenasql)
             da.SelectCommand.Parameters.AddWithValue("@id", CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView)(0))
             producto = New DataTable
@@ -83,7 +86,7 @@ Public Class FrmBuscaComprasArt
         Dim Sql As String
         ' Doubling apostrophes keeps typed quotes inside the SQL literal, and the trailing % makes
         ' this a prefix match on the code, so an empty box lists every supply.
-        Sql = "select ins_id,Codigo,Nombre,Color,PrecioCompra,Stock from v_Insumos Where codigo like '" & txtcodigo.Text.Replace("'", "''") & "%'"
+        Sql = "select ins_id Prod_id,Codigo,Nombre Producto,Color,PrecioCompra,Stock from v_Insumos Where codigo like '" & txtcodigo.Text.Replace("'", "''") & "%'"
         ctrl.LLenarGridview(DataGridView1, Sql)
     End Sub
 

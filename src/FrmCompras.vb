@@ -146,7 +146,7 @@ Public Class FrmCompras
     Private Sub DgvDetalle_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvDetalle.CellClick
         If e.RowIndex < 0 Then Exit Sub
 
-        If DgvDetalle.Columns(e.ColumnIndex).Name = "colEliminar" Then
+        If DgvDetalle.Columns(e.ColumnIndex).Name = "colAcc" Then
 
             If MessageBox.Show("¿Eliminar este producto?", "Compras",
                            MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then

@@ -116,7 +116,7 @@ Public Class FrmEnvioDocsSunat
             Dim fin As Integer = InStr(response, "=||")
             Dim Estado As String = Mid(response, ini, fin - ini + 1)
             ' Single quotes are doubled so the text stays inside the SQL literal.
-            sql = "Update Cobranza Set cob_estadoSunat='" & Replace(Estado, "'", "''") & "' Where cob_ped_id=" & NroVenta
+            sql = "Update Cobranza Set cob_estado='OSE', cob_estadoSunat='" & Replace(Estado, "'", "''") & "' Where cob_ped_id=" & NroVenta
             cls.actualizaDato(sql)
         Else
             MsgBox("OCURRRIO PROBLEMAS DE ENVIO A OSE")

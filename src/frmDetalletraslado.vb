@@ -10,11 +10,11 @@ Public Class frmDetalletraslado
         Cad = "SpMistraslados " & codigoLocal & "," & NroMov
         Dim dt As New DataTable, item As New ListViewItem
         dt = cls.LlenarDT(Cad)
-        If dt.Rows.Count > 0 Then
-            ' Only the first row is listed: product, then quantity.
-            item = Listproducto.Items.Add(dt(0)(0))
-            item.SubItems.Add(dt(0)(1))
-        End If
+        ' Each row is listed: product, then quantity.
+        For Each fila As DataRow In dt.Rows
+            item = Listproducto.Items.Add(fila(0))
+            item.SubItems.Add(fila(1))
+        Next
     End Sub
 
     ''' <summary>

@@ -70,7 +70,7 @@ Public Class Frmguiasdespacho
         idTipo = cls.buscarid("Select tipo_id From TipoProducto Where tipo_nombre='" & Replace(xtipo, "'", "''") & "'")
         ' The aliases bind to the DataPropertyName of the grid columns, for example Producto and
         ' CantSol.
-        cad = "Select g.Preg_id,p.prod_nombre Producto,g.preg_SaldoAnt SaldoAnt,g.preg_cantSolicitado CantSol,g.preg_obs Observa, g.preg_cantEntregada CantEntregada,g.preg_estado Estado"
+        cad = "Select g.Preg_id,p.prod_nombre Producto,g.preg_SaldoAnt StockActual,g.preg_cantSolicitado CantSol,g.preg_obs Observa, g.preg_cantEntregada CantEntregada,g.preg_estado Estado"
         cad = cad & " From Producto P Inner Join Preguiadespacho G on p.prod_id= G.preg_prod_id"
         cad = cad & " Where g.preg_cantSolicitado>0 and g.preg_movID=" & Val(lblpreg_id.Text) & " And p.prod_tipo_id=" & idTipo
 

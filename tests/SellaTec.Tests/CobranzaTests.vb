@@ -188,14 +188,16 @@ Public Class CobranzaTests
             Dim texto = Txt("10123456789", "B001", nro)
             Assert.Single(Text.RegularExpressions.Regex.Matches(texto, "^operacion\|", Text.RegularExpressions.RegexOptions.Multiline))
             Assert.Single(Text.RegularExpressions.Regex.Matches(texto, "^item\|", Text.RegularExpressions.RegexOptions.Multiline))
-            Assert.StartsWith("20100000001|03|B001|" & nro & "|2.66|28.00|", CStr(Valor("Select cob_estadoSunat From Cobranza Where cob_ped_id=@p0", id)))
+            Dim estado = Function() Fila("Select cob_estado, cob_estadoSunat From Cobranza Where cob_ped_id=@p0", id)
+            Assert.Equal("OSE", estado()(0))
+            Assert.StartsWith("20100000001|03|B001|" & nro & "|2.66|28.00|", estado()(1))
 
             modgen.rutaApi = "http://127.0.0.1:9/api/v1/sellatec"
             d.AlAbrir(reenviar)
             Principal.EnviarDocumentosSUNATToolStripMenuItem.PerformClick()
             Assert.Equal("OCURRRIO PROBLEMAS DE ENVIO A OSE", d.UltimoMensaje)
             Assert.StartsWith("ERROR: ", mensajes(3))
-            Assert.Equal(mensajes(3), Valor("Select cob_estadoSunat From Cobranza Where cob_ped_id=@p0", id))
+            Assert.Equal({"TXT", mensajes(3)}, estado())
         End Using
     End Sub
 

@@ -4,13 +4,18 @@ Imports SellaTec.My
 Public Class ComprasTests
     Inherits PruebaDePantallas
 
-    ' Agrega una línea con el buscador: busca el código, elige la primera fila (doble clic trae su
-    ' último costo) y da cantidad, costo y marca.
-    Private Sub Agregar(d As Dialogos, f As SellaTec.FrmCompras, codigo As String, cantidad As String, costo As String, Optional marca As String = Nothing)
+    ' Lo que la grilla del buscador mostró: id;código;nombre;stock de cada fila, en las columnas del diseñador.
+    Private visto As String
+
+    ' Agrega una línea con el buscador: busca el código (o el nombre, si no es un código), elige la
+    ' primera fila (doble clic trae su último costo) y da cantidad, costo y marca.
+    Private Sub Agregar(d As Dialogos, f As SellaTec.FrmCompras, dato As String, cantidad As String, costo As String, Optional marca As String = Nothing)
         d.AlAbrir(Of SellaTec.FrmBuscaComprasArt)(
             Sub(b)
-                b.txtcodigo.Text = codigo
-                Disparar(b.Controls("DataGridView1"), "OnDoubleClick", EventArgs.Empty)
+                If dato Like "[Ii]####" Then b.txtcodigo.Text = dato Else b.txtdato.Text = dato
+                Dim g = CType(b.Controls("DataGridView1"), DataGridView)
+                visto = String.Join("|", g.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(";", {"ins_id", "Codigo", "Insumo", "Stock"}.Select(Function(c) r.Cells(c).Value))))
+                Disparar(g, "OnDoubleClick", EventArgs.Empty)
                 If marca IsNot Nothing Then b.cboMarca.SelectedIndex = b.cboMarca.FindStringExact(marca)
                 b.txtcantidad.Text = cantidad
                 If costo <> "" Then b.txtcosto.Text = costo
@@ -26,16 +31,23 @@ Public Class ComprasTests
             Dim f = MyProject.Forms.FrmCompras
             Assert.Equal(Valor("Select count(*) From Proveedor Where prov_estado='Activo'"), f.CboProveedor.Items.Count)
             Assert.Equal({"Insumos", "Boleta Electronica", 2}, {f.CboTipoCompra.Text, f.cboTipoDocumento.Text, f.CboAlmacen.Items.Count})
+            Dim fila = Function(codigo As String) String.Join(";", Consultar("Select ins_id, Codigo, Nombre, Stock From v_Insumos Where Codigo=@p0", codigo).Rows(0).ItemArray)
             Agregar(d, f, "I0001", "2", "20")
+            Assert.Equal(fila("I0001"), visto)
             Agregar(d, f, "i0001", "3", "20")
-            Agregar(d, f, "I0003", "2", "8.9", "Primor")
+            Agregar(d, f, "aceite", "2", "8.9", "Primor")
+            Assert.Equal(fila("I0003"), visto)
             Dim lineas = Function() f.DgvDetalle.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells("colProducto").Value, r.Cells("colMarca").Value, r.Cells("colUnidad").Value, r.Cells("colCantidad").Value, r.Cells("colSubtotal").Value)).ToArray()
             Assert.Equal({"POLLO ENTERO||Kilo|5|100", "ACEITE VEGETAL|Primor|Litro|2|17.8"}, lineas())
             Assert.Equal({"99.83", "17.97", "117.80"}, {f.lblSubtotal.Text, f.lblIGV.Text, f.lblTotal.Text})
-            f.DgvDetalle.CurrentCell = f.DgvDetalle.Rows(1).Cells("colProducto")
-            Disparar(f.DgvDetalle, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+            ' La "x" roja de una línea la quita; la tecla Supr también.
+            Disparar(f.DgvDetalle, "OnCellClick", New DataGridViewCellEventArgs(f.colAcc.Index, 1))
             Assert.Equal({"POLLO ENTERO||Kilo|5|100"}, lineas())
             Assert.Equal({"84.75", "15.25", "100.00"}, {f.lblSubtotal.Text, f.lblIGV.Text, f.lblTotal.Text})
+            f.DgvDetalle.CurrentCell = f.DgvDetalle.Rows(0).Cells("colProducto")
+            Disparar(f.DgvDetalle, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+            Assert.Empty(lineas())
+            Assert.Equal({"0.00", "0.00", "0.00"}, {f.lblSubtotal.Text, f.lblIGV.Text, f.lblTotal.Text})
         End Using
     End Sub
 End Class

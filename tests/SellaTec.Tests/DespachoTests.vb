@@ -92,6 +92,13 @@ Public Class DespachoTests
             Dim f = MyProject.Forms.Frmguiasdespacho
             f.btnVerPedido.PerformClick()
             Assert.Equal({"GASEOSA INCA KOLA 1.5L", "POLLO ENTERO"}, Productos(f.dgvDatos))
+            ' Filtrar por categoría conserva la columna del stock.
+            Dim stockGaseosa = f.dgvDatos.Rows(0).Cells("StockActual").Value
+            Assert.IsNotType(Of DBNull)(stockGaseosa)
+            f.ListCat.SelectedIndex = f.ListCat.FindStringExact("Bebida")
+            Assert.Equal({"GASEOSA INCA KOLA 1.5L"}, Productos(f.dgvDatos))
+            Assert.Equal(stockGaseosa, f.dgvDatos.Rows(0).Cells("StockActual").Value)
+            f.btnVerPedido.PerformClick()
             Escribir(f.dgvDatos, "POLLO ENTERO", "cantEntregada", "5")
             Escribir(f.dgvDatos, "GASEOSA INCA KOLA 1.5L", "cantEntregada", "4")
             Assert.Equal("Programado", Valor("Select preg_estado From Preguiadespacho Where preg_MovID=@p0 And preg_prod_id=4", id))
@@ -185,6 +192,7 @@ Public Class DespachoTests
         Using d = Ingresar("Admin", "456", "Local Central", New Dialogos(DialogResult.Yes))
             Dim id = CLng(Valor("spMovInventario_insert @p0,7,13,1,2,'Admin','Local Central',''", Now))
             Consultar("sp_inventario_traslado @p0,@p1,4,3,6.50,1,2", id, Now)
+            Consultar("sp_inventario_traslado @p0,@p1,5,2,1.20,1,2", id, Now)
             PedidosYTraslados().btnTraslados.PerformClick()
             Dim m = MyProject.Forms.FrmMovInventario
             m.cboAlmacen.Text = "AlmacenGeneral"
@@ -193,11 +201,11 @@ Public Class DespachoTests
             Dim linea = ""
             d.AlAbrir(Of SellaTec.frmDetalletraslado)(
                 Sub(t)
-                    linea = t.Listproducto.Items(0).Text & "|" & Val(t.Listproducto.Items(0).SubItems(1).Text)
+                    linea = String.Join(";", t.Listproducto.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & "|" & Val(i.SubItems(1).Text)))
                     t.btnconfirmar.PerformClick()
                 End Sub)
             Disparar(m.DgvGuiaSalida, "OnDoubleClick", EventArgs.Empty)
-            Assert.Equal("GASEOSA INCA KOLA 1.5L|3", linea)
+            Assert.Equal("CAJA PARA POLLO|2;GASEOSA INCA KOLA 1.5L|3", linea)
             Assert.Equal("Confirmado", Estado(id))
         End Using
     End Sub

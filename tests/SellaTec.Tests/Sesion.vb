@@ -69,7 +69,7 @@ Public Module Sesion
 
     ''' <summary>Lanza el evento de un control como lo haría Windows, p. ej. Disparar(txt, "OnKeyDown", New KeyEventArgs(Keys.Enter)).</summary>
     Public Sub Disparar(control As Control, metodo As String, args As EventArgs)
-        GetType(Control).GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {args})
+        control.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {args})
     End Sub
 
     ''' <summary>El último PDF que encontró TextoPdf.</summary>
