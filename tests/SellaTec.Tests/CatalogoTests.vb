@@ -37,8 +37,10 @@ Public Class CatalogoTests
             f.btnguardar.PerformClick()
             Dim r = Consultar("Select Nombre, Descripcion, Familia, Unidad, Precio, Descto, Area, Estado From V_Catalogo Where cat_id=@p0", id).Rows(0)
             Assert.Equal({nombre & " ESPECIAL", "De prueba", "Pollos", "Unid", "0.00", "7.50", "COCINA", "Activo"}, r.ItemArray.Select(Function(v) CStr(v)).ToArray())
-            ' La grilla se recarga tras cada Guardar: los campos siguen la fila elegida y no sale ningún error.
+            ' La grilla se recarga tras cada Guardar y al buscar desde tres letras: los campos siguen la fila elegida y no sale ningún error.
             Assert.Equal({CStr(id), nombre & " ESPECIAL"}, {CStr(Val(f.lblid.Text)), f.txtnombre.Text})
+            f.txtdato.Text = "LOM"
+            Assert.Equal("LOMO SALTADO", f.txtnombre.Text)
             Assert.Empty(d.Mensajes)
         End Using
     End Sub
