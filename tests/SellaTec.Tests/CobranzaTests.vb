@@ -189,8 +189,9 @@ Public Class CobranzaTests
             Assert.Single(Text.RegularExpressions.Regex.Matches(texto, "^operacion\|", Text.RegularExpressions.RegexOptions.Multiline))
             Assert.Single(Text.RegularExpressions.Regex.Matches(texto, "^item\|", Text.RegularExpressions.RegexOptions.Multiline))
             Dim estado = Function() Fila("Select cob_estado, cob_estadoSunat From Cobranza Where cob_ped_id=@p0", id)
-            Assert.Equal("OSE", estado()(0))
-            Assert.StartsWith("20100000001|03|B001|" & nro & "|2.66|28.00|", estado()(1))
+            Dim aceptado = estado()
+            Assert.Equal("OSE", aceptado(0))
+            Assert.StartsWith("20100000001|03|B001|" & nro & "|2.66|28.00|", aceptado(1))
 
             modgen.rutaApi = "http://127.0.0.1:9/api/v1/sellatec"
             d.AlAbrir(reenviar)
