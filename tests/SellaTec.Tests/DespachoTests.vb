@@ -75,7 +75,8 @@ Public Class DespachoTests
             g.ListCat.SelectedIndex = g.ListCat.FindStringExact("Bebida")
             Assert.Equal({"GASEOSA INCA KOLA 1.5L"}, Productos(g.dgvDatos))
             g.btnsolicitados.PerformClick()
-            Assert.Equal({"POLLO ENTERO", "GASEOSA INCA KOLA 1.5L"}, Productos(g.dgvDatos))
+            ' La consulta de la pantalla no ordena las lineas.
+            Assert.Equal({"GASEOSA INCA KOLA 1.5L", "POLLO ENTERO"}, Productos(g.dgvDatos).OrderBy(Function(n) n))
             p.btnVermovis.PerformClick()
             Elegir(p.DgvGuiaSalida, 0, id.ToString())
             Assert.Equal("Activo", p.DgvGuiaSalida.CurrentRow.Cells("Estado").Value)
@@ -120,8 +121,9 @@ Public Class DespachoTests
             Dim guia = TextoPdf("TICKETS", desde, obs)
             Assert.Contains("GUIA DE DESPACHO", guia)
             Assert.Matches("Almacen : +Local Central", guia)
-            Assert.Matches("Insumo +POLLO ENTERO +\d+ +5______ +" & obs, guia)
-            Assert.Matches("Bebida +GASEOSA INCA KOLA 1.5L +\d+ +6______", guia)
+            ' El saldo impreso es el que dejaron las pruebas anteriores: puede ser negativo.
+            Assert.Matches("Insumo +POLLO ENTERO +-?\d+ +5______ +" & obs, guia)
+            Assert.Matches("Bebida +GASEOSA INCA KOLA 1.5L +-?\d+ +6______", guia)
             Assert.Matches("Nro. de items : *2", guia)
         End Using
     End Sub
