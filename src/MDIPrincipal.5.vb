@@ -81,6 +81,8 @@ Partial Public Class MDIPrincipal
         Dim Font8Normal As New Font("Arial", 8, FontStyle.Regular)
         Dim Font9Negri As New Font("Arial", 9, FontStyle.Bold)
         Dim sFont As New Font("Arial", 8, FontStyle.Regular)
+        ' Bajo Mono, el texto dentro de un rectángulo solo se imprime sin recorte.
+        Dim sinRecorte As New StringFormat(StringFormatFlags.NoClip)
 
 
         e.PageSettings.Margins.Left = 0 ' MARGEN IZQUIERDO EN CERO
@@ -135,7 +137,7 @@ Partial Public Class MDIPrincipal
                         e.Graphics.DrawString(Format(Val(items.SubItems(3).Text), "##,##0.00"), Font9Negri, Brushes.Black, x + 250, y)
                     End If
 
-                    e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont, Brushes.Black, New RectangleF(x + 10, y + 10, 285, 40), New StringFormat(StringFormatFlags.NoClip))
+                    e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont, Brushes.Black, New RectangleF(x + 10, y + 10, 285, 40), sinRecorte)
 
                     ' n0 is a Byte, so a note over 255 characters overflows here. Row height
                     ' follows note length: under 45 characters 20, under 100 characters 30,
@@ -178,7 +180,7 @@ Partial Public Class MDIPrincipal
                         e.Graphics.DrawString(Format(Val(items.SubItems(3).Text), "##,##0.00"), Font9Negri, Brushes.Black, x + 250, y)
                     End If
 
-                    e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont, Brushes.Black, New RectangleF(x + 5, y + 10, 285, 40), New StringFormat(StringFormatFlags.NoClip))
+                    e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont, Brushes.Black, New RectangleF(x + 5, y + 10, 285, 40), sinRecorte)
 
                     n0 = Len(items.SubItems(7).Text)
 
@@ -228,6 +230,8 @@ Partial Public Class MDIPrincipal
         Dim sFont As New Font("Arial", 8, FontStyle.Regular)
         Dim sFont5 As New Font("Arial", 8, FontStyle.Bold)
         Dim sFont3 As New Font("Arial", 7, FontStyle.Regular)
+        ' Bajo Mono, el texto dentro de un rectángulo solo se imprime sin recorte.
+        Dim sinRecorte As New StringFormat(StringFormatFlags.NoClip)
         e.Graphics.DrawString("Av. Principal 100 (Ex. central)", sFont, Brushes.Black, x + 20, y + 18)
 
         e.Graphics.DrawString("Distrito Uno - Telf :555-0100-900000001  ", sFont, Brushes.Black, x + 20, y + 30)
@@ -242,7 +246,7 @@ Partial Public Class MDIPrincipal
 
         e.Graphics.DrawString("CLIENTE : " & UCase(lblcliente.Text) & txtmcliente.Text, sFont5, Brushes.Black, x, y + 105)
 
-        e.Graphics.DrawString("DIRECCION : " & cbodircli.Text, sFont5, Brushes.Black, New RectangleF(x, y + 120, 285, 40), New StringFormat(StringFormatFlags.NoClip))
+        e.Graphics.DrawString("DIRECCION : " & cbodircli.Text, sFont5, Brushes.Black, New RectangleF(x, y + 120, 285, 40), sinRecorte)
 
         e.Graphics.DrawString("REFERENCIA : " & lblref.Text, sFont5, Brushes.Black, x, y + 145)
 
@@ -296,7 +300,7 @@ Partial Public Class MDIPrincipal
             End If
 
 
-            e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont3, Brushes.Black, New RectangleF(x + 10, y + 10, 285, 40), New StringFormat(StringFormatFlags.NoClip))
+            e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont3, Brushes.Black, New RectangleF(x + 10, y + 10, 285, 40), sinRecorte)
 
             n0 = Len(items.SubItems(7).Text)
 
@@ -316,7 +320,7 @@ Partial Public Class MDIPrincipal
         Next
 
         e.Graphics.DrawString("NOTA : ", sFont3, Brushes.Black, x, y)
-        e.Graphics.DrawString(txtobserva.Text, sFont3, Brushes.Black, New RectangleF(x + 5, y + 10, 260, 40), New StringFormat(StringFormatFlags.NoClip))
+        e.Graphics.DrawString(txtobserva.Text, sFont3, Brushes.Black, New RectangleF(x + 5, y + 10, 260, 40), sinRecorte)
 
         Dim fuenteP As New Font("Arial", 12, FontStyle.Bold)
 
