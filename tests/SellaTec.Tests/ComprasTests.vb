@@ -4,12 +4,11 @@ Imports SellaTec.My
 Public Class ComprasTests
     Inherits PruebaDePantallas
 
-    ' Lo que la grilla del buscador mostró: id;código;nombre;stock de cada fila, en las columnas del diseñador.
-    Private visto As String
-
     ' Agrega una línea con el buscador: busca el código (o el nombre, si no es un código), elige la
-    ' primera fila (doble clic trae su último costo) y da cantidad, costo y marca.
-    Private Sub Agregar(d As Dialogos, f As SellaTec.FrmCompras, dato As String, cantidad As String, costo As String, Optional marca As String = Nothing)
+    ' primera fila (doble clic trae su último costo) y da cantidad, costo y marca. Devuelve lo que la
+    ' grilla del buscador mostró: id;código;nombre;stock de cada fila, en las columnas del diseñador.
+    Private Function Agregar(d As Dialogos, f As SellaTec.FrmCompras, dato As String, cantidad As String, costo As String, Optional marca As String = Nothing) As String
+        Dim visto = ""
         d.AlAbrir(Of SellaTec.FrmBuscaComprasArt)(
             Sub(b)
                 If dato Like "[Ii]####" Then b.txtcodigo.Text = dato Else b.txtdato.Text = dato
@@ -22,7 +21,8 @@ Public Class ComprasTests
                 b.btnaceptar.PerformClick()
             End Sub)
         f.BtnAgregarproducto.PerformClick()
-    End Sub
+        Return visto
+    End Function
 
     <Fact>
     Public Sub Compra_ListasBuscadorYTotales()
@@ -32,11 +32,9 @@ Public Class ComprasTests
             Assert.Equal(Valor("Select count(*) From Proveedor Where prov_estado='Activo'"), f.CboProveedor.Items.Count)
             Assert.Equal({"Insumos", "Boleta Electronica", 2}, {f.CboTipoCompra.Text, f.cboTipoDocumento.Text, f.CboAlmacen.Items.Count})
             Dim fila = Function(codigo As String) String.Join(";", Consultar("Select ins_id, Codigo, Nombre, Stock From v_Insumos Where Codigo=@p0", codigo).Rows(0).ItemArray)
-            Agregar(d, f, "I0001", "2", "20")
-            Assert.Equal(fila("I0001"), visto)
+            Assert.Equal(fila("I0001"), Agregar(d, f, "I0001", "2", "20"))
             Agregar(d, f, "i0001", "3", "20")
-            Agregar(d, f, "aceite", "2", "8.9", "Primor")
-            Assert.Equal(fila("I0003"), visto)
+            Assert.Equal(fila("I0003"), Agregar(d, f, "aceite", "2", "8.9", "Primor"))
             Dim lineas = Function() f.DgvDetalle.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells("colProducto").Value, r.Cells("colMarca").Value, r.Cells("colUnidad").Value, r.Cells("colCantidad").Value, r.Cells("colSubtotal").Value)).ToArray()
             Assert.Equal({"POLLO ENTERO||Kilo|5|100", "ACEITE VEGETAL|Primor|Litro|2|17.8"}, lineas())
             Assert.Equal({"99.83", "17.97", "117.80"}, {f.lblSubtotal.Text, f.lblIGV.Text, f.lblTotal.Text})
