@@ -109,15 +109,15 @@ SELECT Prod_id AS ins_id, Codigo, Producto AS Nombre, Marca AS Color, Costo AS P
 GO
 -- Devuelve el id nuevo, o 0 (sin grabar) si el origen o el destino no es un local.
 CREATE PROCEDURE spMovInventario_insert @fecha datetime, @tipoinv_id int, @tpdoc_id int, @almO_id int, @almD_id int,
-    @usuario varchar(30), @local varchar(50), @observa varchar(200)
+    @usuario varchar(30), @local varchar(50), @observa varchar(200), @numdoc varchar(20) = ''
 AS
 IF NOT EXISTS (SELECT loc_id FROM Locales WHERE loc_id = @almO_id) OR NOT EXISTS (SELECT loc_id FROM Locales WHERE loc_id = @almD_id)
 BEGIN
     SELECT 0 AS movinv_id;
     RETURN;
 END
-INSERT INTO MovInventario (movinv_fecha, movinv_tipoinv_id, movinv_tpdoc_id, movinv_almO_id, movinv_almD_id, movinv_usuario, movinv_local, movinv_observa)
-VALUES (@fecha, @tipoinv_id, @tpdoc_id, @almO_id, @almD_id, @usuario, @local, @observa);
+INSERT INTO MovInventario (movinv_fecha, movinv_tipoinv_id, movinv_tpdoc_id, movinv_numdoc, movinv_almO_id, movinv_almD_id, movinv_usuario, movinv_local, movinv_observa)
+VALUES (@fecha, @tipoinv_id, @tpdoc_id, @numdoc, @almO_id, @almD_id, @usuario, @local, @observa);
 SELECT CAST(SCOPE_IDENTITY() AS int) AS movinv_id;
 GO
 CREATE PROCEDURE spMovInventario_update @movinv_id int, @fecha datetime, @tipoinv_id int, @tpdoc_id int, @numdoc varchar(20),

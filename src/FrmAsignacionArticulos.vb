@@ -150,7 +150,7 @@ Public Class FrmAsignacionArticulos
             cad = "'" & xfec & "'," & xtipoinvid _
             & "," & xtipdoc & "," & CodOriD & "," & CodDestino _
             & ",'" & Xus _
-            & "','" & xlocal & "','" & xobserva & "'"
+            & "','" & xlocal & "','" & xobserva & "','" & nrodoc & "'"
             ' The new id goes into lblid, and the detail rows below use xid as their document id.
             xid = cls.actualizaDato2("spMovInventario_insert " & cad)
             lblid.Text = xid

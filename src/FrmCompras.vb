@@ -87,10 +87,12 @@ Public Class FrmCompras
                 If Val(fila.Cells("colProdID").Value) = fm.prod_id And
                Val(fila.Cells("colMarcaId").Value) = fm.prod_marca_id Then
                     fila.Cells("colCantidad").Value = Val(fila.Cells("colCantidad").Value) + CDbl(fm.cantidad)
-                    ' The merged subtotal uses the accumulated quantity with this dialog's cost
-                    ' and discount. For example, 2 on the line plus 3 more at cost 10 with
-                    ' discount 5 gives quantity 5 and subtotal 45.
-                    fila.Cells("colSubtotal").Value = (Val(fila.Cells("colCantidad").Value) * CDbl(fm.costo)) - CDbl(fm.descuento)
+                    ' The merged line takes this dialog's cost and adds its discount to the line's.
+                    ' For example, 2 on the line with discount 1 plus 3 more at cost 10 with
+                    ' discount 5 gives quantity 5, discount 6 and subtotal 44.
+                    fila.Cells("colCosto").Value = fm.costo
+                    fila.Cells("colDescto").Value = Val(fila.Cells("colDescto").Value) + CDbl(fm.descuento)
+                    fila.Cells("colSubtotal").Value = (Val(fila.Cells("colCantidad").Value) * CDbl(fm.costo)) - Val(fila.Cells("colDescto").Value)
                     CalcularTotales()
                     ' Stopping at the first match keeps at most one row per product and brand.
                     Exit Sub
@@ -110,12 +112,19 @@ Public Class FrmCompras
             ' display and never subtracted again.
             descuento += Val(f.Cells("colDescto").Value)
         Next
-        ' Line subtotals already include the 18% tax, so the tax is taken out of the total, not
-        ' added. For example, a total of 118.00 gives IGV 18.00 and subtotal 100.00.
-        igv = Math.Round((total * 18 / 118), 2)
-        ' The subtotal is derived from the rounded IGV, so subtotal plus IGV always equals the
-        ' total exactly.
-        subtotal = total - igv
+        ' With "Precios Incluyen IGV" checked the line subtotals already include the 18% tax, so
+        ' the tax is taken out of the total: a total of 118.00 gives IGV 18.00 and subtotal
+        ' 100.00. Unchecked, the lines are net and the tax is added: 100.00 gives a total of 118.00.
+        If chkIncluyeIGV.Checked Then
+            igv = Math.Round((total * 18 / 118), 2)
+            ' The subtotal is derived from the rounded IGV, so subtotal plus IGV always equals the
+            ' total exactly.
+            subtotal = total - igv
+        Else
+            subtotal = total
+            igv = Math.Round((total * 18 / 100), 2)
+            total = subtotal + igv
+        End If
         lblSubtotal.Text = Format(subtotal, "N2")
         lblIGV.Text = Format(igv, "N2")
         lblDescuento.Text = Format(descuento, "N2")

@@ -67,7 +67,7 @@ Partial Class FrmLogin
         Me.txtusuario.Name = "txtusuario"
         Me.txtusuario.Size = New System.Drawing.Size(176, 26)
         Me.txtusuario.TabIndex = 2
-        Me.txtusuario.Text = "Admin"
+        Me.txtusuario.Text = ""
         '
         'txtclave
         '
@@ -78,7 +78,7 @@ Partial Class FrmLogin
         Me.txtclave.PasswordChar = Global.Microsoft.VisualBasic.ChrW(8962)
         Me.txtclave.Size = New System.Drawing.Size(176, 23)
         Me.txtclave.TabIndex = 3
-        Me.txtclave.Text = "456"
+        Me.txtclave.Text = ""
         '
         'Label2
         '

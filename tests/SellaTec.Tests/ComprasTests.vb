@@ -7,7 +7,7 @@ Public Class ComprasTests
     ' Agrega una línea con el buscador: busca el código (o el nombre, si no es un código), elige la
     ' primera fila (doble clic trae su último costo) y da cantidad, costo y marca. Devuelve lo que la
     ' grilla del buscador mostró: id;código;nombre;stock de cada fila, en las columnas del diseñador.
-    Private Function Agregar(d As Dialogos, f As SellaTec.FrmCompras, dato As String, cantidad As String, costo As String, Optional marca As String = Nothing) As String
+    Private Function Agregar(d As Dialogos, f As SellaTec.FrmCompras, dato As String, cantidad As String, costo As String, Optional marca As String = Nothing, Optional descuento As String = "") As String
         Dim visto = ""
         d.AlAbrir(Of SellaTec.FrmBuscaComprasArt)(
             Sub(b)
@@ -18,6 +18,7 @@ Public Class ComprasTests
                 If marca IsNot Nothing Then b.cboMarca.SelectedIndex = b.cboMarca.FindStringExact(marca)
                 b.txtcantidad.Text = cantidad
                 If costo <> "" Then b.txtcosto.Text = costo
+                b.txtdescuento.Text = descuento
                 b.btnaceptar.PerformClick()
             End Sub)
         f.BtnAgregarproducto.PerformClick()
@@ -46,6 +47,12 @@ Public Class ComprasTests
             Disparar(f.DgvDetalle, "OnKeyDown", New KeyEventArgs(Keys.Delete))
             Assert.Empty(lineas())
             Assert.Equal({"0.00", "0.00", "0.00"}, {f.lblSubtotal.Text, f.lblIGV.Text, f.lblTotal.Text})
+            ' Sin "Precios Incluyen IGV" el IGV se suma; la misma línea otra vez toma el nuevo costo y suma su descuento.
+            f.chkIncluyeIGV.Checked = False
+            Agregar(d, f, "I0001", "2", "20", , "2")
+            Agregar(d, f, "I0001", "1", "22", , "1")
+            Assert.Equal({"3|22|3|63"}, f.DgvDetalle.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells("colCantidad").Value, r.Cells("colCosto").Value, r.Cells("colDescto").Value, r.Cells("colSubtotal").Value)).ToArray())
+            Assert.Equal({"63.00", "11.34", "74.34"}, {f.lblSubtotal.Text, f.lblIGV.Text, f.lblTotal.Text})
         End Using
     End Sub
 End Class

@@ -30,6 +30,7 @@ Public Class InventarioTests
                 f.BntNuevo.PerformClick()
                 If motivo <> "" Then f.CboMovimiento.SelectedIndex = f.CboMovimiento.FindStringExact(motivo)
                 If destino <> "" Then f.cboAlmacenD.Text = destino
+                f.TxtNroDoc.Text = "001-25"
                 For i = 0 To lineas.Length - 1 Step 2
                     Agregar(d, f, lineas(i), lineas(i + 1))
                 Next
@@ -75,6 +76,7 @@ Public Class InventarioTests
             Assert.Equal(pollo + 3, Stock(2, 1))
             Assert.Equal(papa + 10, Stock(2, 2))
             Assert.Equal(costo, bd.buscarDato("Select Precio From V_Inventario Where doc_id=" & ingreso & " And prod_id=1"))
+            Assert.Equal("001-25", bd.buscarDatostr("Select movinv_numdoc From MovInventario Where movinv_id=" & ingreso))
             Dim salida = Registrar(d, mov.BtnRegSalidas, "Merma", "", "PAPA AMARILLA|2", "4")
             Assert.Equal(papa + 6, Stock(2, 2))
             Assert.Contains(ingreso, Ids(mov.DgvGuiaSalida))

@@ -34,4 +34,13 @@ Public Class LoginTests
             Assert.Equal(0, modgen.xloc_id)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Ingresar_SinEscribirUsuarioNiClave_NoEntra()
+        ' El login abre sin usuario ni clave: Aceptar sin escribirlos no entra.
+        Using d = Ingresar(Nothing, Nothing, "Local Central")
+            Assert.Contains("Error en Datos de session", d.Mensajes)
+            Assert.Equal("", modgen.Xus)
+        End Using
+    End Sub
 End Class

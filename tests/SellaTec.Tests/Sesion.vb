@@ -15,7 +15,7 @@ Public Module Sesion
         End Get
     End Property
 
-    ''' <summary>Abre la ventana principal y entra con el usuario dado; devuelve los mensajes vistos.</summary>
+    ''' <summary>Abre la ventana principal y entra con el usuario dado (Nothing: sin escribir usuario ni clave); devuelve los mensajes vistos.</summary>
     Public Function Ingresar(usuario As String, clave As String, local As String, Optional dialogos As Dialogos = Nothing) As Dialogos
         Dim d = If(dialogos, New Dialogos())
         d.AlAbrir(Of SellaTec.Splash1)(Sub(s) s.btnlogin.PerformClick())
@@ -23,8 +23,7 @@ Public Module Sesion
             Sub(l)
                 l.optlocal.Checked = True
                 l.cbolocal.SelectedIndex = l.cbolocal.FindStringExact(local)
-                l.txtusuario.Text = usuario
-                l.txtclave.Text = clave
+                If usuario IsNot Nothing Then l.txtusuario.Text = usuario : l.txtclave.Text = clave
                 l.btnAceptar.PerformClick()
                 If l.Visible Then l.Close() : MyProject.Forms.Splash1.Close()
             End Sub)
