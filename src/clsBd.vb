@@ -364,23 +364,23 @@ Public Class clsBd
     End Sub
     Public Sub actualizaDato(ByVal sql As String)
 
-        Dim Cn As New SqlConnection(SellaTec.modgen.cadenasql)
-        If Cn.State = ConnectionState.Closed Then Cn.Open()
-        Dim cmd As New SqlCommand(sql, Cn)
-        cmd.ExecuteNonQuery()
-        Cn.Close()
+        Using Cn As New SqlConnection(SellaTec.modgen.cadenasql)
+            If Cn.State = ConnectionState.Closed Then Cn.Open()
+            Dim cmd As New SqlCommand(sql, Cn)
+            cmd.ExecuteNonQuery()
+        End Using
 
 
     End Sub
     Public Function actualizaDato2(ByVal sql As String)
 
-        Dim Cn As New SqlConnection(SellaTec.modgen.cadenasql)
-        If Cn.State = ConnectionState.Closed Then Cn.Open()
-        Dim retornar As String
-        Dim cmd As New SqlCommand(sql, Cn)
-        retornar = cmd.ExecuteScalar
-        Cn.Close()
-        Return retornar
+        Using Cn As New SqlConnection(SellaTec.modgen.cadenasql)
+            If Cn.State = ConnectionState.Closed Then Cn.Open()
+            Dim retornar As String
+            Dim cmd As New SqlCommand(sql, Cn)
+            retornar = cmd.ExecuteScalar
+            Return retornar
+        End Using
 
 
     End Function
