@@ -668,6 +668,7 @@ Public Class clsBd
                 Dim response As HttpWebResponse = DirectCast(httpWReq.GetResponse(), HttpWebResponse)
                 Dim srOne = New StreamReader(response.GetResponseStream())
                 Dim rsp As String = srOne.ReadToEnd()
+                response.Close()
 
                 Dim respuesta As JObject = JObject.Parse(rsp)
                 Dim success As String = respuesta("success").ToString()
@@ -765,6 +766,7 @@ Public Class clsBd
                 Dim response As HttpWebResponse = DirectCast(httpWReq.GetResponse(), HttpWebResponse)
                 Dim srOne = New StreamReader(response.GetResponseStream())
                 Dim rsp As String = srOne.ReadToEnd()
+                response.Close()
 
                 Dim respuesta As JObject = JObject.Parse(rsp)
                 Dim success As String = respuesta("success").ToString()
