@@ -208,6 +208,7 @@ Module Module1
                                 Numeros = Numeros & "novecientos "
                         End Select
                     Case 2, 5, 8
+                        Conversor = "N"
                         Select Case Mid(Palabras, X, 1)
                             Case "1"
                                 If Mid(Palabras, X + 1, 1) = "0" Then

@@ -90,8 +90,8 @@ Module modgen
         End If
 
         ' sw is reused here. A tens digit that already said the whole pair (diez to quince,
-        ' veinte, treinta...) sets "S", and the units digit after it stays silent. Only a nonzero
-        ' tens digit sets it.
+        ' veinte, treinta...) sets "S", and the units digit after it stays silent. Every tens digit
+        ' first clears it, so a zero tens digit leaves its units to be said: 10005 ends in "cinco ".
         sw = "N"
 
         '----- conversiones group 1 and group 2 ---- 
@@ -134,6 +134,7 @@ Module modgen
 
                     Case 2, 5, 8
                         'decenas                    
+                        sw = "N"
                         Select Case (Mid(num_letra1, y, 1))
                             Case "1"
                                 If Mid(num_letra1, y + 1, 1) = "0" Then

@@ -23,6 +23,12 @@ Public Class LetrasTests
     End Sub
 
     <Fact>
+    Public Sub Letras_DecenaCeroTrasDiezNoCallaLaUnidad()
+        Assert.Equal("diez mil cinco  CON 00/100 ", modgen.Letras("10005"))
+        Assert.Equal("diez mil cinco  CON 00/100 SOLES", Module1.Letras2(10005))
+    End Sub
+
+    <Fact>
     Public Sub Num2Text_EnMayusculas()
         Assert.Equal("VEINTIUN", Module1.Num2Text(21))
         Assert.Equal("TRESCIENTOS CUARENTA Y CINCO", Module1.Num2Text(345))
