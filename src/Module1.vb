@@ -144,7 +144,7 @@ Module Module1
         End If
         For i = 1 To numero.ToString.Length
             If Mid(numero, 1, 1) = "0" Then
-                numero = Trim(Mid(numero, 2, numero.ToString.Length).ToString)
+                numero = Val(Trim(Mid(numero, 2, numero.ToString.Length).ToString))
                 If Trim(numero.ToString.Length) = 0 Then
                     Numeros = ""
                 End If

@@ -20,6 +20,7 @@ Public Class LetrasTests
     Public Sub Letras2_AgregaSoles()
         Assert.Equal("un mil doscientos treinta y cuatro  CON 50/100 SOLES", Module1.Letras2(1234.5))
         Assert.StartsWith("menos ", Module1.Letras2(-20))
+        Assert.Equal("CERO CON 00/100 SOLES", Module1.Letras2(0))
     End Sub
 
     <Fact>
