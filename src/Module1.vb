@@ -354,9 +354,7 @@ Module Module1
                 End Select
                 If i = 4 Then
 
-                    If Mid(Palabras, 6, 1) <> "0" Or Mid(Palabras, 5, 1) <> "0" Or Mid(Palabras, 4, 1) <> "0" Or
-                                       (Mid(Palabras, 6, 1) = "0" And Mid(Palabras, 5, 1) = "0" And
-                                       Mid(Palabras, 4, 1) = "0" And Len(Palabras) <= 6) Then
+                    If Right(Mid(Palabras, 1, X), 3) <> "000" Or Len(Palabras) <= 6 Then
                         Numeros = Numeros & "mil "
                     End If
                 End If

@@ -285,11 +285,10 @@ Module modgen
                 End Select
 
                 If i = 4 Then
-                    ' With six or fewer digits, mil is always added here, since blank or zero
-                    ' positions still pass. For example, 1000 gives "un mil ".
-                    If Mid(num_letra1, 6, 1) <> "0" Or Mid(num_letra1, 5, 1) <> "0" Or Mid(num_letra1, 4, 1) <> "0" Or
-                   (Mid(num_letra1, 6, 1) = "0" And Mid(num_letra1, 5, 1) = "0" And Mid(num_letra1, 4, 1) = "0" And
-                    Len(num_letra1) <= 6) Then
+                    ' mil follows unless the thousands group (the three digits ending at y) is 000.
+                    ' With six or fewer digits it is always added: 1000 gives "un mil ", and 1000010
+                    ' gives "un millón diez ".
+                    If Right(Mid(num_letra1, 1, y), 3) <> "000" Or Len(num_letra1) <= 6 Then
 
                         num_letra = num_letra & "mil "
                     End If

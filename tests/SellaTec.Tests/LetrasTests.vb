@@ -21,6 +21,7 @@ Public Class LetrasTests
         Assert.Equal("un mil doscientos treinta y cuatro  CON 50/100 SOLES", Module1.Letras2(1234.5))
         Assert.StartsWith("menos ", Module1.Letras2(-20))
         Assert.Equal("CERO CON 00/100 SOLES", Module1.Letras2(0))
+        Assert.Equal("un millón cincuenta mil  CON 00/100 SOLES", Module1.Letras2(1050000))
     End Sub
 
     <Fact>
