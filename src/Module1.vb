@@ -371,7 +371,7 @@ Module Module1
             If Listado <> "" Then
 
                 If Numeros = "" Then
-                    Letras2 = "CERO CON 00/100 SOLES"
+                    Numeros = "CERO"
                 End If
                 If Listado.Length > 2 Then
                     Dim j2 As String = Mid(Listado, 2, 1)

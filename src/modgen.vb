@@ -309,7 +309,7 @@ Module modgen
 
             If num_letra2 <> "" Then
                 If num_letra = "" Then
-                    Letras = "CERO CON 00/100 "
+                    num_letra = "CERO"
                 Else
                 End If
                 If num_letra2.Length > 2 Then

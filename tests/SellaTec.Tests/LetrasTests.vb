@@ -8,6 +8,7 @@ Public Class LetrasTests
         Assert.Equal("doce  CON 05/100 ", modgen.Letras("12.05"))
         Assert.Equal("un mil doscientos treinta y cuatro  CON 00/100 ", modgen.Letras("1234"))
         Assert.Equal("CERO CON 00/100 ", modgen.Letras("0"))
+        Assert.Equal("CERO CON 50/100 ", modgen.Letras("0.5"))
     End Sub
 
     <Fact>
