@@ -374,7 +374,8 @@ Module Module1
                     Numeros = "CERO"
                 End If
                 If Listado.Length > 2 Then
-                    Dim j2 As String = Mid(Listado, 2, 1)
+                    ' Rounded on the third digit: 12.345 gives 35/100 (and .995 or more gives 100/100).
+                    Dim j2 As String = Format(Val(Mid(Listado, 1, 3)) / 10, "00")
                     Letras2 = Numeros & " CON " & j2 & "/100 SOLES"
                 Else
                     Letras2 = Numeros & " CON " & Listado & "/100 SOLES"

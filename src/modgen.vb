@@ -313,7 +313,8 @@ Module modgen
                 Else
                 End If
                 If num_letra2.Length > 2 Then
-                    Dim v_num1 = Mid(num_letra2, 2, 1)
+                    ' Rounded on the third digit: "12.345" gives 35/100 (and .995 or more gives 100/100).
+                    Dim v_num1 = Format(Val(Mid(num_letra2, 1, 3)) / 10, "00")
                     Letras = num_letra & " CON " & v_num1 & "/100 "
                 Else
                     ' Two cent digits are copied as written, so "12.05" gives "doce  CON 05/100 ".

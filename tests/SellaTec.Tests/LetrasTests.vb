@@ -9,6 +9,7 @@ Public Class LetrasTests
         Assert.Equal("un mil doscientos treinta y cuatro  CON 00/100 ", modgen.Letras("1234"))
         Assert.Equal("CERO CON 00/100 ", modgen.Letras("0"))
         Assert.Equal("CERO CON 50/100 ", modgen.Letras("0.5"))
+        Assert.Equal("doce  CON 35/100 ", modgen.Letras("12.345"))
     End Sub
 
     <Fact>
@@ -22,6 +23,7 @@ Public Class LetrasTests
         Assert.Equal("un mil doscientos treinta y cuatro  CON 50/100 SOLES", Module1.Letras2(1234.5))
         Assert.StartsWith("menos ", Module1.Letras2(-20))
         Assert.Equal("CERO CON 00/100 SOLES", Module1.Letras2(0))
+        Assert.Equal("doce  CON 35/100 SOLES", Module1.Letras2(12.345))
         Assert.Equal("un millón cincuenta mil  CON 00/100 SOLES", Module1.Letras2(1050000))
     End Sub
 
