@@ -21,24 +21,27 @@ Module Module1
 
         Try
             Dim xConnection As String = "Provider=Microsoft.ACE.OLEDB.12.0;" & "Data Source=" & path & ";Extended Properties=""Excel 12.0;Xml;HDR=YES;IMEX=2"";"
-            Dim xConn As New OleDbConnection(xConnection)
-            ' Excel over OLE DB addresses a worksheet by its name followed by "$", in brackets.
-            Dim xComm As New OleDbCommand("Select * From [" & hoja & "$]")
-            Dim xDataSet As New DataSet
-            Dim xAdapter As New OleDbDataAdapter
-            Dim xDataTable As New DataTable
+            Using xConn As New OleDbConnection(xConnection)
+                ' Excel over OLE DB addresses a worksheet by its name followed by "$", in brackets.
+                Using xComm As New OleDbCommand("Select * From [" & hoja & "$]")
+                    Dim xDataSet As New DataSet
+                    Using xAdapter As New OleDbDataAdapter
+                        Dim xDataTable As New DataTable
 
-            xConn.Open()
-            xComm.Connection = xConn
-            xAdapter.SelectCommand = xComm
-            xAdapter.Fill(xDataSet)
+                        xConn.Open()
+                        xComm.Connection = xConn
+                        xAdapter.SelectCommand = xComm
+                        xAdapter.Fill(xDataSet)
 
-            ' Only the first table of the fill is shown.
-            xDataTable = xDataSet.Tables(0)
-            ' Clearing the columns first stops columns from a previously loaded sheet from staying
-            ' next to the new ones.
-            Datagrid.Columns.Clear()
-            Datagrid.DataSource = xDataTable
+                        ' Only the first table of the fill is shown.
+                        xDataTable = xDataSet.Tables(0)
+                        ' Clearing the columns first stops columns from a previously loaded sheet from
+                        ' staying next to the new ones.
+                        Datagrid.Columns.Clear()
+                        Datagrid.DataSource = xDataTable
+                    End Using
+                End Using
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
