@@ -21,24 +21,27 @@ Module Module1
 
         Try
             Dim xConnection As String = "Provider=Microsoft.ACE.OLEDB.12.0;" & "Data Source=" & path & ";Extended Properties=""Excel 12.0;Xml;HDR=YES;IMEX=2"";"
-            Dim xConn As New OleDbConnection(xConnection)
-            ' Excel over OLE DB addresses a worksheet by its name followed by "$", in brackets.
-            Dim xComm As New OleDbCommand("Select * From [" & hoja & "$]")
-            Dim xDataSet As New DataSet
-            Dim xAdapter As New OleDbDataAdapter
-            Dim xDataTable As New DataTable
+            Using xConn As New OleDbConnection(xConnection)
+                ' Excel over OLE DB addresses a worksheet by its name followed by "$", in brackets.
+                Using xComm As New OleDbCommand("Select * From [" & hoja & "$]")
+                    Dim xDataSet As New DataSet
+                    Using xAdapter As New OleDbDataAdapter
+                        Dim xDataTable As New DataTable
 
-            xConn.Open()
-            xComm.Connection = xConn
-            xAdapter.SelectCommand = xComm
-            xAdapter.Fill(xDataSet)
+                        xConn.Open()
+                        xComm.Connection = xConn
+                        xAdapter.SelectCommand = xComm
+                        xAdapter.Fill(xDataSet)
 
-            ' Only the first table of the fill is shown.
-            xDataTable = xDataSet.Tables(0)
-            ' Clearing the columns first stops columns from a previously loaded sheet from staying
-            ' next to the new ones.
-            Datagrid.Columns.Clear()
-            Datagrid.DataSource = xDataTable
+                        ' Only the first table of the fill is shown.
+                        xDataTable = xDataSet.Tables(0)
+                        ' Clearing the columns first stops columns from a previously loaded sheet from
+                        ' staying next to the new ones.
+                        Datagrid.Columns.Clear()
+                        Datagrid.DataSource = xDataTable
+                    End Using
+                End Using
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
@@ -144,7 +147,7 @@ Module Module1
         End If
         For i = 1 To numero.ToString.Length
             If Mid(numero, 1, 1) = "0" Then
-                numero = Trim(Mid(numero, 2, numero.ToString.Length).ToString)
+                numero = Val(Trim(Mid(numero, 2, numero.ToString.Length).ToString))
                 If Trim(numero.ToString.Length) = 0 Then
                     Numeros = ""
                 End If
@@ -208,6 +211,7 @@ Module Module1
                                 Numeros = Numeros & "novecientos "
                         End Select
                     Case 2, 5, 8
+                        Conversor = "N"
                         Select Case Mid(Palabras, X, 1)
                             Case "1"
                                 If Mid(Palabras, X + 1, 1) = "0" Then
@@ -353,9 +357,7 @@ Module Module1
                 End Select
                 If i = 4 Then
 
-                    If Mid(Palabras, 6, 1) <> "0" Or Mid(Palabras, 5, 1) <> "0" Or Mid(Palabras, 4, 1) <> "0" Or
-                                       (Mid(Palabras, 6, 1) = "0" And Mid(Palabras, 5, 1) = "0" And
-                                       Mid(Palabras, 4, 1) = "0" And Len(Palabras) <= 6) Then
+                    If Right(Mid(Palabras, 1, X), 3) <> "000" Or Len(Palabras) <= 6 Then
                         Numeros = Numeros & "mil "
                     End If
                 End If
@@ -372,10 +374,11 @@ Module Module1
             If Listado <> "" Then
 
                 If Numeros = "" Then
-                    Letras2 = "CERO CON 00/100 SOLES"
+                    Numeros = "CERO"
                 End If
                 If Listado.Length > 2 Then
-                    Dim j2 As String = Mid(Listado, 2, 1)
+                    ' Rounded on the third digit: 12.345 gives 35/100 (and .995 or more gives 100/100).
+                    Dim j2 As String = Format(Val(Mid(Listado, 1, 3)) / 10, "00")
                     Letras2 = Numeros & " CON " & j2 & "/100 SOLES"
                 Else
                     Letras2 = Numeros & " CON " & Listado & "/100 SOLES"

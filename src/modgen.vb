@@ -90,8 +90,8 @@ Module modgen
         End If
 
         ' sw is reused here. A tens digit that already said the whole pair (diez to quince,
-        ' veinte, treinta...) sets "S", and the units digit after it stays silent. Only a nonzero
-        ' tens digit sets it.
+        ' veinte, treinta...) sets "S", and the units digit after it stays silent. Every tens digit
+        ' first clears it, so a zero tens digit leaves its units to be said: 10005 ends in "cinco ".
         sw = "N"
 
         '----- conversiones group 1 and group 2 ---- 
@@ -134,6 +134,7 @@ Module modgen
 
                     Case 2, 5, 8
                         'decenas                    
+                        sw = "N"
                         Select Case (Mid(num_letra1, y, 1))
                             Case "1"
                                 If Mid(num_letra1, y + 1, 1) = "0" Then
@@ -284,11 +285,10 @@ Module modgen
                 End Select
 
                 If i = 4 Then
-                    ' With six or fewer digits, mil is always added here, since blank or zero
-                    ' positions still pass. For example, 1000 gives "un mil ".
-                    If Mid(num_letra1, 6, 1) <> "0" Or Mid(num_letra1, 5, 1) <> "0" Or Mid(num_letra1, 4, 1) <> "0" Or
-                   (Mid(num_letra1, 6, 1) = "0" And Mid(num_letra1, 5, 1) = "0" And Mid(num_letra1, 4, 1) = "0" And
-                    Len(num_letra1) <= 6) Then
+                    ' mil follows unless the thousands group (the three digits ending at y) is 000.
+                    ' With six or fewer digits it is always added: 1000 gives "un mil ", and 1000010
+                    ' gives "un millón diez ".
+                    If Right(Mid(num_letra1, 1, y), 3) <> "000" Or Len(num_letra1) <= 6 Then
 
                         num_letra = num_letra & "mil "
                     End If
@@ -309,11 +309,12 @@ Module modgen
 
             If num_letra2 <> "" Then
                 If num_letra = "" Then
-                    Letras = "CERO CON 00/100 "
+                    num_letra = "CERO"
                 Else
                 End If
                 If num_letra2.Length > 2 Then
-                    Dim v_num1 = Mid(num_letra2, 2, 1)
+                    ' Rounded on the third digit: "12.345" gives 35/100 (and .995 or more gives 100/100).
+                    Dim v_num1 = Format(Val(Mid(num_letra2, 1, 3)) / 10, "00")
                     Letras = num_letra & " CON " & v_num1 & "/100 "
                 Else
                     ' Two cent digits are copied as written, so "12.05" gives "doce  CON 05/100 ".
