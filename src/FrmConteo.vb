@@ -58,13 +58,13 @@ Public Class FrmConteo
                 Dim Resp = MsgBox("El producto ya tiene un conteo para este local y fecha seleccionada Desea Reemplazar el conteo corregido ?", vbYesNo + vbQuestion, "REGISTRO DUPLICADO")
 
                 If Resp = vbYes Then
-                    cls.actualizaDato("update ConteoProducto set cont_conteo=" & conteo & " Where cont_id=" & contReg)
+                    cls.actualizaDato("update ConteoProducto set cont_conteo=" & Str(conteo) & " Where cont_id=" & contReg)
                 End If
 
             Else
 
                     ' The insert receives the store name, not localid.
-                    cls.actualizaDato("spConteo_insert '" & almacen.Replace("'", "''") & "','" & fecha & "'," & prod_id & "," & conteo)
+                    cls.actualizaDato("spConteo_insert '" & almacen.Replace("'", "''") & "','" & fecha & "'," & prod_id & "," & Str(conteo))
             End If
 
             txtConteo.Text = ""

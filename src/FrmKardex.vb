@@ -141,7 +141,7 @@ Public Class FrmKardex
             faltante = filas.Cells(4).Value
             articulo_ID = filas.Cells(5).Value
 
-            fila_ss = almacen & ",'" & fecha & "'" & "," & documento_id & "," & cantidad_fisica & "," & saldo_actual & "," & faltante & "," & articulo_ID
+            fila_ss = almacen & ",'" & fecha & "'" & "," & documento_id & "," & Str(cantidad_fisica) & "," & Str(saldo_actual) & "," & Str(faltante) & "," & Str(articulo_ID)
             cls.actualizaDato("spActualizarSaldosConteo " & fila_ss)
         Next
         MsgBox("Proceso finalizado", MsgBoxStyle.Exclamation, "FINAL")

@@ -141,7 +141,7 @@ Public Class FrmguiaPedido
         If e.ColumnIndex = dgvDatos.Columns("CantSol").Index Then
             Dim xid = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("Preg_id").Value)
             Dim xcant As Double = Val(dgvDatos.Rows(e.RowIndex).Cells("CantSol").Value)
-            Dim cads As String = "UPDATE Preguiadespacho SET preg_CantSolicitado =" & xcant & " WHERE preg_id=" & xid
+            Dim cads As String = "UPDATE Preguiadespacho SET preg_CantSolicitado =" & Str(xcant) & " WHERE preg_id=" & xid
             cls.actualizaDato(cads)
             ' Only the grid shows "Pedido" here. The UPDATE above leaves preg_estado unchanged.
             dgvDatos.Rows(e.RowIndex).Cells("Estado").Value = "Pedido"

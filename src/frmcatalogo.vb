@@ -72,14 +72,13 @@ Public Class FrmCatalogo
             lblprec_id.Text = ""
             cboLocal.Text = ""
             VerPrecioslocal(Val(lblid.Text))
-            ' With no branch prices, the record number resets to "00000" so the next Guardar
-            ' inserts a new price.
-            If DGVPrecios.Rows.Count = 0 Then
-                txtprecioventa.Text = ""
+            ' Binding the price grid loads its first row into the price fields, so the record
+            ' number resets to "00000" and the next Agregar inserts a new price unless a price row
+            ' is picked.
+            txtprecioventa.Text = ""
 
-                cboLocal.Text = ""
-                lblprec_id.Text = "00000"
-            End If
+            cboLocal.Text = ""
+            lblprec_id.Text = "00000"
             ' The record number is shown padded to five digits, for example 42 becomes "00042".
             ' Val still reads it back as 42.
             lblid.Text = Microsoft.VisualBasic.Right("00000" & lblid.Text, 5)
@@ -148,11 +147,11 @@ Public Class FrmCatalogo
             ' The insert takes no state argument, while the update below passes Estado. The stored
             ' procedure returns the new id, which is written back to lblid so a second save
             ' updates instead.
-            querykey = "'" & Codigo & "','" & Nombre & "','" & Descripcion & "'," & familiaID & "," & unidadID & "," & Precio & "," & Descto & ",'" & Area & "'"
+            querykey = "'" & Codigo & "','" & Nombre & "','" & Descripcion & "'," & familiaID & "," & unidadID & "," & Str(Precio) & "," & Str(Descto) & ",'" & Area & "'"
             id = ctrl.actualizaDato2("spCatalogo_insert " & querykey)
             lblid.Text = id
         Else
-            querykey = id & ",'" & Codigo & "','" & Nombre & "','" & Descripcion & "'," & familiaID & "," & unidadID & "," & Precio & "," & Descto & ",'" & Area & "','" & Estado & "'"
+            querykey = id & ",'" & Codigo & "','" & Nombre & "','" & Descripcion & "'," & familiaID & "," & unidadID & "," & Str(Precio) & "," & Str(Descto) & ",'" & Area & "','" & Estado & "'"
             ctrl.actualizaDato("spCatalogo_update " & querykey)
 
         End If
@@ -209,11 +208,11 @@ Public Class FrmCatalogo
         ' A price record number of 0 means a new price for this branch and dish. Otherwise that
         ' record is updated.
         If idp = 0 Then
-            SQL = xlocal & "," & idprd & "," & xprecio
+            SQL = xlocal & "," & idprd & "," & Str(xprecio)
             ctrl.actualizaDato("spPrecio_insert " & SQL)
 
         Else
-            SQL = idp & "," & xlocal & "," & idprd & "," & xprecio
+            SQL = idp & "," & xlocal & "," & idprd & "," & Str(xprecio)
             ctrl.actualizaDato("spPrecio_update " & SQL)
 
         End If

@@ -94,7 +94,7 @@ Public Class Frmguiasdespacho
             ' Obtener los valores de las celdas
             IDprod = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("Preg_id").Value)
             CantEntregada = Val(dgvDatos.Rows(e.RowIndex).Cells("cantEntregada").Value)
-            sql = "UPDATE Preguiadespacho SET preg_estado='Programado', preg_CantEntregada =" & CantEntregada & " WHERE preg_id=" & IDprod
+            sql = "UPDATE Preguiadespacho SET preg_estado='Programado', preg_CantEntregada =" & Str(CantEntregada) & " WHERE preg_id=" & IDprod
             cls.actualizaDato(sql)
 
             ' Actualizar directamente la columna de Estado

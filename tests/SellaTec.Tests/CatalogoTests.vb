@@ -34,7 +34,9 @@ Public Class CatalogoTests
             f.txtnombre.Text = nombre & " ESPECIAL"
             f.txtdescto.Text = "7.5"
             f.cbounidad.Text = "Unid"
-            f.btnguardar.PerformClick()
+            Using coma As New ComaDecimal()
+                f.btnguardar.PerformClick()
+            End Using
             Dim r = Consultar("Select Nombre, Descripcion, Familia, Unidad, Precio, Descto, Area, Estado From V_Catalogo Where cat_id=@p0", id).Rows(0)
             Assert.Equal({nombre & " ESPECIAL", "De prueba", "Pollos", "Unid", "0.00", "7.50", "COCINA", "Activo"}, r.ItemArray.Select(Function(v) CStr(v)).ToArray())
             ' La grilla se recarga tras cada Guardar y al buscar desde tres letras: los campos siguen la fila elegida y no sale ningún error.
@@ -52,9 +54,14 @@ Public Class CatalogoTests
             Dim id = NuevoPlato(f)
             f.TabControl1.SelectedTab = f.TabPage3
             f.cboLocal.Text = "Local Central" : f.txtprecioventa.Text = "20" : f.btnagregar.PerformClick()
+            ' Elegido otra vez el plato, el precio de otro local se agrega sin tocar el de la primera fila.
+            f.btnvertodos.PerformClick()
+            Elegir(f.dgvDatos, 0, CStr(id))
             f.cboLocal.Text = "AlmacenGeneral" : f.txtprecioventa.Text = "18" : f.btnagregar.PerformClick()
             Elegir(f.DGVPrecios, 1, "Local Central")
-            f.txtprecioventa.Text = "22.5" : f.btnagregar.PerformClick()
+            Using coma As New ComaDecimal()
+                f.txtprecioventa.Text = "22.5" : f.btnagregar.PerformClick()
+            End Using
             Dim precios = Function() String.Join(";", Consultar("Select nombrelocal, precio From V_Precios Where cat_id=@p0 Order by nombrelocal", id).Rows.Cast(Of DataRow).Select(Function(x) x(0) & "=" & x(1)))
             Assert.Equal("AlmacenGeneral=18.00;Local Central=22.50", precios())
             ' Quitar el precio de otro local se rechaza; el del propio local se quita tras confirmar.

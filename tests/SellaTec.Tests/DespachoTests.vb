@@ -68,9 +68,11 @@ Public Class DespachoTests
 
             Escribir(g.dgvDatos, "POLLO ENTERO", "CantSol", "5")
             Escribir(g.dgvDatos, "POLLO ENTERO", "Observa", "sin menudencia")
-            Escribir(g.dgvDatos, "GASEOSA INCA KOLA 1.5L", "CantSol", "6")
+            Using coma As New ComaDecimal()
+                Escribir(g.dgvDatos, "GASEOSA INCA KOLA 1.5L", "CantSol", "6,5")
+            End Using
             Dim lineas = Consultar("Select preg_prod_id, preg_cantSolicitado, preg_obs From Preguiadespacho Where preg_MovID=@p0 And preg_cantSolicitado>0 Order by preg_prod_id", id)
-            Assert.Equal({"1|5.000|sin menudencia", "4|6.000|"}, lineas.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
+            Assert.Equal({"1|5.000|sin menudencia", "4|6.500|"}, lineas.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
 
             g.ListCat.SelectedIndex = g.ListCat.FindStringExact("Bebida")
             Assert.Equal({"GASEOSA INCA KOLA 1.5L"}, Productos(g.dgvDatos))
@@ -101,7 +103,9 @@ Public Class DespachoTests
             Assert.Equal(stockGaseosa, f.dgvDatos.Rows(0).Cells("StockActual").Value)
             f.btnVerPedido.PerformClick()
             Escribir(f.dgvDatos, "POLLO ENTERO", "cantEntregada", "5")
-            Escribir(f.dgvDatos, "GASEOSA INCA KOLA 1.5L", "cantEntregada", "4")
+            Using coma As New ComaDecimal()
+                Escribir(f.dgvDatos, "GASEOSA INCA KOLA 1.5L", "cantEntregada", "4,5")
+            End Using
             Assert.Equal("Programado", Valor("Select preg_estado From Preguiadespacho Where preg_MovID=@p0 And preg_prod_id=4", id))
 
             f.btnGenerarguia.PerformClick()
@@ -110,7 +114,7 @@ Public Class DespachoTests
             Assert.Equal({"2", "1", "Atendido"}, mov.ItemArray.Select(Function(v) v.ToString()))
             Assert.Equal({"Atendido", "Atendido"}, f.dgvDatos.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Estado").Value)))
             Assert.Equal(pollo - 5, Stock(2, 1))
-            Assert.Equal(gaseosa - 4, Stock(2, 4))
+            Assert.Equal(gaseosa - 4.5, Stock(2, 4))
             Assert.Equal(local, Stock(1, 1))
             f.btnGenerarguia.PerformClick()
             Assert.Equal(pollo - 5, Stock(2, 1))

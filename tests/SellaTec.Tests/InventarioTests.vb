@@ -204,9 +204,11 @@ Public Class InventarioTests
             d.AlAbrir(Of SellaTec.FrmConteo)(
                 Sub(c)
                     c.lstalmacen.SelectedIndex = c.lstalmacen.FindStringExact("Local Central")
-                    Contar(c, "POLLO ENTERO|1", "7")
-                    Contar(c, "PAPA AMARILLA|2", "15")
-                    Contar(c, "POLLO ENTERO|1", "9")
+                    Using coma As New ComaDecimal()
+                        Contar(c, "POLLO ENTERO|1", "7,5")
+                        Contar(c, "PAPA AMARILLA|2", "15")
+                        Contar(c, "POLLO ENTERO|1", "9,25")
+                    End Using
                     filas = c.dgvConteo.Rows.Count
                     c.Close()
                 End Sub)
@@ -214,7 +216,7 @@ Public Class InventarioTests
             Assert.Single(d.Mensajes, Function(m) m.StartsWith("El producto ya tiene un conteo"))
             Assert.Equal(2, filas)
             Assert.Equal(2, bd.buscarDato("Select count(*) From ConteoProducto Where cont_alm_id=1 And cont_fecha='" & hoy & "'"))
-            Assert.Equal(9, bd.buscarDato("Select cont_conteo From ConteoProducto Where cont_alm_id=1 And cont_prod_id=1 And cont_fecha='" & hoy & "'"))
+            Assert.Equal(9.25, bd.buscarDato("Select cont_conteo From ConteoProducto Where cont_alm_id=1 And cont_prod_id=1 And cont_fecha='" & hoy & "'"))
         End Using
     End Sub
 
@@ -240,15 +242,17 @@ Public Class InventarioTests
     Public Sub ResultadoConteo_ResumenUnLocalTodosYExportar()
         Using d = Ingresar("Admin", "456", "Local Central")
             bd.actualizaDato("Delete ConteoProducto Where cont_fecha='" & hoy & "'")
-            bd.actualizaDato("spConteo_insert 'Local Central','" & hoy & "',2,7")
+            bd.actualizaDato("spConteo_insert 'Local Central','" & hoy & "',2,7.5")
             bd.actualizaDato("spConteo_insert 'AlmacenGeneral','" & hoy & "',2,90")
             Dim saldo = Stock(1, 2)
             Principal.KardexProductoToolStripMenuItem.PerformClick()
             Dim k = MyProject.Forms.FrmKardex
             k.cboAlmacen.Text = "Local Central"
             k.btnSaldos.PerformClick()
-            k.btnCrearResumen.PerformClick()
-            Assert.Equal(saldo - 7, bd.buscarDato("Select cont_faltante From ConteoProducto Where cont_alm_id=1 And cont_saldo=" & saldo))
+            Using coma As New ComaDecimal()
+                k.btnCrearResumen.PerformClick()
+            End Using
+            Assert.Equal(saldo - 7.5, bd.buscarDato("Select cont_faltante From ConteoProducto Where cont_alm_id=1 And cont_saldo=" & saldo))
             Dim uno As List(Of String) = Nothing, todos As List(Of String) = Nothing, csv As String() = Nothing
             d.AlAbrir(Of SellaTec.FrmConteoResultado)(
                 Sub(r)
@@ -265,7 +269,7 @@ Public Class InventarioTests
                     r.Close()
                 End Sub)
             k.btnverresumen.PerformClick()
-            Assert.Equal({"Local Central:7:" & saldo & ":" & (saldo - 7)}, uno)
+            Assert.Equal({"Local Central:7.5:" & saldo & ":" & (saldo - 7.5)}, uno)
             Assert.Equal({"AlmacenGeneral:90:" & Stock(2, 2) & ":" & (Stock(2, 2) - 90), uno(0)}, todos)
             Assert.Equal("Almacen,Codigo,Producto,Conteo,Saldo,Faltante", csv(0))
             Assert.Equal(3, csv.Length)

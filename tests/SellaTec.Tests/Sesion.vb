@@ -136,6 +136,20 @@ Public Module Sesion
 
 End Module
 
+''' <summary>Mientras dura, el hilo usa una cultura con coma decimal (es-ES), como un Windows en español.</summary>
+Public Class ComaDecimal
+    Implements IDisposable
+    ReadOnly antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = antes
+    End Sub
+End Class
+
 ''' <summary>Base de las clases de prueba que abren pantallas: al final de cada prueba cierra todo.</summary>
 Public MustInherit Class PruebaDePantallas
     Implements IDisposable
