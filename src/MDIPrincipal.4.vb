@@ -39,7 +39,7 @@ Partial Public Class MDIPrincipal
             MsgBox("No hay Serie disponible para su local ", MsgBoxStyle.Critical, "E R R O R") : Exit Sub
         End If
         Dim dirV() As String = cbodircli.Text.Split("|"c)
-        Dim dir_id As Integer = dirV(0)
+        Dim dir_id As Integer = Val(dirV(0))
         tipidoc = 5 '"NOTA DE VENTA"
 
         If optefectivo.Checked = True Then
@@ -180,7 +180,7 @@ Partial Public Class MDIPrincipal
                 End If
                 v_squery = "Select sum(Importe) from V_DTPedidos Where ped_id=" & ped_id
                 totalPedido = ctrl.buscarDato(v_squery)
-                subtotal = Math.Round(totalPedido / 1.105)
+                subtotal = Math.Round(totalPedido / 1.105, 2)
                 igv = Math.Round((subtotal * 0.105), 2)
                 lbltotal.Text = totalPedido
                 lblsubtotal.Text = subtotal

@@ -146,7 +146,7 @@ Public Class PedidosTests
             p.VerPedido.PerformClick()
             Assert.True(p.grpPedido.Visible)
             Assert.Equal(2, p.lstVdetalle.Items.Count)
-            Assert.Equal("38", p.lbltotal.Text)
+            Assert.Equal({"38", "34.39", "3.61"}, {p.lbltotal.Text, p.lblsubtotal.Text, p.lblIgv.Text})
             Agregar(p.btnPollos, "1 POLLO A LA BRASA", p.btn1)     ' 62.00, con descuento 55.80
             p.chkDescto.Checked = True
             p.btnGuardar.PerformClick()
@@ -156,6 +156,14 @@ Public Class PedidosTests
             Assert.Equal(cuantos, Valor("Select count(*) From Pedidos"))
             Dim lineas = Consultar("Select dtp_cat_id, dtp_importe From DTPEDIDOS Where dtp_ped_id=@p0 Order by dtp_cat_id", id)
             Assert.Equal({"1|55.80", "5|10.00", "7|28.00"}, lineas.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
+            ' Sin dirección elegida el pedido se guarda con la dirección 0.
+            p.BtnPedido.PerformClick()
+            p.txtTelefono.Text = "987654321"
+            Disparar(p.txtTelefono, "OnKeyDown", Enter)
+            p.cbodircli.Text = ""
+            Agregar(p.btncarta, "LOMO SALTADO", p.btn1)
+            p.btnGuardar.PerformClick()
+            Assert.Equal(0, CInt(Valor("Select ped_dir_id From Pedidos Where ped_id=@p0", CLng(p.lbl_ped_id.Text))))
         End Using
     End Sub
 
