@@ -68,7 +68,7 @@ Public Class FrmEnvioDocsSunat
 
             Dim objReader As New System.IO.StreamReader(rutafile)
             Dim stringtext As String = objReader.ReadToEnd
-            Dim bytes() As Byte = System.Text.Encoding.Default.GetBytes(stringtext)
+            Dim bytes() As Byte = System.Text.Encoding.UTF8.GetBytes(stringtext)
             Dim message As String = System.Text.Encoding.UTF8.GetString(bytes)
 
             objReader.Dispose()
@@ -106,9 +106,9 @@ Public Class FrmEnvioDocsSunat
         lblmensaje.Text = response
         ' Checked before Substring, because sendTxt returns Nothing for an empty path.
         If response Is Nothing Then Exit Sub
-        ' A reply whose first five characters read "error" in any case is stored whole as the
-        ' failure status.
-        If response.Substring(0, 5).ToUpper <> "ERROR" Then
+        ' A reply whose first five characters read "error" in any case, or that has no QR marker
+        ' (an empty or other error body), is stored whole as the failure status.
+        If Microsoft.VisualBasic.Left(response, 5).ToUpper <> "ERROR" And InStr(response, "cadena_para_codigo_qr|") > 0 Then
 
             ' InStr is 1-based and the length includes fin, so the trailing "=" is kept. With the
             ' marker at 1 and "=||" at 40, ini is 23 and Mid takes characters 23 to 40.

@@ -208,8 +208,8 @@ Public Class FrmopcionesPedido
         Dim montof1 As Double
         If optotrasformas.Checked Then
             ' Val always reads '.' as the decimal point and stops at the first character it cannot
-            ' read, so "12,50" counts as 12. The sum must equal the total exactly as a Double.
-            If Val(txtmonto1.Text) + Val(txtmonto2.Text) <> xtotal Then
+            ' read, so "12,50" counts as 12. The sum must equal the total to the cent.
+            If Math.Round(Val(txtmonto1.Text) + Val(txtmonto2.Text), 2) <> Math.Round(xtotal, 2) Then
                 MsgBox("Los montos detallados no coinciden con el monto a pagar", vbCritical, "E R R O R")
                 Return
             End If
@@ -397,10 +397,9 @@ Public Class FrmopcionesPedido
             Dim sTxt As System.IO.StreamReader
             sTxt = New System.IO.StreamReader(rutafile)
             Dim datos As String = sTxt.ReadToEnd
-            ' StreamReader has already decoded the file. Turning it into Default code-page bytes
-            ' and reading those as UTF-8 leaves ASCII text unchanged, but non-ASCII characters
-            ' come out differently on each machine code page.
-            Dim srcBytes As [Byte]() = System.Text.Encoding.Default.GetBytes(datos)
+            ' StreamReader has already decoded the file; its UTF-8 bytes read back as UTF-8 give
+            ' the same text, accents and ñ included.
+            Dim srcBytes As [Byte]() = System.Text.Encoding.UTF8.GetBytes(datos)
             Dim datos2 As String = System.Text.Encoding.UTF8.GetString(srcBytes)
             Dim postxt = datos2
             sTxt.Dispose()
@@ -413,8 +412,8 @@ Public Class FrmopcionesPedido
                 client.Headers.Add(HttpRequestHeader.Authorization, ("Token token=" & token))
                 Dim response = client.UploadString(ruta, "POST", jsonEnviar)
                 resp = response
-                ' The response must be at least 5 characters long for Substring(0, 5) to succeed.
-                If resp.Substring(0, 5).ToUpper() = "ERROR" Then
+                ' A reply that starts with "error", or has no QR marker, is not an accepted document.
+                If Microsoft.VisualBasic.Left(resp, 5).ToUpper() = "ERROR" Or InStr(resp, "cadena_para_codigo_qr|") = 0 Then
                     myReader = False
                 Else
                     myReader = True
@@ -775,7 +774,7 @@ Public Class FrmopcionesPedido
             cboof2.Visible = False
             txtmonto1.Visible = False
             txtmonto2.Visible = False
-            grupootrasformas.Visible = True
+            grupootrasformas.Visible = False
         End If
     End Sub
 

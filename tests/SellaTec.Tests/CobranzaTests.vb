@@ -27,6 +27,25 @@ Public Class CobranzaTests
         Return IO.File.ReadAllText(ConfigurationManager.AppSettings("CarpetaFacturador") & ruc & "-" & serie & "-" & Right("00000000" & nro, 8) & ".txt")
     End Function
 
+    ' Un OSE de una sola respuesta: contesta 200 con el cuerpo dado; devuelve su dirección. El anterior se cierra.
+    Private Shared ose As Net.HttpListener
+    Private Shared Function OseQueResponde(cuerpo As String) As String
+        If ose IsNot Nothing Then ose.Close()
+        Dim l As New Net.HttpListener()
+        ose = l
+        l.Prefixes.Add("http://127.0.0.1:8099/")
+        l.Start()
+        l.BeginGetContext(
+            Sub(ar)
+                Dim c = l.EndGetContext(ar)
+                Dim b = Text.Encoding.UTF8.GetBytes(cuerpo)
+                c.Response.ContentLength64 = b.Length
+                c.Response.OutputStream.Write(b, 0, b.Length)
+                c.Response.Close()
+            End Sub, Nothing)
+        Return "http://127.0.0.1:8099/api/v1/sellatec"
+    End Function
+
     Private Shared Function Fila(sql As String, ParamArray valores() As Object) As String()
         Return Consultar(sql, valores).Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray()
     End Function
@@ -116,11 +135,13 @@ Public Class CobranzaTests
         End Using
     End Sub
 
-    ' "Otras formas": los montos deben sumar el total (el segundo puede quedar vacío); sin boleta ni factura es proforma.
+    ' "Otras formas": los montos deben sumar el total al céntimo; sin boleta ni factura es proforma.
+    ' Pedido de 30.60: 1/2 POLLO A LA BRASA (cat 2) a precio de descuento.
     <Fact>
     Public Sub CobrarProforma_OtrasFormasDebenSumarElTotal()
         Using d = Ingresar("Admin", "456", "Local Central", New Dialogos(DialogResult.OK, DialogResult.Yes))
-            Dim id = NuevoPedido(4, 4, 7), nro = Siguiente("P001")
+            Dim id = NuevoPedido(4, 4), nro = Siguiente("P001")
+            Consultar("Exec spDTPedidos_insert @p0,2,1,34,'Nuevo',30.60,3.40", id)
             Opciones(d, Principal.btnConsulta, id,
                 Sub(f)
                     f.btncobrarmesa.PerformClick()
@@ -129,12 +150,13 @@ Public Class CobranzaTests
                     f.txtmonto1.Text = "20"
                     f.txtmonto2.Text = "5"
                     f.btncobrar.PerformClick()
-                    f.txtmonto1.Text = "28"
-                    f.txtmonto2.Text = ""
+                    f.cboof2.SelectedItem = "Efectivo"
+                    f.txtmonto1.Text = "30.4"
+                    f.txtmonto2.Text = "0.2"
                     f.btncobrar.PerformClick()
                 End Sub)
             Assert.Equal({"Los montos detallados no coinciden con el monto a pagar", "Esta seguro de generar el pago al Pedido ?"}, d.Mensajes)
-            Assert.Equal({"P001", nro, "3", "6", "3", "0", "28.00", "0.00", "1"},
+            Assert.Equal({"P001", nro, "3", "6", "3", "1", "30.40", "0.20", "1"},
                          Fila("Select cob_serie, cob_corre, cob_tpdoc_id, cob_fpago_id, cob_fpago1_id, cob_fpago2_id, cob_monto1, cob_monto2, cob_cli_id From Cobranza Where cob_ped_id=@p0", id))
             Assert.Equal({"Cobrado", "Cancelado", "6"}, Fila("Select ped_estadoV, ped_estadoP, ped_fpago_id From Pedidos Where ped_id=@p0", id))
             Assert.Equal(0, CInt(Valor("Select count(*) From NUBEFACT Where Estado=@p0", id.ToString())))
@@ -145,12 +167,15 @@ Public Class CobranzaTests
     <Fact>
     Public Sub CobrarConBoleta_OseRechazaONoResponde()
         Using d = Ingresar("Admin", "456", "Local Central")
-            Dim rechazado = NuevoPedido(4, 4, 7), caido = NuevoPedido(4, 4, 5), desde = Now
+            Dim rechazado = NuevoPedido(4, 4, 7), caido = NuevoPedido(4, 4, 5), json = NuevoPedido(4, 4, 7), desde = Now
             modgen.tokenApi = "token-vencido"
             Opciones(d, Principal.btnConsulta, rechazado, Boleta)
             modgen.rutaApi = "http://127.0.0.1:9/api/v1/sellatec"
             Opciones(d, Principal.btnConsulta, caido, Boleta)
-            Assert.Equal({"No se llego a enviar el Documento", "No se llego a enviar el Documento"}, d.Mensajes)
+            modgen.rutaApi = OseQueResponde("{""success"":false}")
+            Opciones(d, Principal.btnConsulta, json, Boleta)
+            Assert.Equal({"No se llego a enviar el Documento", "No se llego a enviar el Documento", "No se llego a enviar el Documento"}, d.Mensajes)
+            Assert.Equal("TXT", Valor("Select cob_estado From Cobranza Where cob_ped_id=@p0", json))
             Assert.Equal({"TXT", "errors|El token enviado no es valido|" & vbCrLf},
                          Fila("Select cob_estado, cob_estadoSunat From Cobranza Where cob_ped_id=@p0", rechazado))
             Dim cob = Fila("Select cob_estado, cob_estadoSunat, cob_corre From Cobranza Where cob_ped_id=@p0", caido)
@@ -199,6 +224,14 @@ Public Class CobranzaTests
             Assert.Equal("OCURRRIO PROBLEMAS DE ENVIO A OSE", d.UltimoMensaje)
             Assert.StartsWith("ERROR: ", mensajes(3))
             Assert.Equal({"TXT", mensajes(3)}, estado())
+            ' Una respuesta sin la cadena del QR (otro cuerpo de error, o vacío) se guarda como el error.
+            For Each cuerpo In {"{""success"":false}", ""}
+                modgen.rutaApi = OseQueResponde(cuerpo)
+                d.AlAbrir(reenviar)
+                Principal.EnviarDocumentosSUNATToolStripMenuItem.PerformClick()
+                Assert.Equal({"TXT", cuerpo}, estado())
+            Next
+            Assert.Equal(3, d.Mensajes.Where(Function(m) m = "OCURRRIO PROBLEMAS DE ENVIO A OSE").Count())
         End Using
     End Sub
 
