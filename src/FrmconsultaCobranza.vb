@@ -169,7 +169,7 @@ Public Class FrmconsultaCobranza
         e.Graphics.DrawString("CLIENTE :" + " " + cliente, fuente2, System.Drawing.Brushes.Black, posicion, startyY + 150)
 
         e.Graphics.DrawString("FORMA PAGO : " + "CONTADO", fuente2, System.Drawing.Brushes.Black, posicion, startyY + 170)
-        e.Graphics.DrawString("FECHA : " & Format(Date.Now, "dd/MM/yyyy") & "                 HORA : " & Format(DateTime.Now, " HH:mm:ss"), fuente, System.Drawing.Brushes.Black, posicion, startyY + 185)
+        e.Graphics.DrawString("FECHA : " & Format(dtcabecera(0)(2), "dd/MM/yyyy") & "                 HORA : " & Format(dtcabecera(0)(2), " HH:mm:ss"), fuente, System.Drawing.Brushes.Black, posicion, startyY + 185)
         ' This resets to an absolute position, so the item table always starts at y=215 (185+30)
         ' whatever height the header lines above took.
         startyY = 185

@@ -238,10 +238,13 @@ Public Class CobranzaTests
     <Fact>
     Public Sub ConsultaCobranza_ListaReimprimeYExporta()
         Using d = Ingresar("Admin", "456", "Local Central")
-            Dim id = NuevoPedido(4, 4, 7, 5), nro = CobradoConBoleta(id), desde = Now
+            Dim id = NuevoPedido(4, 4, 7, 5), nro = CobradoConBoleta(id), desde = Now, ayer = Today.AddDays(-1).AddHours(10)
+            ' Una venta de ayer: el ticket reimpreso lleva la fecha del documento.
+            Consultar("Update Cobranza Set cob_fechaReg=@p1 Where cob_ped_id=@p0", id, ayer)
             Principal.ConsultaCobranzaToolStripMenuItem.PerformClick()
             Dim f = MyProject.Forms.FrmconsultaCobranza
             f.cbolocal.SelectedItem = "Local Central"
+            f.dtFecha1.Value = ayer.Date
             f.btnconsultar.PerformClick()
             Dim fila = f.DgvDatos.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells("NroVenta").Value.ToString() = id.ToString())
             Assert.Equal({"B001", nro, "Boleta Electronica", "38.00"},
@@ -251,6 +254,7 @@ Public Class CobranzaTests
             Dim ticket = TextoPdf("TICKETS", desde, "NRO. DOC: B001-" & nro & vbLf)
             Assert.Contains("BOLETA ELECTRONICA", ticket)
             Assert.Contains("Medio de Pago: Efectivo", ticket)
+            Assert.Matches("FECHA : " & Format(ayer, "dd/MM/yyyy") & " +HORA : +10:00:00", ticket)
             Assert.Contains("LOMO SALTADO", ticket)
 
             f.btnexportar.PerformClick()
