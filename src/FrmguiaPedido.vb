@@ -149,7 +149,7 @@ Public Class FrmguiaPedido
 
         If e.ColumnIndex = dgvDatos.Columns("Observa").Index Then
             Dim xid = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("Preg_id").Value)
-            Dim xobs As String = dgvDatos.Rows(e.RowIndex).Cells("Observa").Value
+            Dim xobs As String = "" & dgvDatos.Rows(e.RowIndex).Cells("Observa").Value
             Dim cads As String = "UPDATE Preguiadespacho SET preg_obs ='" & Replace(xobs, "'", "''") & "' WHERE preg_id=" & xid
             cls.actualizaDato(cads)
             dgvDatos.Rows(e.RowIndex).Cells("Estado").Value = "Pedido"
