@@ -5,7 +5,7 @@ Public Class FrmKardex
     Private Sub btnObtenr_Click(sender As Object, e As EventArgs) Handles btnObtenr.Click
         Try
             ' Entries come from Autocompletar as "name|id", so index 1 holds the product id; text
-            ' without "|" throws here and the Catch below ends the click with nothing shown.
+            ' without "|" throws here and the Catch below shows the error.
             Dim articulo() As String = Me.txtProducto.Text.Split("|")
             txtProd_id.Text = articulo(1)
             Dim producto As Integer = Val(txtProd_id.Text)
@@ -25,7 +25,7 @@ Public Class FrmKardex
 
             LblSaldo.Text = "SALDO ACT: " & cls.buscarDatostr("spStockArt " & almacen & "," & producto)
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbCritical, "Error")
         End Try
     End Sub
     Private Sub FrmKardex_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -67,15 +67,15 @@ Public Class FrmMovInventario
         Dim Fecha As String = DgvGuiaSalida.Item(1, DgvGuiaSalida.CurrentCell.RowIndex).Value
         Dim Motivo As String = DgvGuiaSalida.Item(2, DgvGuiaSalida.CurrentCell.RowIndex).Value
         Dim Origen As String = DgvGuiaSalida.Item(3, DgvGuiaSalida.CurrentCell.RowIndex).Value
-        ' Concatenating with "" turns an empty Destino cell into an empty string, so the
-        ' assignments below get text.
+        ' Concatenating with "" turns an empty Destino, Observacion, Numdoc or Agrupacion cell into
+        ' an empty string, so the assignments below get text.
         Dim Destino As String = "" & DgvGuiaSalida.Item(4, DgvGuiaSalida.CurrentCell.RowIndex).Value
-        Dim Observacion As String = DgvGuiaSalida.Item(5, DgvGuiaSalida.CurrentCell.RowIndex).Value
+        Dim Observacion As String = "" & DgvGuiaSalida.Item(5, DgvGuiaSalida.CurrentCell.RowIndex).Value
         Dim Estado As String = DgvGuiaSalida.Item(6, DgvGuiaSalida.CurrentCell.RowIndex).Value
         Dim TipoinvId As String = DgvGuiaSalida.Item(7, DgvGuiaSalida.CurrentCell.RowIndex).Value
         Dim TM As String = DgvGuiaSalida.Item(8, DgvGuiaSalida.CurrentCell.RowIndex).Value
-        Dim Numdoc As String = DgvGuiaSalida.Item(9, DgvGuiaSalida.CurrentCell.RowIndex).Value
-        Dim Agrupa As String = DgvGuiaSalida.Item(10, DgvGuiaSalida.CurrentCell.RowIndex).Value
+        Dim Numdoc As String = "" & DgvGuiaSalida.Item(9, DgvGuiaSalida.CurrentCell.RowIndex).Value
+        Dim Agrupa As String = "" & DgvGuiaSalida.Item(10, DgvGuiaSalida.CurrentCell.RowIndex).Value
         Try
             ' Formulario is "TRASLADOS" only after Mis Traslados was pressed, so those rows open
             ' the transfer detail. On load it is still unset, so rows open the movement form.
@@ -111,10 +111,12 @@ Public Class FrmMovInventario
             End If
 
         Catch ex As Exception
+            MsgBox(Err.Description)
         End Try
     End Sub
 
     Private Sub BtnEliminar_Click(sender As Object, e As EventArgs) Handles BtnEliminar.Click
+        If DgvGuiaSalida.CurrentCell Is Nothing Then Exit Sub
         Dim tipoinv As Integer = DgvGuiaSalida("TipoInvId", DgvGuiaSalida.CurrentCell.RowIndex).Value
         Dim CODIGO As String
         Dim Estado As String
@@ -132,6 +134,7 @@ Public Class FrmMovInventario
         ' The stored procedure runs and the grid reloads only on Yes.
         If resp = vbYes Then
             cls.actualizaDato(cad)
+            Formulario = "MOVIS"
             VerMovis()
         End If
 

@@ -6,6 +6,7 @@ Public Class FrmCatalogo
         lblproducto.Text = "Producto Nuevo"
         txtcodigo.Text = ""
         txtnombre.Text = ""
+        Txtdescripcion.Text = ""
         txtdescto.Text = ""
         ' txtprecio is read-only, so a new dish always starts with a reference price of 0.
         txtprecio.Text = 0
@@ -275,7 +276,7 @@ Public Class FrmCatalogo
             End If
 
         Catch ex As Exception
-
+            MsgBox(Err.Description)
         End Try
 
     End Sub
@@ -339,7 +340,7 @@ Public Class FrmCatalogo
 
 
         Catch ex As Exception
-
+            MsgBox(Err.Description)
         End Try
 
     End Sub

@@ -122,6 +122,12 @@ Public Class InventarioTests
             Assert.Equal(0, Registrar(d, Movimientos("Local Central").btnagregarinput, "Devolucion", ""))
             Assert.Contains("No hay detalles para guardar", d.Mensajes)
             Assert.Equal(antes, bd.buscarDato(cuenta))
+            ' Con la lista vacía, Eliminar no hace nada.
+            Dim mov = Movimientos("Local Central")
+            mov.dtfecha.Value = New Date(2001, 1, 1)
+            mov.btnVermovis.PerformClick()
+            mov.BtnEliminar.PerformClick()
+            Assert.Equal(antes, bd.buscarDato(cuenta))
         End Using
     End Sub
 
