@@ -90,7 +90,7 @@ Public Class FrmProducto
             CboClase.Text = dataproducto.Item(5, dataproducto.CurrentCell.RowIndex).Value
             ' Trim lets a padded stored value still match "Si".
             If Trim(ctrlstock) = "Si" Then optSi.Checked = True Else OptNo.Checked = True
-            If IsMarca = 1 Then optMarcaSI.Checked = True Else Me.OptMarcaNo.Checked = False
+            If IsMarca = 1 Then optMarcaSI.Checked = True Else Me.OptMarcaNo.Checked = True
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try

@@ -142,6 +142,7 @@ Public Class Frmclientefact
     End Sub
 
     Private Sub btnNuevo_Click(sender As Object, e As EventArgs) Handles btnNuevo.Click
+        lblcli_id.Text = "0"
         txtRucDni.Text = ""
         txtCliente.Text = ""
         txtdir.Text = ""

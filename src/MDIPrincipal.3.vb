@@ -316,7 +316,7 @@ Partial Public Class MDIPrincipal
         ' The address list is reloaded after the dialog closes so a newly added address can be
         ' chosen.
         sql = "Select DireccionBusqueda From V_DireccionCli " &
-            "Where dir_cli_id=" & Val(lblcli_id.Text)
+            "Where Estado='Activo' And dir_cli_id=" & Val(lblcli_id.Text)
 
         ctrl.LlenarCBO(cbodircli, sql)
     End Sub

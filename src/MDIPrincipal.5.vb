@@ -48,7 +48,7 @@ Partial Public Class MDIPrincipal
                 Dim encontrada As Boolean = PrinterSettings.InstalledPrinters.Cast(Of String).Any(Function(x) x.ToLower().Contains(impresoraNombre.ToLower()))
 
                 If encontrada Then
-                    print.PrinterSettings.PrinterName = impresoraNombre
+                    print.PrinterSettings.PrinterName = PrinterSettings.InstalledPrinters.Cast(Of String).First(Function(x) x.ToLower().Contains(impresoraNombre.ToLower()))
                     LblImpresora.Text = "HORNO"
                 Else
                     print.PrinterSettings.PrinterName = New PrinterSettings().PrinterName ' Impresora predeterminada
@@ -113,7 +113,7 @@ Partial Public Class MDIPrincipal
 
         Dim j As Integer = 0
 
-        Dim n0 As Byte
+        Dim n0 As Integer
 
         ' This branch depends on LblImpresora.Text, which imprimirAreProd sets before each
         ' Print(). "COCINA" lists only NUEVO rows for COCINA or HORNO+COCINA. Any other value
@@ -139,9 +139,8 @@ Partial Public Class MDIPrincipal
 
                     e.Graphics.DrawString("(" & items.SubItems(7).Text & ")", sFont, Brushes.Black, New RectangleF(x + 10, y + 10, 285, 40), sinRecorte)
 
-                    ' n0 is a Byte, so a note over 255 characters overflows here. Row height
-                    ' follows note length: under 45 characters 20, under 100 characters 30,
-                    ' otherwise 45.
+                    ' Row height follows note length: under 45 characters 20, under 100
+                    ' characters 30, otherwise 45.
                     n0 = Len(items.SubItems(7).Text)
 
 
@@ -273,7 +272,7 @@ Partial Public Class MDIPrincipal
 
         Dim j As Integer = 0
 
-        Dim n0 As Byte
+        Dim n0 As Integer
         Dim dcto As Double
 
         'Imprime detalles

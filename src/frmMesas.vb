@@ -16,6 +16,8 @@ Public Class frmMesas
 
         sSql = "Select mesa_nro,Mesa_psx,mesa_psy,mesa_estado from Mesas Where mesa_loc_id=1"
         dts = ctrl.LlenarDT(sSql)
+        ' Showing the tables again replaces the buttons instead of stacking a second set.
+        Me.GrpMesas.Controls.Clear()
 
         For i = 0 To dts.Rows.Count - 1
             If dts.Rows.Count > 0 Then

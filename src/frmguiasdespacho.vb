@@ -172,7 +172,7 @@ Public Class Frmguiasdespacho
         ' Only AtendidoConforme stops the post. Any other state, including the Atendido written
         ' below, lets it continue.
         If moviestado = "AtendidoConforme" Then
-            lblpreg_id.Text = moviestado
+            lblestado.Text = moviestado
             MsgBox("Este Pedido ya fue atendido en sistema,si desea hacer una nueva solicitud vaya al control de Movimientos", MsgBoxStyle.Critical, "E R R O R")
             Exit Sub
         End If

@@ -171,6 +171,13 @@ Public Class DespachoTests
             Assert.Equal(gaseosa + 4, Stock(1, 4))
             MyProject.Forms.FrmguiaPedido.btnConfirmar.PerformClick()
             Assert.Equal(pollo + 5, Stock(1, 1))
+            ' Generar la guía de un pedido conforme se rechaza y la guía sigue en su pedido.
+            Listar("Local Central", id).btnAtenderpedido.PerformClick()
+            Dim f = MyProject.Forms.Frmguiasdespacho
+            f.btnVerPedido.PerformClick()
+            f.btnGenerarguia.PerformClick()
+            Assert.StartsWith("Este Pedido ya fue atendido", d.UltimoMensaje)
+            Assert.Equal({id.ToString(), "AtendidoConforme"}, {f.lblpreg_id.Text, f.lblestado.Text})
         End Using
     End Sub
 

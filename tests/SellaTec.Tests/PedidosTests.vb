@@ -223,6 +223,7 @@ Public Class PedidosTests
             d.AlAbrir(Of frmMesas)(
                 Sub(f)
                     f.btnvermesas.PerformClick()
+                    f.btnvermesas.PerformClick()
                     botones = f.GrpMesas.Controls.OfType(Of Button)().Select(Function(b) b.Text).ToList()
                     Dim m = f.GrpMesas.Controls.OfType(Of Button)().First(Function(b) b.Text = "Mesa 2")
                     Disparar(m, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
