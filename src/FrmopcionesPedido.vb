@@ -253,9 +253,9 @@ Public Class FrmopcionesPedido
             ' The values must follow the parameter order of spCobranza_insert: pedido, forma de
             ' pago, tipo de documento, serie, total, usuario, local, cliente, establecimiento, f1,
             ' f2, montof1, montof2. f1, f2 and the montos stay 0 unless "Otras Formas" is chosen.
-            ' Doubles are written with the current culture's decimal separator.
-            sSql = idP & "," & fpago_id & "," & TipoDocumentOid & ",'" & SerieTicket & "'," & xtotal & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
-            sSql = sSql & f1 & "," & f2 & "," & montof1 & "," & montof2
+            ' Str writes the Doubles with a decimal point whatever the culture.
+            sSql = idP & "," & fpago_id & "," & TipoDocumentOid & ",'" & SerieTicket & "'," & Str(xtotal) & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
+            sSql = sSql & f1 & "," & f2 & "," & Str(montof1) & "," & Str(montof2)
             IdCobranza = ctrl.actualizaDato2("spCobranza_insert " & sSql)
 
             ' By this point the Cobranza row already exists. If the text file or the send fails
@@ -291,8 +291,8 @@ Public Class FrmopcionesPedido
                 MsgBox("NO existe Codigo de Cliente", vbCritical, "E R R O R")
                 Return
             End If
-            sSql = idP & "," & fpago_id & "," & TipoDocumentOid & ",'" & SerieTicket & "'," & xtotal & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
-            sSql = sSql & f1 & "," & f2 & "," & montof1 & "," & montof2
+            sSql = idP & "," & fpago_id & "," & TipoDocumentOid & ",'" & SerieTicket & "'," & Str(xtotal) & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
+            sSql = sSql & f1 & "," & f2 & "," & Str(montof1) & "," & Str(montof2)
             IdCobranza = ctrl.actualizaDato2("spCobranza_insert " & sSql)
 
             GeneraTXT(idP, SerieTicket, IdCobranza) 'Generamos el archivo Txt para enviar a la Sunat
@@ -327,8 +327,8 @@ Public Class FrmopcionesPedido
                 sClifacid = 1
             End If
             'ejecutamos la grabacion del ticket-factura
-            sSql = idP & "," & fpago_id & "," & TipoDocumentOid & ",'" & SerieTicket & "'," & xtotal & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
-            sSql = sSql & f1 & "," & f2 & "," & montof1 & "," & montof2
+            sSql = idP & "," & fpago_id & "," & TipoDocumentOid & ",'" & SerieTicket & "'," & Str(xtotal) & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
+            sSql = sSql & f1 & "," & f2 & "," & Str(montof1) & "," & Str(montof2)
             IdCobranza = ctrl.actualizaDato2("spCobranza_insert " & sSql)
             'actualizamos el Estado del Pedido a cobrado y estadoP a cancelado
             sSql = "UPDATE PEDIDOS SET ped_estadoP='Cancelado',ped_fpago_id=" & fpago_id & ",  ped_estadoV='Cobrado',ped_loc_id=" & xloc_id & ",ped_us_id=" & xus_id & " where ped_id=" & idP

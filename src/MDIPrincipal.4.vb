@@ -78,9 +78,9 @@ Partial Public Class MDIPrincipal
 
             cantidadDesct = precio - IcbperUnit
             If aplicadescto = 0 Then
-                v_sdetalle = (ped_id & "," & piti & "," & cantidad & "," & precio & ",'" & Fcobro & "'")
+                v_sdetalle = (ped_id & "," & piti & "," & Str(cantidad) & "," & Str(precio) & ",'" & Fcobro & "'")
             Else
-                v_sdetalle = (ped_id & "," & piti & "," & cantidad & "," & precio & ",'" & Fcobro & "'," & IcbperUnit & "," & cantidadDesct)
+                v_sdetalle = (ped_id & "," & piti & "," & Str(cantidad) & "," & Str(precio) & ",'" & Fcobro & "'," & Str(IcbperUnit) & "," & Str(cantidadDesct))
             End If
             ctrl.actualizaDato("spDTPedidos_insert " & v_sdetalle)
         Next

@@ -153,7 +153,9 @@ Public Class CobranzaTests
                     f.cboof2.SelectedItem = "Efectivo"
                     f.txtmonto1.Text = "30.4"
                     f.txtmonto2.Text = "0.2"
-                    f.btncobrar.PerformClick()
+                    Using coma As New ComaDecimal()
+                        f.btncobrar.PerformClick()
+                    End Using
                 End Sub)
             Assert.Equal({"Los montos detallados no coinciden con el monto a pagar", "Esta seguro de generar el pago al Pedido ?"}, d.Mensajes)
             Assert.Equal({"P001", nro, "3", "6", "3", "1", "30.40", "0.20", "1"},

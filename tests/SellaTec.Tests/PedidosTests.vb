@@ -149,7 +149,9 @@ Public Class PedidosTests
             Assert.Equal({"38", "34.39", "3.61"}, {p.lbltotal.Text, p.lblsubtotal.Text, p.lblIgv.Text})
             Agregar(p.btnPollos, "1 POLLO A LA BRASA", p.btn1)     ' 62.00, con descuento 55.80
             p.chkDescto.Checked = True
-            p.btnGuardar.PerformClick()
+            Using coma As New ComaDecimal()
+                p.btnGuardar.PerformClick()
+            End Using
             Assert.Equal("Desea Imprimir el Documento?", d.UltimoMensaje)
             Dim ped = Consultar("Select ped_nrodoc, ped_monto, ped_aplicadescto From Pedidos Where ped_id=@p0", id).Rows(0)
             Assert.Equal({nro.ToString(), "93.80", "1"}, ped.ItemArray.Select(Function(v) v.ToString()))
