@@ -308,7 +308,7 @@ Public Class FrmCatalogo
         xinsumo = cboproductos.Text
         xcant = Val(txtcantidad.Text)
         xiding = ctrl.buscarDato("Select prod_id From Producto where prod_nombre='" & Replace(xinsumo, "'", "''") & "'")
-        SQL = xidreceta & "," & xidcat & "," & xiding & "," & xcant
+        SQL = xidreceta & "," & xidcat & "," & xiding & "," & Str(xcant)
         ctrl.actualizaDato("spReceta_Insert " & SQL)
         VerReceta()
         ' This resets the label so the next add starts from record 0 again.

@@ -83,7 +83,9 @@ Public Class CatalogoTests
             Dim id = NuevoPlato(f)
             f.TabControl1.SelectedTab = f.TabPage2
             f.cboproductos.Text = "PAPA AMARILLA" : f.txtcantidad.Text = "0.35"
-            f.btnagregarinsumo.PerformClick()
+            Using coma As New ComaDecimal()
+                f.btnagregarinsumo.PerformClick()
+            End Using
             Dim receta = Function() Consultar("Select Insumo, Cantidad, Unidad From v_Receta Where cat_id=@p0", id)
             Assert.Equal({"PAPA AMARILLA", "0.350", "Kilo"}, receta().Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray())
             Elegir(f.datareceta, 1, "PAPA AMARILLA")
