@@ -68,11 +68,10 @@ Public Class FrmEnvioDocsSunat
 
             Dim objReader As New System.IO.StreamReader(rutafile)
             Dim stringtext As String = objReader.ReadToEnd
-            Dim bytes() As Byte = System.Text.Encoding.UTF8.GetBytes(stringtext)
-            Dim message As String = System.Text.Encoding.UTF8.GetString(bytes)
 
             objReader.Dispose()
-            Dim response As String = message
+            ' The text goes out as StreamReader decoded it, accents and ñ included.
+            Dim response As String = stringtext
 
 
             Try

@@ -397,11 +397,9 @@ Public Class FrmopcionesPedido
             Dim sTxt As System.IO.StreamReader
             sTxt = New System.IO.StreamReader(rutafile)
             Dim datos As String = sTxt.ReadToEnd
-            ' StreamReader has already decoded the file; its UTF-8 bytes read back as UTF-8 give
-            ' the same text, accents and ñ included.
-            Dim srcBytes As [Byte]() = System.Text.Encoding.UTF8.GetBytes(datos)
-            Dim datos2 As String = System.Text.Encoding.UTF8.GetString(srcBytes)
-            Dim postxt = datos2
+            ' StreamReader has already decoded the file, so the text goes out as read, accents and
+            ' ñ included.
+            Dim postxt = datos
             sTxt.Dispose()
 
             Dim myReader As Boolean

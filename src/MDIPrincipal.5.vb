@@ -43,12 +43,13 @@ Partial Public Class MDIPrincipal
 
             Try
                 Dim impresoraNombre As String = "IMPHORNO"
-                ' Case-insensitive substring match against installed printer names. When nothing
-                ' matches, the system default printer gets the HORNO ticket.
-                Dim encontrada As Boolean = PrinterSettings.InstalledPrinters.Cast(Of String).Any(Function(x) x.ToLower().Contains(impresoraNombre.ToLower()))
+                ' Case-insensitive substring match against installed printer names; the matched
+                ' name is used. When nothing matches, the system default printer gets the HORNO
+                ' ticket.
+                Dim encontrada As String = PrinterSettings.InstalledPrinters.Cast(Of String).FirstOrDefault(Function(x) x.ToLower().Contains(impresoraNombre.ToLower()))
 
-                If encontrada Then
-                    print.PrinterSettings.PrinterName = PrinterSettings.InstalledPrinters.Cast(Of String).First(Function(x) x.ToLower().Contains(impresoraNombre.ToLower()))
+                If encontrada IsNot Nothing Then
+                    print.PrinterSettings.PrinterName = encontrada
                     LblImpresora.Text = "HORNO"
                 Else
                     print.PrinterSettings.PrinterName = New PrinterSettings().PrinterName ' Impresora predeterminada

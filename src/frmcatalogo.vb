@@ -69,15 +69,11 @@ Public Class FrmCatalogo
             cboarea.Text = dgvDatos.Item(8, dgvDatos.CurrentCell.RowIndex).Value
             cboestado.Text = dgvDatos.Item(9, dgvDatos.CurrentCell.RowIndex).Value
 
-            txtprecioventa.Text = ""
-            lblprec_id.Text = ""
-            cboLocal.Text = ""
             VerPrecioslocal(Val(lblid.Text))
-            ' Binding the price grid loads its first row into the price fields, so the record
-            ' number resets to "00000" and the next Agregar inserts a new price unless a price row
-            ' is picked.
+            ' Binding the price grid loads its first row into the price fields, so they are cleared
+            ' afterwards and the record number resets to "00000": the next Agregar inserts a new
+            ' price unless a price row is picked.
             txtprecioventa.Text = ""
-
             cboLocal.Text = ""
             lblprec_id.Text = "00000"
             ' The record number is shown padded to five digits, for example 42 becomes "00042".
