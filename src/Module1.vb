@@ -139,6 +139,8 @@ Module Module1
         Dim Conversor As String = "N"
         Dim i As Integer
         Dim X As Integer
+        ' The amount is first rounded to cents, so 12.995 reads "trece" and never "100/100".
+        numero = Math.Round(numero, 2, MidpointRounding.AwayFromZero)
         If Mid(numero, 1, 1) = "-" Then 'EVALUAMOS SI EL NUMERO ES NEGATIVO
             ' This removes the sign from the text, which then converts back to a Double. The sign
             ' survives only as the "menos " prefix.
@@ -377,7 +379,7 @@ Module Module1
                     Numeros = "CERO"
                 End If
                 If Listado.Length > 2 Then
-                    ' Rounded on the third digit: 12.345 gives 35/100 (and .995 or more gives 100/100).
+                    ' Rounded on the third digit, as the amount already is above: 12.345 gives 35/100.
                     Dim j2 As String = Format(Val(Mid(Listado, 1, 3)) / 10, "00")
                     Letras2 = Numeros & " CON " & j2 & "/100 SOLES"
                 Else

@@ -46,6 +46,8 @@ Module modgen
         Dim num_letra2 As String = ""
         Dim sw As String = "N"
 
+        ' The amount is first rounded to cents, so "12.995" reads "trece" and never "100/100".
+        numero = Math.Round(Val(numero), 2, MidpointRounding.AwayFromZero)
         ' A leading minus is dropped and "menos " starts the words. For example, "-5" gives "menos
         ' cinco  CON 00/100 ".
         If Mid(numero, 1, 1) = "-" Then
@@ -313,7 +315,7 @@ Module modgen
                 Else
                 End If
                 If num_letra2.Length > 2 Then
-                    ' Rounded on the third digit: "12.345" gives 35/100 (and .995 or more gives 100/100).
+                    ' Rounded on the third digit, as the amount already is above: "12.345" gives 35/100.
                     Dim v_num1 = Format(Val(Mid(num_letra2, 1, 3)) / 10, "00")
                     Letras = num_letra & " CON " & v_num1 & "/100 "
                 Else

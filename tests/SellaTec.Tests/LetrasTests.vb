@@ -10,6 +10,7 @@ Public Class LetrasTests
         Assert.Equal("CERO CON 00/100 ", modgen.Letras("0"))
         Assert.Equal("CERO CON 50/100 ", modgen.Letras("0.5"))
         Assert.Equal("doce  CON 35/100 ", modgen.Letras("12.345"))
+        Assert.Equal("trece  CON 00/100 ", modgen.Letras("12.995"))
     End Sub
 
     <Fact>
@@ -24,6 +25,7 @@ Public Class LetrasTests
         Assert.StartsWith("menos ", Module1.Letras2(-20))
         Assert.Equal("CERO CON 00/100 SOLES", Module1.Letras2(0))
         Assert.Equal("doce  CON 35/100 SOLES", Module1.Letras2(12.345))
+        Assert.Equal("trece  CON 00/100 SOLES", Module1.Letras2(12.995))
         Assert.Equal("un millón cincuenta mil  CON 00/100 SOLES", Module1.Letras2(1050000))
     End Sub
 
