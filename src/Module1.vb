@@ -379,7 +379,8 @@ Module Module1
                     Numeros = "CERO"
                 End If
                 If Listado.Length > 2 Then
-                    ' Rounded on the third digit, as the amount already is above: 12.345 gives 35/100.
+                    ' The rounding above leaves at most two decimals; a longer fraction would round
+                    ' here on its third digit.
                     Dim j2 As String = Format(Val(Mid(Listado, 1, 3)) / 10, "00")
                     Letras2 = Numeros & " CON " & j2 & "/100 SOLES"
                 Else

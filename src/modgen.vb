@@ -315,7 +315,8 @@ Module modgen
                 Else
                 End If
                 If num_letra2.Length > 2 Then
-                    ' Rounded on the third digit, as the amount already is above: "12.345" gives 35/100.
+                    ' The rounding above leaves at most two decimals; a longer fraction would round
+                    ' here on its third digit.
                     Dim v_num1 = Format(Val(Mid(num_letra2, 1, 3)) / 10, "00")
                     Letras = num_letra & " CON " & v_num1 & "/100 "
                 Else
