@@ -1,5 +1,4 @@
 Partial Public Class MDIPrincipal
-    Inherits System.Windows.Forms.Form
 
     Public Sub VerPedidos(ByVal estadoEnvio As String)
 

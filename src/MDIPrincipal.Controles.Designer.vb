@@ -1,5 +1,4 @@
 Partial Class MDIPrincipal
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents btn9 As Button
     Friend WithEvents btnagregar As Button

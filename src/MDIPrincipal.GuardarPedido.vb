@@ -1,6 +1,5 @@
 Imports System.Drawing.Printing
 Partial Public Class MDIPrincipal
-    Inherits System.Windows.Forms.Form
 
     Private Sub btnGuardar_Click(sender As Object, e As EventArgs) Handles btnGuardar.Click
         Dim nreg, tipidoc, treg, piti As Integer

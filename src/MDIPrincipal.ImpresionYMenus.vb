@@ -9,7 +9,6 @@ Imports System.Drawing.Printing
 
 
 Partial Public Class MDIPrincipal
-    Inherits System.Windows.Forms.Form
 
     Private Sub imprimirAreProd()
         Dim tbl As String

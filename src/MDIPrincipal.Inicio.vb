@@ -1,5 +1,4 @@
 Partial Public Class MDIPrincipal
-    Inherits System.Windows.Forms.Form
 
     Private Sub ShowNewForm(ByVal sender As Object, ByVal e As EventArgs) Handles NewToolStripButton.Click, LoginEntrada.Click
         FrmLogin.Show()

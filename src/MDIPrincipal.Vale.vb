@@ -3,7 +3,6 @@ Imports System.Data.SqlClient
 Imports System
 Imports System.Net.Mail
 Partial Public Class MDIPrincipal
-    Inherits System.Windows.Forms.Form
 
     Private Sub BtnVale_Click(sender As Object, e As EventArgs) Handles BtnVale.Click
         Dim valepedido As Long = 0
