@@ -26,13 +26,13 @@ Public Class FrmBuscaComprasArt
         Me.Close()
     End Sub
 
-    Private Sub FrmBuscaInsumo_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmBuscaComprasArt_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Activated fires on every return to this form, not just the first show, so the search box
         ' regains focus each time.
         txtdato.Focus()
     End Sub
 
-    Private Sub FrmBuscaInsumo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmBuscaComprasArt_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ctrl.LlenarCBO2(cboMarca, "spmarca")
     End Sub
 

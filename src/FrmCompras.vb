@@ -5,7 +5,7 @@ Public Class FrmCompras
         Me.Close()
     End Sub
 
-    Private Sub FrmCompraInsumos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmCompras_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Cursor = Cursors.WaitCursor
         Try
             ModControles.FormatearGrid(DgvDetalle)

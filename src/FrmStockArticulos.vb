@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Public Class FrmStockArticulos
     Dim cls As New clsBd
 
-    Private Sub FrmStockInsumos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmStockArticulos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         cls.LlenarCBO(cboAlmacen, "Select loc_Nombre From Locales Order by 1")
         Autocompletar()
 

@@ -80,7 +80,7 @@ Public Class Frmclientefact
     Private Sub txtTelf_KeyDown(sender As Object, e As KeyEventArgs) Handles txtTelf.KeyDown
     End Sub
 
-    Private Sub FrmClienteNew_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frmclientefact_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 

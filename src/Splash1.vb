@@ -14,7 +14,7 @@ Public NotInheritable Class Splash1
     Private Sub MainLayoutPanel_Click(sender As Object, e As EventArgs) Handles MainLayoutPanel.Click
 
     End Sub
-    Private Sub btnOBTENIA_Click(sender As Object, e As EventArgs) Handles btnlogin.Click
+    Private Sub btnlogin_Click(sender As Object, e As EventArgs) Handles btnlogin.Click
         ' Database and company are assigned before the login is shown, so it opens with this
         ' selection already in place.
         baseDatos = "BDSEBAS"

@@ -6,7 +6,7 @@ Public Class frmControlPrestamo
     Private Sub frmControlPrestamo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         cls.LlenarCBO2(cboempleador, "Select emp_id, empdatos From V_Empleados Order by empdatos")
     End Sub
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnconsultar.Click
+    Private Sub btnconsultar_Click(sender As Object, e As EventArgs) Handles btnconsultar.Click
         ' Empleado 0: los adelantos y prestamos de todos.
         Dim parametros As New List(Of SqlParameter)
         parametros.Add(New SqlParameter("@emp_id", If(chktodos.Checked, 0, cboempleador.SelectedValue)))
