@@ -133,10 +133,10 @@ Module Module1
     ''' </summary>
     Public Function Letras2(ByVal numero As Double) As String
 
-        Dim Numeros As String = ""
-        Dim Palabras As String = ""
-        Dim Listado As String = ""
-        Dim Conversor As String = "N"
+        Dim Texto As String = ""
+        Dim Enteros As String = ""
+        Dim Decimales As String = ""
+        Dim Sw As String = "N"
         Dim i As Integer
         Dim X As Integer
         ' The amount is first rounded to cents, so 12.995 reads "trece" and never "100/100".
@@ -145,13 +145,13 @@ Module Module1
             ' This removes the sign from the text, which then converts back to a Double. The sign
             ' survives only as the "menos " prefix.
             numero = Mid(numero, 2, numero.ToString.Length - 1).ToString
-            Numeros = "menos "
+            Texto = "menos "
         End If
         For i = 1 To numero.ToString.Length
             If Mid(numero, 1, 1) = "0" Then
                 numero = Val(Trim(Mid(numero, 2, numero.ToString.Length).ToString))
                 If Trim(numero.ToString.Length) = 0 Then
-                    Numeros = ""
+                    Texto = ""
                 End If
             Else
                 Exit For
@@ -160,238 +160,238 @@ Module Module1
 
         For i = 1 To Len(numero.ToString)
             ' The split only happens when the current culture writes a Double with a period.
-            ' Palabras gets the integer digits and Listado gets the fraction digits.
+            ' Enteros gets the integer digits and Decimales gets the fraction digits.
             If Mid(numero, i, 1) = "." Then
-                Conversor = "S"
+                Sw = "S"
             Else
-                ' Conversor "S" means the tens digit has already said the units (10 to 15, or a
-                ' round ten), so the units case below stays silent. "N" means the units digit must
-                ' still be spoken.
-                If Conversor = "N" Then
-                    Palabras = Palabras & Mid(numero, i, 1)
+                If Sw = "N" Then
+                    Enteros = Enteros & Mid(numero, i, 1)
                 Else
-                    Listado = Listado & Mid(numero, i, 1)
+                    Decimales = Decimales & Mid(numero, i, 1)
                 End If
             End If
         Next
         ' A single fraction digit stands for tenths, so 12.5 is read as 50/100.
-        If Len(Listado) = 1 Then Listado = Listado & "0"
-        Conversor = "N"
+        If Len(Decimales) = 1 Then Decimales = Decimales & "0"
+        ' From here Sw "S" means the tens digit has already said the units (10 to 15, or a
+        ' round ten), so the units case below stays silent. "N" means the units digit must
+        ' still be spoken.
+        Sw = "N"
 
         ' Above 999,999,999 no branch assigns Letras2, so the function returns Nothing.
         If Val(numero) <= 999999999 Then
             ' i is the digit's place counted from the right (1 = units, 4 = thousands, 7 =
             ' millions) and X is the same digit's position from the left. For "345", i=3 gives
             ' X=1, and i=1 gives X=3.
-            For i = Len(Palabras) To 1 Step -1
-                X = Len(Palabras) - (i - 1)
+            For i = Len(Enteros) To 1 Step -1
+                X = Len(Enteros) - (i - 1)
                 Select Case i
                     Case 3, 6, 9
-                        Select Case Mid(Palabras, X, 1)
+                        Select Case Mid(Enteros, X, 1)
                             Case "1"
                                 ' Only 100 exactly is "cien". 101 to 199 start with "ciento ".
-                                If Mid(Palabras, X + 1, 1) = "0" And Mid(Palabras, X + 2, 1) = "0" Then
-                                    Numeros = Numeros & "cien "
+                                If Mid(Enteros, X + 1, 1) = "0" And Mid(Enteros, X + 2, 1) = "0" Then
+                                    Texto = Texto & "cien "
                                 Else
-                                    Numeros = Numeros & "ciento "
+                                    Texto = Texto & "ciento "
                                 End If
                             Case "2"
-                                Numeros = Numeros & "doscientos "
+                                Texto = Texto & "doscientos "
                             Case "3"
-                                Numeros = Numeros & "trescientos "
+                                Texto = Texto & "trescientos "
                             Case "4"
-                                Numeros = Numeros & "cuatrocientos "
+                                Texto = Texto & "cuatrocientos "
                             Case "5"
-                                Numeros = Numeros & "quinientos "
+                                Texto = Texto & "quinientos "
                             Case "6"
-                                Numeros = Numeros & "seiscientos "
+                                Texto = Texto & "seiscientos "
                             Case "7"
-                                Numeros = Numeros & "setecientos "
+                                Texto = Texto & "setecientos "
                             Case "8"
-                                Numeros = Numeros & "ochocientos "
+                                Texto = Texto & "ochocientos "
                             Case "9"
-                                Numeros = Numeros & "novecientos "
+                                Texto = Texto & "novecientos "
                         End Select
                     Case 2, 5, 8
-                        Conversor = "N"
-                        Select Case Mid(Palabras, X, 1)
+                        Sw = "N"
+                        Select Case Mid(Enteros, X, 1)
                             Case "1"
-                                If Mid(Palabras, X + 1, 1) = "0" Then
-                                    Conversor = "S"
-                                    Numeros = Numeros & "diez "
+                                If Mid(Enteros, X + 1, 1) = "0" Then
+                                    Sw = "S"
+                                    Texto = Texto & "diez "
                                 End If
-                                If Mid(Palabras, X + 1, 1) = "1" Then
-                                    Conversor = "S"
-                                    Numeros = Numeros & "once "
+                                If Mid(Enteros, X + 1, 1) = "1" Then
+                                    Sw = "S"
+                                    Texto = Texto & "once "
                                 End If
-                                If Mid(Palabras, X + 1, 1) = "2" Then
-                                    Conversor = "S"
-                                    Numeros = Numeros & "doce "
+                                If Mid(Enteros, X + 1, 1) = "2" Then
+                                    Sw = "S"
+                                    Texto = Texto & "doce "
                                 End If
-                                If Mid(Palabras, X + 1, 1) = "3" Then
-                                    Conversor = "S"
-                                    Numeros = Numeros & "trece "
+                                If Mid(Enteros, X + 1, 1) = "3" Then
+                                    Sw = "S"
+                                    Texto = Texto & "trece "
                                 End If
-                                If Mid(Palabras, X + 1, 1) = "4" Then
-                                    Conversor = "S"
-                                    Numeros = Numeros & "catorce "
+                                If Mid(Enteros, X + 1, 1) = "4" Then
+                                    Sw = "S"
+                                    Texto = Texto & "catorce "
                                 End If
-                                If Mid(Palabras, X + 1, 1) = "5" Then
-                                    Conversor = "S"
-                                    Numeros = Numeros & "quince "
+                                If Mid(Enteros, X + 1, 1) = "5" Then
+                                    Sw = "S"
+                                    Texto = Texto & "quince "
                                 End If
                                 ' Digits 6 to 9 leave "dieci" open with no space, so the units
                                 ' case completes it: 17 becomes "diecisiete ".
-                                If Mid(Palabras, X + 1, 1) > "5" Then
-                                    Conversor = "N"
-                                    Numeros = Numeros & "dieci"
+                                If Mid(Enteros, X + 1, 1) > "5" Then
+                                    Sw = "N"
+                                    Texto = Texto & "dieci"
                                 End If
                             Case "2"
-                                If Mid(Palabras, X + 1, 1) = "0" Then
-                                    Numeros = Numeros & "veinte "
-                                    Conversor = "S"
+                                If Mid(Enteros, X + 1, 1) = "0" Then
+                                    Texto = Texto & "veinte "
+                                    Sw = "S"
                                 Else
-                                    Numeros = Numeros & "veinte y "
-                                    Conversor = "N"
+                                    Texto = Texto & "veinte y "
+                                    Sw = "N"
                                 End If
                             Case "3"
-                                If Mid(Palabras, X + 1, 1) = "0" Then
-                                    Numeros = Numeros & "treinta "
-                                    Conversor = "S"
+                                If Mid(Enteros, X + 1, 1) = "0" Then
+                                    Texto = Texto & "treinta "
+                                    Sw = "S"
                                 Else
-                                    Numeros = Numeros & "treinta y "
-                                    Conversor = "N"
+                                    Texto = Texto & "treinta y "
+                                    Sw = "N"
                                 End If
                             Case "4"
-                                If Mid(Palabras, X + 1, 1) = "0" Then
-                                    Numeros = Numeros & "cuarenta "
-                                    Conversor = "S"
+                                If Mid(Enteros, X + 1, 1) = "0" Then
+                                    Texto = Texto & "cuarenta "
+                                    Sw = "S"
                                 Else
-                                    Numeros = Numeros & "cuarenta y "
-                                    Conversor = "N"
+                                    Texto = Texto & "cuarenta y "
+                                    Sw = "N"
                                 End If
                             Case "5"
-                                If Mid(Palabras, X + 1, 1) = "0" Then
-                                    Numeros = Numeros & "cincuenta "
-                                    Conversor = "S"
+                                If Mid(Enteros, X + 1, 1) = "0" Then
+                                    Texto = Texto & "cincuenta "
+                                    Sw = "S"
                                 Else
-                                    Numeros = Numeros & "cincuenta y "
-                                    Conversor = "N"
+                                    Texto = Texto & "cincuenta y "
+                                    Sw = "N"
                                 End If
                             Case "6"
-                                If Mid(Palabras, X + 1, 1) = "0" Then
-                                    Numeros = Numeros & "sesenta "
-                                    Conversor = "S"
+                                If Mid(Enteros, X + 1, 1) = "0" Then
+                                    Texto = Texto & "sesenta "
+                                    Sw = "S"
                                 Else
-                                    Numeros = Numeros & "sesenta y "
-                                    Conversor = "N"
+                                    Texto = Texto & "sesenta y "
+                                    Sw = "N"
                                 End If
                             Case "7"
-                                If Mid(Palabras, X + 1, 1) = "0" Then
-                                    Numeros = Numeros & "setenta "
-                                    Conversor = "S"
+                                If Mid(Enteros, X + 1, 1) = "0" Then
+                                    Texto = Texto & "setenta "
+                                    Sw = "S"
                                 Else
-                                    Numeros = Numeros & "setenta y "
-                                    Conversor = "N"
+                                    Texto = Texto & "setenta y "
+                                    Sw = "N"
                                 End If
                             Case "8"
-                                If Mid(Palabras, X + 1, 1) = "0" Then
-                                    Numeros = Numeros & "ochenta "
-                                    Conversor = "S"
+                                If Mid(Enteros, X + 1, 1) = "0" Then
+                                    Texto = Texto & "ochenta "
+                                    Sw = "S"
                                 Else
-                                    Numeros = Numeros & "ochenta y "
-                                    Conversor = "N"
+                                    Texto = Texto & "ochenta y "
+                                    Sw = "N"
                                 End If
                             Case "9"
-                                If Mid(Palabras, X + 1, 1) = "0" Then
-                                    Numeros = Numeros & "noventa "
-                                    Conversor = "S"
+                                If Mid(Enteros, X + 1, 1) = "0" Then
+                                    Texto = Texto & "noventa "
+                                    Sw = "S"
                                 Else
-                                    Numeros = Numeros & "noventa y "
-                                    Conversor = "N"
+                                    Texto = Texto & "noventa y "
+                                    Sw = "N"
                                 End If
                         End Select
                     Case 1, 4, 7
-                        Select Case Mid(Palabras, X, 1)
+                        Select Case Mid(Enteros, X, 1)
                             Case "1"
-                                If Conversor = "N" Then
+                                If Sw = "N" Then
                                     ' Only the final units digit says "uno". Thousands and
                                     ' millions use "un", so 1000 becomes "un mil ".
                                     If i = 1 Then
-                                        Numeros = Numeros & "uno "
+                                        Texto = Texto & "uno "
                                     Else
-                                        Numeros = Numeros & "un "
+                                        Texto = Texto & "un "
                                     End If
                                 End If
                             Case "2"
-                                If Conversor = "N" Then
-                                    Numeros = Numeros & "dos "
+                                If Sw = "N" Then
+                                    Texto = Texto & "dos "
                                 End If
                             Case "3"
-                                If Conversor = "N" Then
-                                    Numeros = Numeros & "tres "
+                                If Sw = "N" Then
+                                    Texto = Texto & "tres "
                                 End If
                             Case "4"
-                                If Conversor = "N" Then
-                                    Numeros = Numeros & "cuatro "
+                                If Sw = "N" Then
+                                    Texto = Texto & "cuatro "
                                 End If
                             Case "5"
-                                If Conversor = "N" Then
-                                    Numeros = Numeros & "cinco "
+                                If Sw = "N" Then
+                                    Texto = Texto & "cinco "
                                 End If
                             Case "6"
-                                If Conversor = "N" Then
-                                    Numeros = Numeros & "seis "
+                                If Sw = "N" Then
+                                    Texto = Texto & "seis "
                                 End If
                             Case "7"
-                                If Conversor = "N" Then
-                                    Numeros = Numeros & "siete "
+                                If Sw = "N" Then
+                                    Texto = Texto & "siete "
                                 End If
                             Case "8"
-                                If Conversor = "N" Then
-                                    Numeros = Numeros & "ocho "
+                                If Sw = "N" Then
+                                    Texto = Texto & "ocho "
                                 End If
                             Case "9"
-                                If Conversor = "N" Then
-                                    Numeros = Numeros & "nueve "
+                                If Sw = "N" Then
+                                    Texto = Texto & "nueve "
                                 End If
                         End Select
                 End Select
                 If i = 4 Then
 
-                    If Right(Mid(Palabras, 1, X), 3) <> "000" Or Len(Palabras) <= 6 Then
-                        Numeros = Numeros & "mil "
+                    If Right(Mid(Enteros, 1, X), 3) <> "000" Or Len(Enteros) <= 6 Then
+                        Texto = Texto & "mil "
                     End If
                 End If
                 If i = 7 Then
 
                     ' Only a seven-digit number starting with 1 takes the singular "millón".
-                    If Len(Palabras) = 7 And Mid(Palabras, 1, 1) = "1" Then
-                        Numeros = Numeros & "millón "
+                    If Len(Enteros) = 7 And Mid(Enteros, 1, 1) = "1" Then
+                        Texto = Texto & "millón "
                     Else
-                        Numeros = Numeros & "millones "
+                        Texto = Texto & "millones "
                     End If
                 End If
             Next
-            If Listado <> "" Then
+            If Decimales <> "" Then
 
-                If Numeros = "" Then
-                    Numeros = "CERO"
+                If Texto = "" Then
+                    Texto = "CERO"
                 End If
-                If Listado.Length > 2 Then
+                If Decimales.Length > 2 Then
                     ' The rounding above leaves at most two decimals; a longer fraction would round
                     ' here on its third digit.
-                    Dim j2 As String = Format(Val(Mid(Listado, 1, 3)) / 10, "00")
-                    Letras2 = Numeros & " CON " & j2 & "/100 SOLES"
+                    Dim Centavos As String = Format(Val(Mid(Decimales, 1, 3)) / 10, "00")
+                    Letras2 = Texto & " CON " & Centavos & "/100 SOLES"
                 Else
-                    Letras2 = Numeros & " CON " & Listado & "/100 SOLES"
+                    Letras2 = Texto & " CON " & Decimales & "/100 SOLES"
                 End If
             Else
-                If Numeros = "" Then
+                If Texto = "" Then
                     Letras2 = "CERO CON 00/100 SOLES"
                 Else
                     ' Whole amounts always read "00/100".
-                    Letras2 = Numeros & " CON 00/100 SOLES"
+                    Letras2 = Texto & " CON 00/100 SOLES"
                 End If
 
             End If

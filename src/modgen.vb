@@ -317,8 +317,8 @@ Module modgen
                 If num_letra2.Length > 2 Then
                     ' The rounding above leaves at most two decimals; a longer fraction would round
                     ' here on its third digit.
-                    Dim v_num1 = Format(Val(Mid(num_letra2, 1, 3)) / 10, "00")
-                    Letras = num_letra & " CON " & v_num1 & "/100 "
+                    Dim v_centavos = Format(Val(Mid(num_letra2, 1, 3)) / 10, "00")
+                    Letras = num_letra & " CON " & v_centavos & "/100 "
                 Else
                     ' Two cent digits are copied as written, so "12.05" gives "doce  CON 05/100 ".
                     Letras = num_letra & " CON " & num_letra2 & "/100 "
