@@ -86,15 +86,15 @@ Partial Public Class MDIPrincipal
         Try
 
 
-            ' The catalogue subitems are: 1 type, 2 price, 3 group, 4 item name and 5 discount
+            ' The catalogue subitems are: 1 name, 2 price, 3 area, 4 description and 5 discount
             ' price.
             lblPrecio.Text = LstVCatalogo.SelectedItems.Item(0).SubItems.Item(2).Text
             lblproducto.Text = LstVCatalogo.SelectedItems.Item(0).SubItems.Item(4).Text
 
-            Dim tipoDescto As String
+            Dim producto As String
 
-            tipoDescto = UCase(LstVCatalogo.SelectedItems.Item(0).SubItems.Item(1).Text)
-            If tipoDescto = "AJUSTE_PRECIO" Then
+            producto = UCase(LstVCatalogo.SelectedItems.Item(0).SubItems.Item(1).Text)
+            If producto = "AJUSTE_PRECIO" Then
                 txtPrecioTemp.Visible = True
                 txtPrecioTemp.Text = ""
             Else
@@ -115,10 +115,10 @@ Partial Public Class MDIPrincipal
         Dim total As Double
         Dim subtotal As Double
         Dim igv As Double
-        Dim tipoprod As String
-        Dim agrupador As String
+        Dim producto As String
+        Dim area As String
         Dim categoria As String
-        Dim itemtrabajo As String
+        Dim descripcion As String
         Dim precio As Double
         Dim preciotem As Double
         Dim descto As Double
@@ -141,9 +141,9 @@ Partial Public Class MDIPrincipal
             Dim itmX As ListViewItem = New ListViewItem
 
             catalogoId = Val(LstVCatalogo.SelectedItems.Item(0).Text)
-            tipoprod = LstVCatalogo.SelectedItems.Item(0).SubItems.Item(1).Text
+            producto = LstVCatalogo.SelectedItems.Item(0).SubItems.Item(1).Text
             precio = Val(lblPrecio.Text)
-            agrupador = LstVCatalogo.SelectedItems.Item(0).SubItems.Item(3).Text
+            area = LstVCatalogo.SelectedItems.Item(0).SubItems.Item(3).Text
 
             ' CDbl throws on an empty or non-numeric discount cell; the Catch shows the message
             ' and nothing is added.
@@ -158,18 +158,18 @@ Partial Public Class MDIPrincipal
             End If
 
 
-            itemtrabajo = Trim(LstVCatalogo.SelectedItems.Item(0).SubItems.Item(4).Text)
+            descripcion = Trim(LstVCatalogo.SelectedItems.Item(0).SubItems.Item(4).Text)
 
-            ' btnQuitaritem reads subitems 2, 3 and 8 by position, so keep this order: id, type,
-            ' quantity, price, amount, group, state, item, discount price.
+            ' btnQuitaritem reads subitems 2, 3 and 8 by position, so keep this order: id, name,
+            ' quantity, price, amount, area, state, description, discount price.
             itmX = lstVdetalle.Items.Add(catalogoId)
-            itmX.SubItems.Add(tipoprod)
+            itmX.SubItems.Add(producto)
             itmX.SubItems.Add(cantidad)
             itmX.SubItems.Add(precio)
             itmX.SubItems.Add(imp)
-            itmX.SubItems.Add(agrupador)
+            itmX.SubItems.Add(area)
             itmX.SubItems.Add("Nuevo")
-            itmX.SubItems.Add(itemtrabajo)
+            itmX.SubItems.Add(descripcion)
             itmX.SubItems.Add(descto)
 
 

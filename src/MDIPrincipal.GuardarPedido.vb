@@ -2,7 +2,7 @@ Imports System.Drawing.Printing
 Partial Public Class MDIPrincipal
 
     Private Sub btnGuardar_Click(sender As Object, e As EventArgs) Handles btnGuardar.Click
-        Dim nreg, tipidoc, treg, piti As Integer
+        Dim nreg, tipidoc, treg, catalogoId As Integer
         Dim v_sdetalle As String
         Dim olsvProd As ListViewItem
         Dim est_id, tp As Byte
@@ -10,7 +10,7 @@ Partial Public Class MDIPrincipal
         Dim ped_id As Long
         ped_id = Val(lbl_ped_id.Text)
 
-        Dim mcliente, observa, Fcobro As String
+        Dim mcliente, observa, Fcobro, estadoItem As String
         mcliente = txtmcliente.Text.Replace("'", "''")
         observa = txtobserva.Text.Replace("'", "''")
         If Microsoft.VisualBasic.Left(txtTelefono.Text, 1) = "M" Or Microsoft.VisualBasic.Left(txtTelefono.Text, 1) = "P" Then
@@ -23,7 +23,7 @@ Partial Public Class MDIPrincipal
         Dim aplicadescto As Byte
         If chkDescto.Checked Then aplicadescto = 1 Else aplicadescto = 0
 
-        Dim subtotal, igv, descto, IcbperUnit, cantidadDesct As Double
+        Dim subtotal, igv, descto, precioDescto, montoDescto As Double
         Dim valMsg
         If Val(lbltotal.Text) = 0 Then
             valMsg = MsgBox("El monto de la comanda esta en cero desea continuar...?",
@@ -69,17 +69,17 @@ Partial Public Class MDIPrincipal
         codVenta.Text = Microsoft.VisualBasic.Right("00000000" & NroDoc, 8)
 
         For Each olVitem As ListViewItem In lstVdetalle.Items
-            piti = Val(olVitem.Text)
+            catalogoId = Val(olVitem.Text)
             cantidad = Val(olVitem.SubItems(2).Text) 'Cantidad
             precio = Val(olVitem.SubItems(3).Text)
-            Fcobro = olVitem.SubItems(6).Text.Replace("'", "''")
-            IcbperUnit = Val(olVitem.SubItems(8).Text)
+            estadoItem = olVitem.SubItems(6).Text.Replace("'", "''")
+            precioDescto = Val(olVitem.SubItems(8).Text)
 
-            cantidadDesct = precio - IcbperUnit
+            montoDescto = precio - precioDescto
             If aplicadescto = 0 Then
-                v_sdetalle = (ped_id & "," & piti & "," & Str(cantidad) & "," & Str(precio) & ",'" & Fcobro & "'")
+                v_sdetalle = (ped_id & "," & catalogoId & "," & Str(cantidad) & "," & Str(precio) & ",'" & estadoItem & "'")
             Else
-                v_sdetalle = (ped_id & "," & piti & "," & Str(cantidad) & "," & Str(precio) & ",'" & Fcobro & "'," & Str(IcbperUnit) & "," & Str(cantidadDesct))
+                v_sdetalle = (ped_id & "," & catalogoId & "," & Str(cantidad) & "," & Str(precio) & ",'" & estadoItem & "'," & Str(precioDescto) & "," & Str(montoDescto))
             End If
             ctrl.actualizaDato("spDTPedidos_insert " & v_sdetalle)
         Next

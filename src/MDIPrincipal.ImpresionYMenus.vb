@@ -11,7 +11,7 @@ Imports System.Drawing.Printing
 Partial Public Class MDIPrincipal
 
     Private Sub imprimirAreProd()
-        Dim tbl As String
+        Dim nregs As String
 
         ' Val yields 0 for an empty or non-numeric label. The id is concatenated into the SQL as a
         ' number.
@@ -22,11 +22,11 @@ Partial Public Class MDIPrincipal
         AddHandler print.PrintPage, AddressOf print_PrintPage2
 
 
-        tbl = ctrl.buscarDato("Select isnull(COUNT(*),0) as Regs from V_DTPedidos  Where ped_id =" & nroPed & " And (Area='COCINA' oR aREA='HORNO+COCINA')")
+        nregs = ctrl.buscarDato("Select isnull(COUNT(*),0) as Regs from V_DTPedidos  Where ped_id =" & nroPed & " And (Area='COCINA' oR aREA='HORNO+COCINA')")
 
-        ' tbl holds the count as a String and is compared to 0 as a number. The kitchen ticket
+        ' nregs holds the count as a String and is compared to 0 as a number. The kitchen ticket
         ' goes out only when the order has at least one COCINA or HORNO+COCINA row.
-        If tbl > 0 Then
+        If nregs > 0 Then
             ' The PrintPage handler reads the label during Print(), so the label must be set
             ' before each Print() call on this shared document.
             print.PrinterSettings.PrinterName = "IMPCOCINA"
@@ -36,9 +36,9 @@ Partial Public Class MDIPrincipal
 
         ' This count has no area filter, so the HORNO ticket prints whenever the order has any
         ' detail row.
-        tbl = ctrl.buscarDato("Select isnull(COUNT(*),0) as Regs from V_DTPedidos  Where ped_id =" & nroPed)
+        nregs = ctrl.buscarDato("Select isnull(COUNT(*),0) as Regs from V_DTPedidos  Where ped_id =" & nroPed)
 
-        If tbl > 0 Then
+        If nregs > 0 Then
 
             Try
                 Dim impresoraNombre As String = "IMPHORNO"
@@ -637,18 +637,18 @@ Partial Public Class MDIPrincipal
         End If
 
         Dim subt As Double
-        Dim ealIgv As Double
+        Dim igv As Double
 
         ' The total includes a 10.5% tax. Subtotal = total / 1.105, and tax = that quotient ×
         ' 0.105. For example, 110.50 gives 100.00 and 10.50. Each value is rounded on its own, so
         ' subtotal + tax can be a cent off the total.
         totalPedido = Math.Round(TotalNew, 2)
         subt = Math.Round(totalPedido / 1.105, 2)
-        ealIgv = Math.Round((totalPedido / 1.105) * 0.105, 2)
+        igv = Math.Round((totalPedido / 1.105) * 0.105, 2)
 
         lbltotal.Text = Math.Round(totalPedido, 2)
         lblsubtotal.Text = subt
-        lblIgv.Text = ealIgv
+        lblIgv.Text = igv
 
 
     End Sub
