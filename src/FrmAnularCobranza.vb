@@ -49,15 +49,15 @@ Public Class FrmAnularCobranza
     End Sub
 
     Private Sub BtnAnular_Click(sender As Object, e As EventArgs) Handles BtnAnular.Click
-        Dim er As Object
-        er = MsgBox("Esta seguro de anular esta cobranza, volvera a generar un nuevo pedido", vbQuestion + vbYesNo, "PRECAUCION")
-        If er = vbYes Then
+        Dim rspta As Object
+        rspta = MsgBox("Esta seguro de anular esta cobranza, volvera a generar un nuevo pedido", vbQuestion + vbYesNo, "PRECAUCION")
+        If rspta = vbYes Then
             If DataGridView1.CurrentCell Is Nothing Then
                 Exit Sub
             End If
 
-            Dim q As Long = DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value()
-            cls.actualizaDato("[spCobranza_Delete] " & q)
+            Dim cob_id As Long = DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value()
+            cls.actualizaDato("[spCobranza_Delete] " & cob_id)
         End If
     End Sub
 End Class

@@ -14,7 +14,7 @@ Public Class FrmEnvioDocsSunat
     Dim token = tokenApi
     Dim cls As New clsBd
 
-    Public Sub FacturarSunat()
+    Public Sub VerificarArchivo()
         Dim ruc As String
         ruc = "10123456789"
         Dim nombretxt, nombredoc As String
@@ -87,7 +87,7 @@ Public Class FrmEnvioDocsSunat
 
 
     Private Sub btnverificar_Click(sender As Object, e As EventArgs) Handles btnverificar.Click
-        FacturarSunat()
+        VerificarArchivo()
     End Sub
 
     Private Sub btncerrar_Click(sender As Object, e As EventArgs) Handles btncerrar.Click
@@ -164,7 +164,7 @@ Public Class FrmEnvioDocsSunat
         Dim ruc As String
         ruc = "10123456789"
         Dim Venta As Long = NroVenta
-        Dim correlativo = 0
+        Dim contador = 0
         Dim sql As String
 
         nombredoc = Serie & "-" & Strings.Right("00000000" & Doc, 8)
@@ -178,7 +178,7 @@ Public Class FrmEnvioDocsSunat
         cls.LLenarGridview(dgsunat, "Select  operacion,tipo_de_comprobante,serie,numero,sunat_transaction,cliente_tipo_de_documento,cliente_numero_de_documento,cliente_denominacion,cliente_direccion,cliente_email,cliente_email_1,cliente_email_2,fecha_de_emision,fecha_de_vencimiento,moneda,	tipo_de_cambio,	porcentaje_de_igv,descuento_global,total_descuento,total_anticipo,total_gravada,total_inafecta,	total_exonerada,total_igv,total_gratuita,total_otros_cargos,total,percepcion_tipo,percepcion_base_imponible,total_percepcion,total_incluido_percepcion,detraccion,observaciones,documento_que_se_modifica_tipo,documento_que_se_modifica_serie,documento_que_se_modifica_numero,tipo_de_nota_de_credito,tipo_de_nota_de_debito,enviar_automaticamente_a_la_sunat,enviar_automaticamente_al_cliente,codigo_unico,condiciones_de_pago,medio_de_pago,placa_vehiculo,orden_compra_servicio,formato_de_pdf From NUBEFACT Where Estado='" & Venta & "'")
         cls.LLenarGridview(dgsunatitems, "select item,unidad_medida,codigo_interno,descripcion_producto,cantidad,valor_unitario,precio_unitario,descuento_antesdimpuesto,subtotal,tipo_igv,total_igv,total_linea,anticipo,serie_anticipo,numero_anticipo,codigo_sunat from NUBEFACT_ITEMS  Where Estado='" & Venta & "'")
 
-        ' Writes one "column|value|" line per header field. correlativo is never reset, so it
+        ' Writes one "column|value|" line per header field. contador is never reset, so it
         ' tracks the column index only through the first row.
         For Each row As DataGridViewRow In dgsunat.Rows
             For Each cell As DataGridViewCell In row.Cells
@@ -187,11 +187,11 @@ Public Class FrmEnvioDocsSunat
                 ' values.
                 If cell.Value IsNot Nothing Then
                     dgsunat.Columns(0).HeaderCell.ToString()
-                    implinea = implinea + dgsunat.Columns(correlativo).HeaderText.ToString + "|" + cell.Value.ToString + "|"
+                    implinea = implinea + dgsunat.Columns(contador).HeaderText.ToString + "|" + cell.Value.ToString + "|"
                     implinea = implinea + Environment.NewLine
                 End If
-                If dgsunat.Columns(correlativo).HeaderText.ToString = "formato_de_pdf" Then Exit For
-                correlativo = correlativo + 1
+                If dgsunat.Columns(contador).HeaderText.ToString = "formato_de_pdf" Then Exit For
+                contador = contador + 1
 
             Next
         Next

@@ -5,7 +5,7 @@ Public Class Frmclientefact
     End Sub
 
     Private Sub btnguardar_Click(sender As Object, e As EventArgs) Handles btnguardar.Click
-        Dim condocid As Byte
+        Dim tipodoc As Byte
         Dim sQuery, scliente, snumdoc, sdir, stelf, scorreo, sestado As String
         snumdoc = txtRucDni.Text
         scliente = txtCliente.Text
@@ -19,19 +19,19 @@ Public Class Frmclientefact
         ' An 11-character document is sent as type 6. Every other length, including an 8-digit
         ' DNI, is sent as type 1. For example, "20123456789" gives 6 and "12345678" gives 1.
         If Len(snumdoc) = 11 Then
-            condocid = 6
+            tipodoc = 6
         Else
-            condocid = 1
+            tipodoc = 1
         End If
         ' Both branches send the same argument list. Only the insert branch stores the returned
         ' value in lblcli_id, so the next save of this client takes the other branch.
         If iCli_id = 0 Then ' insert
             ' Single quotes in each text value are doubled so each value stays inside its own
             ' quoted argument. For example, O'Brien becomes 'O''Brien'.
-            sQuery = "'" & Replace(scliente, "'", "''") & "','" & Replace(snumdoc, "'", "''") & "','" & Replace(sdir, "'", "''") & "','" & Replace(stelf, "'", "''") & "','" & Replace(sestado, "'", "''") & "'," & 1001 & ",'" & condocid & "','" & Replace(scorreo, "'", "''") & "'"
+            sQuery = "'" & Replace(scliente, "'", "''") & "','" & Replace(snumdoc, "'", "''") & "','" & Replace(sdir, "'", "''") & "','" & Replace(stelf, "'", "''") & "','" & Replace(sestado, "'", "''") & "'," & 1001 & ",'" & tipodoc & "','" & Replace(scorreo, "'", "''") & "'"
             lblcli_id.Text = Ctrl.actualizaDato2("spClienteFact " & sQuery)
         Else
-            sQuery = "'" & Replace(scliente, "'", "''") & "','" & Replace(snumdoc, "'", "''") & "','" & Replace(sdir, "'", "''") & "','" & Replace(stelf, "'", "''") & "','" & Replace(sestado, "'", "''") & "'," & 1001 & ",'" & condocid & "','" & Replace(scorreo, "'", "''") & "'"
+            sQuery = "'" & Replace(scliente, "'", "''") & "','" & Replace(snumdoc, "'", "''") & "','" & Replace(sdir, "'", "''") & "','" & Replace(stelf, "'", "''") & "','" & Replace(sestado, "'", "''") & "'," & 1001 & ",'" & tipodoc & "','" & Replace(scorreo, "'", "''") & "'"
             Ctrl.actualizaDato2("spClienteFact " & sQuery)
         End If
         ' actualizamos el grid

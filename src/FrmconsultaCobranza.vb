@@ -81,11 +81,11 @@ Public Class FrmconsultaCobranza
         Dim dtcabecera As New DataTable
 
         Dim pedido_Id As Int64
-        Dim IdEmpresa As String
+        Dim serie As String
 
         ' Val gives 0 for empty or non-numeric label text.
         pedido_Id = Val(lbl_ped_id.Text)
-        IdEmpresa = lblserie.Text
+        serie = lblserie.Text
         sql = "Select Cant,Producto,Precio,Importe from V_DTPedidos Where ped_id=" & Val(lbl_ped_id.Text)
         dtdetalle = ctrl.LlenarDT(sql)
         ' With no detail lines the handler stops before drawing anything.
@@ -127,7 +127,7 @@ Public Class FrmconsultaCobranza
 
 
         nombredoc = dtcabecera(0)(4)
-        IdEmpresa = dtcabecera(0)(5)
+        serie = dtcabecera(0)(5)
         nrodoc = dtcabecera(0)(6)
         ruc = dtcabecera(0)(10)
         cliente = dtcabecera(0)(11)
@@ -164,7 +164,7 @@ Public Class FrmconsultaCobranza
 
         'Comprobante mas numero de serie mas numero secuencial
         e.Graphics.DrawString(nombredoc, fuente, System.Drawing.Brushes.Black, posicion + 25, startyY + 90)
-        e.Graphics.DrawString("NRO. DOC: " & IdEmpresa & "-" & nrodoc, fuente, System.Drawing.Brushes.Black, posicion + 50, startyY + 105)
+        e.Graphics.DrawString("NRO. DOC: " & serie & "-" & nrodoc, fuente, System.Drawing.Brushes.Black, posicion + 50, startyY + 105)
         e.Graphics.DrawString("Nº RUC :" + " " + UCase(ruc), fuente2, System.Drawing.Brushes.Black, posicion, startyY + 135)
         e.Graphics.DrawString("CLIENTE :" + " " + cliente, fuente2, System.Drawing.Brushes.Black, posicion, startyY + 150)
 

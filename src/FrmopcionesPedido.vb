@@ -111,7 +111,7 @@ Public Class FrmopcionesPedido
 
     Public Sub print_PrintPage3(sender As Object, e As PrintPageEventArgs)
 
-        Dim iY As Single = 0
+        Dim iX As Single = 0
         Dim scel As String
         Dim xpedid = lbl_ped_id.Text
         Dim DT As New DataTable
@@ -127,38 +127,38 @@ Public Class FrmopcionesPedido
 
         Dim printFont As Font = New Font("Arial", 12, FontStyle.Bold)
         Dim alto As Single = printFont.GetHeight(e.Graphics) - 16
-        e.Graphics.DrawString("EVTALIN CHICKEN", printFont, Brushes.Black, (iY + 46), alto)
+        e.Graphics.DrawString("EVTALIN CHICKEN", printFont, Brushes.Black, (iX + 46), alto)
         alto = alto + 4
 
         Dim f As Font = New Font("Arial", 8, FontStyle.Regular)
         Dim Fc As Font = New Font("Arial", 8, FontStyle.Bold)
         Dim Fpq As Font = New Font("Arial", 7, FontStyle.Regular)
-        e.Graphics.DrawString("Av. Los Ejemplos 1000 (Ex. Central)", f, Brushes.Black, (iY + 20), alto + 18)
-        e.Graphics.DrawString("Ciudad Uno - Telf :000-0000-900000000  ", f, Brushes.Black, (iY + 20), alto + 30)
-        e.Graphics.DrawString("---------------------------------------------------------- ", f, Brushes.Black, (iY + 20), alto + 40)
-        e.Graphics.DrawString("Av. Las Pruebas ", f, Brushes.Black, (iY + 20), alto + 50)
-        e.Graphics.DrawString("Ciudad Dos - Telf: 000-0001 - 900000001 ", f, Brushes.Black, (iY + 20), alto + 65)
-        e.Graphics.DrawString("Nº PEDIDO :" & Me.lbl_ped_id.Text & " | DELIVERY | " & UCase(lblTelefono.Text), f, Brushes.Black, (iY + 10), alto + 90)
-        e.Graphics.DrawString("CLIENTE : " & UCase(Me.lblcliente.Text), Fc, Brushes.Black, iY, alto + 105)
-        e.Graphics.DrawString(lbldir.Text, f, Brushes.Black, iY, alto + 120)
-        e.Graphics.DrawString(lblref.Text, f, Brushes.Black, iY, alto + 135)
-        e.Graphics.DrawString("FECHA : " & Format(DateTime.Now, "dd/MM/yyyy") & "                 HORA : " & Format(DateTime.Now, " HH:mm:ss"), f, Brushes.Black, iY, alto + 155)
+        e.Graphics.DrawString("Av. Los Ejemplos 1000 (Ex. Central)", f, Brushes.Black, (iX + 20), alto + 18)
+        e.Graphics.DrawString("Ciudad Uno - Telf :000-0000-900000000  ", f, Brushes.Black, (iX + 20), alto + 30)
+        e.Graphics.DrawString("---------------------------------------------------------- ", f, Brushes.Black, (iX + 20), alto + 40)
+        e.Graphics.DrawString("Av. Las Pruebas ", f, Brushes.Black, (iX + 20), alto + 50)
+        e.Graphics.DrawString("Ciudad Dos - Telf: 000-0001 - 900000001 ", f, Brushes.Black, (iX + 20), alto + 65)
+        e.Graphics.DrawString("Nº PEDIDO :" & Me.lbl_ped_id.Text & " | DELIVERY | " & UCase(lblTelefono.Text), f, Brushes.Black, (iX + 10), alto + 90)
+        e.Graphics.DrawString("CLIENTE : " & UCase(Me.lblcliente.Text), Fc, Brushes.Black, iX, alto + 105)
+        e.Graphics.DrawString(lbldir.Text, f, Brushes.Black, iX, alto + 120)
+        e.Graphics.DrawString(lblref.Text, f, Brushes.Black, iX, alto + 135)
+        e.Graphics.DrawString("FECHA : " & Format(DateTime.Now, "dd/MM/yyyy") & "                 HORA : " & Format(DateTime.Now, " HH:mm:ss"), f, Brushes.Black, iX, alto + 155)
         ' The item table starts at a fixed y of 180, independent of the header offsets above.
         alto = 150
         alto = alto + 30
-        e.Graphics.DrawString("--------------------------------------------------------------------", f, Brushes.Black, iY, alto)
-        e.Graphics.DrawString("CANT.                  ARTICULO                      PREC.      IMP.", Fpq, Brushes.Black, iY, alto + 15)
-        e.Graphics.DrawString("--------------------------------------------------------------------", f, Brushes.Black, iY, alto + 22)
+        e.Graphics.DrawString("--------------------------------------------------------------------", f, Brushes.Black, iX, alto)
+        e.Graphics.DrawString("CANT.                  ARTICULO                      PREC.      IMP.", Fpq, Brushes.Black, iX, alto + 15)
+        e.Graphics.DrawString("--------------------------------------------------------------------", f, Brushes.Black, iX, alto + 22)
         alto = alto + 35
 
         Dim indice As Integer = 0
         For i = 0 To DT.Rows.Count - 1
             ' Quantity is shown with one decimal, so 2 prints as "2.0". Product names are cut to
             ' 24 characters.
-            e.Graphics.DrawString(Format(Val(DT(i)(0)), "##,##0.0"), Fpq, Brushes.Black, iY, alto)
-            e.Graphics.DrawString(Strings.Left(DT(i)(1), 24), Fpq, Brushes.Black, iY + 20, alto)
-            e.Graphics.DrawString(Format(Val(DT(i)(2)), "##,##0.00"), Fpq, Brushes.Black, iY + 185, alto)
-            e.Graphics.DrawString(Format(Val(DT(i)(3)), "##,##0.00"), Fpq, Brushes.Black, iY + 220, alto)
+            e.Graphics.DrawString(Format(Val(DT(i)(0)), "##,##0.0"), Fpq, Brushes.Black, iX, alto)
+            e.Graphics.DrawString(Strings.Left(DT(i)(1), 24), Fpq, Brushes.Black, iX + 20, alto)
+            e.Graphics.DrawString(Format(Val(DT(i)(2)), "##,##0.00"), Fpq, Brushes.Black, iX + 185, alto)
+            e.Graphics.DrawString(Format(Val(DT(i)(3)), "##,##0.00"), Fpq, Brushes.Black, iX + 220, alto)
             alto = alto + 15
         Next
         ' Printing ends with this page. Rows that do not fit are not carried over to another page.
@@ -166,11 +166,11 @@ Public Class FrmopcionesPedido
 
         alto = alto + 20
 
-        e.Graphics.DrawString("SON : " & UCase(Letras(Val(Me.lblmonto.Text))), Fpq, Brushes.Black, iY, (alto + 20))
+        e.Graphics.DrawString("SON : " & UCase(Letras(Val(Me.lblmonto.Text))), Fpq, Brushes.Black, iX, (alto + 20))
         Dim FtotalPagar As New Font("Arial", 12, FontStyle.Bold)
-        e.Graphics.DrawString("TOTAL A PAGAR :  S/ " & FormatNumber((lblmonto.Text), 2, , , TriState.True), FtotalPagar, Brushes.Black, iY, alto)
-        e.Graphics.DrawString("Medio de Pago: " & Me.lblpagacon.Text, FtotalPagar, Brushes.Black, iY, alto + 40)
-        e.Graphics.DrawString("DELIVERY : " & UCase(Me.cboempleado.Text) & "-Reg: " & xpedid, Fc, Brushes.Black, iY + 20, alto + 70)
+        e.Graphics.DrawString("TOTAL A PAGAR :  S/ " & FormatNumber((lblmonto.Text), 2, , , TriState.True), FtotalPagar, Brushes.Black, iX, alto)
+        e.Graphics.DrawString("Medio de Pago: " & Me.lblpagacon.Text, FtotalPagar, Brushes.Black, iX, alto + 40)
+        e.Graphics.DrawString("DELIVERY : " & UCase(Me.cboempleado.Text) & "-Reg: " & xpedid, Fc, Brushes.Black, iX + 20, alto + 70)
 
 
     End Sub
@@ -196,7 +196,7 @@ Public Class FrmopcionesPedido
             Return
         End If
         Dim fpago_id As Byte
-        Dim TipoDocumentOid As Byte
+        Dim TipoDocumentoId As Byte
         Dim SerieTicket As String
         Dim xtotal As Double
         xtotal = Monto
@@ -244,7 +244,7 @@ Public Class FrmopcionesPedido
         'Terminar la. Seleccion de Forma de pago
         If optBoleta.Checked Then  'GENERA BOLETA 
             SerieTicket = SerieB
-            TipoDocumentOid = ctrl.buscarDato("Select tpdoc_id From TipoDocumento Where tpdoc_nombre='Boleta Electronica'")
+            TipoDocumentoId = ctrl.buscarDato("Select tpdoc_id From TipoDocumento Where tpdoc_nombre='Boleta Electronica'")
             If sClifacid = 0 Then
                 ' Customer 1 is used when a boleta has no customer selected. A factura refuses to
                 ' continue without one.
@@ -254,7 +254,7 @@ Public Class FrmopcionesPedido
             ' pago, tipo de documento, serie, total, usuario, local, cliente, establecimiento, f1,
             ' f2, montof1, montof2. f1, f2 and the montos stay 0 unless "Otras Formas" is chosen.
             ' Str writes the Doubles with a decimal point whatever the culture.
-            sSql = idP & "," & fpago_id & "," & TipoDocumentOid & ",'" & SerieTicket & "'," & Str(xtotal) & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
+            sSql = idP & "," & fpago_id & "," & TipoDocumentoId & ",'" & SerieTicket & "'," & Str(xtotal) & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
             sSql = sSql & f1 & "," & f2 & "," & Str(montof1) & "," & Str(montof2)
             IdCobranza = ctrl.actualizaDato2("spCobranza_insert " & sSql)
 
@@ -286,12 +286,12 @@ Public Class FrmopcionesPedido
 
         ElseIf optFactura.Checked Then
             SerieTicket = SerieF
-            TipoDocumentOid = ctrl.buscarDato("Select tpdoc_id From TipoDocumento Where tpdoc_nombre='Factura Electronica'")
+            TipoDocumentoId = ctrl.buscarDato("Select tpdoc_id From TipoDocumento Where tpdoc_nombre='Factura Electronica'")
             If sClifacid = 0 Then
                 MsgBox("NO existe Codigo de Cliente", vbCritical, "E R R O R")
                 Return
             End If
-            sSql = idP & "," & fpago_id & "," & TipoDocumentOid & ",'" & SerieTicket & "'," & Str(xtotal) & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
+            sSql = idP & "," & fpago_id & "," & TipoDocumentoId & ",'" & SerieTicket & "'," & Str(xtotal) & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
             sSql = sSql & f1 & "," & f2 & "," & Str(montof1) & "," & Str(montof2)
             IdCobranza = ctrl.actualizaDato2("spCobranza_insert " & sSql)
 
@@ -322,12 +322,12 @@ Public Class FrmopcionesPedido
             End If
 
             SerieTicket = serieP
-            TipoDocumentOid = ctrl.buscarDato("Select tpdoc_id From TipoDocumento Where tpdoc_nombre='Proforma'")
+            TipoDocumentoId = ctrl.buscarDato("Select tpdoc_id From TipoDocumento Where tpdoc_nombre='Proforma'")
             If sClifacid = 0 Then
                 sClifacid = 1
             End If
             'ejecutamos la grabacion del ticket-factura
-            sSql = idP & "," & fpago_id & "," & TipoDocumentOid & ",'" & SerieTicket & "'," & Str(xtotal) & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
+            sSql = idP & "," & fpago_id & "," & TipoDocumentoId & ",'" & SerieTicket & "'," & Str(xtotal) & "," & xus_id & "," & xloc_id & "," & sClifacid & ",'" & codEstab & "',"
             sSql = sSql & f1 & "," & f2 & "," & Str(montof1) & "," & Str(montof2)
             IdCobranza = ctrl.actualizaDato2("spCobranza_insert " & sSql)
             'actualizamos el Estado del Pedido a cobrado y estadoP a cancelado
@@ -355,20 +355,20 @@ Public Class FrmopcionesPedido
         ' the last 8 digits are kept.
         Dim newDoc As String = numSerie & "-" & Microsoft.VisualBasic.Right("00000000" & numDoc, 8)
         'Verificamos que exista el archivo TXT---Primero buscamos la serie para saber la ruta a buscar
-        Dim das As String = UCase(Microsoft.VisualBasic.Left(numSerie, 1))
+        Dim letraSerie As String = UCase(Microsoft.VisualBasic.Left(numSerie, 1))
         ' Only series starting with F or B (any case) map to a file. Anything else returns an
         ' Error result.
-        If das = "F" Then
+        If letraSerie = "F" Then
             newDoc = numSerie & "-" & Microsoft.VisualBasic.Right("00000000" & numDoc, 8)
             ' Windows paths ignore case, so this branch and the B branch name the same folder that
             ' GeneraTXT writes to.
             rutaFile = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & rucEmisor & "-" & newDoc & ".txt"
             identificador = rucEmisor & "-" & newDoc
-        ElseIf das = "B" Then
+        ElseIf letraSerie = "B" Then
             newDoc = numSerie & "-" & Microsoft.VisualBasic.Right("00000000" & numDoc, 8)
             rutaFile = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & rucEmisor & "-" & newDoc & ".txt"
             identificador = rucEmisor & "-" & newDoc
-        ElseIf das = "FA" Then
+        ElseIf letraSerie = "FA" Then
             newDoc = numSerie & "-" & Microsoft.VisualBasic.Right("00000000" & numDoc, 8)
             rutaFile = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & rucEmisor & "-" & newDoc & ".txt"
             identificador = rucEmisor & "-" & newDoc
@@ -402,7 +402,7 @@ Public Class FrmopcionesPedido
             Dim postxt = datos
             sTxt.Dispose()
 
-            Dim myReader As Boolean
+            Dim aceptado As Boolean
             Dim jsonEnviar As String = postxt
             Try
                 ' The body is the raw pipe-delimited text, hence text/plain.
@@ -412,9 +412,9 @@ Public Class FrmopcionesPedido
                 resp = response
                 ' A reply that starts with "error", or has no QR marker, is not an accepted document.
                 If Microsoft.VisualBasic.Left(resp, 5).ToUpper() = "ERROR" Or InStr(resp, "cadena_para_codigo_qr|") = 0 Then
-                    myReader = False
+                    aceptado = False
                 Else
-                    myReader = True
+                    aceptado = True
 
                     ' This takes the text between the "cadena_para_codigo_qr|" marker and the
                     ' first "=||", keeping the "=". For example,
@@ -595,7 +595,7 @@ Public Class FrmopcionesPedido
     End Sub
     Public Sub print_PrintPage(sender As Object, e As PrintPageEventArgs)
 
-        Dim iY As Single = 0
+        Dim iX As Single = 0
         Dim scel As String
         Dim DT As New DataTable
         e.PageSettings.Margins.Left = 0
@@ -627,65 +627,65 @@ Public Class FrmopcionesPedido
         tipodoc = lbltipodoc.Text
         Dim printFont As Font = New Font("Arial", 12, FontStyle.Bold)
         Dim alto As Single = printFont.GetHeight(e.Graphics) - 16
-        e.Graphics.DrawString("EVTALIN CHICKEN.", printFont, Brushes.Black, (iY + 46), alto)
-        e.Graphics.DrawString("RUC:" & rucEmpresa, printFont, Brushes.Black, (iY + 46), alto + 20)
+        e.Graphics.DrawString("EVTALIN CHICKEN.", printFont, Brushes.Black, (iX + 46), alto)
+        e.Graphics.DrawString("RUC:" & rucEmpresa, printFont, Brushes.Black, (iX + 46), alto + 20)
         alto = alto + 20 + 5
         Dim f As Font = New Font("Arial", 8, FontStyle.Regular)
         Dim Fc As Font = New Font("Arial", 8, FontStyle.Bold)
         Dim Fpq As Font = New Font("Arial", 7, FontStyle.Regular)
-        e.Graphics.DrawString("Av. Los Ejemplos 1000 (Ex.Central)", f, Brushes.Black, (iY + 20), alto + 18)
-        e.Graphics.DrawString("Ciudad Uno - Telf :000-0000-900000000  ", f, Brushes.Black, (iY + 20), alto + 30)
-        e.Graphics.DrawString("---------------------------------------------------------- ", f, Brushes.Black, (iY + 20), alto + 40)
-        e.Graphics.DrawString("Av. Los Modelos 2000 ", f, Brushes.Black, (iY + 20), alto + 50)
-        e.Graphics.DrawString("Ciudad Dos - Telf: 000-0001 - 900000001 ", f, Brushes.Black, (iY + 20), alto + 65)
-        e.Graphics.DrawString(tipodoc, f, Brushes.Black, (iY + 25), alto + 90)
+        e.Graphics.DrawString("Av. Los Ejemplos 1000 (Ex.Central)", f, Brushes.Black, (iX + 20), alto + 18)
+        e.Graphics.DrawString("Ciudad Uno - Telf :000-0000-900000000  ", f, Brushes.Black, (iX + 20), alto + 30)
+        e.Graphics.DrawString("---------------------------------------------------------- ", f, Brushes.Black, (iX + 20), alto + 40)
+        e.Graphics.DrawString("Av. Los Modelos 2000 ", f, Brushes.Black, (iX + 20), alto + 50)
+        e.Graphics.DrawString("Ciudad Dos - Telf: 000-0001 - 900000001 ", f, Brushes.Black, (iX + 20), alto + 65)
+        e.Graphics.DrawString(tipodoc, f, Brushes.Black, (iX + 25), alto + 90)
 
-        e.Graphics.DrawString("NRO. DOC: " & lblSerieFact.Text & "-" & lblNrodocFact.Text, f, Brushes.Black, (iY + 50), alto + 105)
-        e.Graphics.DrawString("Nº RUC : " & UCase(txtDocumento.Text), Fc, Brushes.Black, iY, (alto + 135))
-        e.Graphics.DrawString("CLIENTE : " & Me.lblClifact.Text, Fc, Brushes.Black, iY, alto + 150)
-        e.Graphics.DrawString("FORMA PAGO : CONTADO", Fc, Brushes.Black, iY, alto + 170)
-        e.Graphics.DrawString("FECHA : " & Format(DateTime.Now, "dd/MM/yyyy") & "                 HORA : " & Format(DateTime.Now, " HH:mm:ss"), f, Brushes.Black, iY, alto + 185)
+        e.Graphics.DrawString("NRO. DOC: " & lblSerieFact.Text & "-" & lblNrodocFact.Text, f, Brushes.Black, (iX + 50), alto + 105)
+        e.Graphics.DrawString("Nº RUC : " & UCase(txtDocumento.Text), Fc, Brushes.Black, iX, (alto + 135))
+        e.Graphics.DrawString("CLIENTE : " & Me.lblClifact.Text, Fc, Brushes.Black, iX, alto + 150)
+        e.Graphics.DrawString("FORMA PAGO : CONTADO", Fc, Brushes.Black, iX, alto + 170)
+        e.Graphics.DrawString("FECHA : " & Format(DateTime.Now, "dd/MM/yyyy") & "                 HORA : " & Format(DateTime.Now, " HH:mm:ss"), f, Brushes.Black, iX, alto + 185)
         ' The table starts at a fixed y of 215 here, regardless of the header offsets above.
         alto = 185
         alto = alto + 30
-        e.Graphics.DrawString("--------------------------------------------------------------------", f, Brushes.Black, iY, alto)
-        e.Graphics.DrawString("CANT.                  ARTICULO                      PREC.      IMP.", Fpq, Brushes.Black, iY, alto + 15)
-        e.Graphics.DrawString("--------------------------------------------------------------------", f, Brushes.Black, iY, alto + 22)
+        e.Graphics.DrawString("--------------------------------------------------------------------", f, Brushes.Black, iX, alto)
+        e.Graphics.DrawString("CANT.                  ARTICULO                      PREC.      IMP.", Fpq, Brushes.Black, iX, alto + 15)
+        e.Graphics.DrawString("--------------------------------------------------------------------", f, Brushes.Black, iX, alto + 22)
         alto = alto + 22 + 10
         Dim indice As Integer = 0
         Dim i As Integer
         For i = 0 To DT.Rows.Count - 1
-            e.Graphics.DrawString(Format(Val(DT(i)(0)), "##,##0.0"), Fpq, Brushes.Black, iY, alto)
-            e.Graphics.DrawString(Strings.Left(DT(i)(1), 24), Fpq, Brushes.Black, iY + 20, alto)
-            e.Graphics.DrawString(Format(Val(DT(i)(2)), "##,##0.00"), Fpq, Brushes.Black, iY + 185, alto)
-            e.Graphics.DrawString(Format(Val(DT(i)(3)), "##,##0.00"), Fpq, Brushes.Black, iY + 220, alto)
+            e.Graphics.DrawString(Format(Val(DT(i)(0)), "##,##0.0"), Fpq, Brushes.Black, iX, alto)
+            e.Graphics.DrawString(Strings.Left(DT(i)(1), 24), Fpq, Brushes.Black, iX + 20, alto)
+            e.Graphics.DrawString(Format(Val(DT(i)(2)), "##,##0.00"), Fpq, Brushes.Black, iX + 185, alto)
+            e.Graphics.DrawString(Format(Val(DT(i)(3)), "##,##0.00"), Fpq, Brushes.Black, iX + 220, alto)
             alto = alto + 15
         Next
         e.HasMorePages = False
-        iY = 0
+        iX = 0
 
         alto = alto + 20
-        e.Graphics.DrawString("...............................................................................................", f, Brushes.Black, iY, alto)
-        e.Graphics.DrawString("GRAVADA  S/", Fc, Brushes.Black, iY + 150, (alto + 10), sf)
-        e.Graphics.DrawString(FormatNumber(subtotal, 2, TriState.True, TriState.True, ), f, Brushes.Black, iY + 240, (alto + 10), sf)
-        e.Graphics.DrawString("    IGV  (10.5%) ", Fc, Brushes.Black, iY + 150, (alto + 25), sf)
-        e.Graphics.DrawString(FormatNumber(IGV, 2, TriState.True, TriState.True, ), f, Brushes.Black, iY + 240, (alto + 25), sf)
-        e.Graphics.DrawString("  TOTAL  S/", Fc, Brushes.Black, iY + 150, (alto + 40), sf)
-        e.Graphics.DrawString(FormatNumber(ttotal, 2, TriState.True, TriState.True, ), f, Brushes.Black, iY + 240, (alto + 40), sf)
+        e.Graphics.DrawString("...............................................................................................", f, Brushes.Black, iX, alto)
+        e.Graphics.DrawString("GRAVADA  S/", Fc, Brushes.Black, iX + 150, (alto + 10), sf)
+        e.Graphics.DrawString(FormatNumber(subtotal, 2, TriState.True, TriState.True, ), f, Brushes.Black, iX + 240, (alto + 10), sf)
+        e.Graphics.DrawString("    IGV  (10.5%) ", Fc, Brushes.Black, iX + 150, (alto + 25), sf)
+        e.Graphics.DrawString(FormatNumber(IGV, 2, TriState.True, TriState.True, ), f, Brushes.Black, iX + 240, (alto + 25), sf)
+        e.Graphics.DrawString("  TOTAL  S/", Fc, Brushes.Black, iX + 150, (alto + 40), sf)
+        e.Graphics.DrawString(FormatNumber(ttotal, 2, TriState.True, TriState.True, ), f, Brushes.Black, iX + 240, (alto + 40), sf)
         alto = alto + 50
-        e.Graphics.DrawString("................................................................................................", f, Brushes.Black, iY, alto)
-        e.Graphics.DrawString("IMPORTE EN LETRAS:", Fc, Brushes.Black, iY + 70, (alto + 10))
-        e.Graphics.DrawString("SON : " & UCase(Letras((ttotal))), f, Brushes.Black, iY, (alto + 25))
-        e.Graphics.DrawString("..............................................................................................................", f, Brushes.Black, iY, (alto + 40))
+        e.Graphics.DrawString("................................................................................................", f, Brushes.Black, iX, alto)
+        e.Graphics.DrawString("IMPORTE EN LETRAS:", Fc, Brushes.Black, iX + 70, (alto + 10))
+        e.Graphics.DrawString("SON : " & UCase(Letras((ttotal))), f, Brushes.Black, iX, (alto + 25))
+        e.Graphics.DrawString("..............................................................................................................", f, Brushes.Black, iX, (alto + 40))
         Dim FtotalPagar As New Font("Arial", 12, FontStyle.Bold)
-        e.Graphics.DrawString("Medio de Pago: " & monpagac, FtotalPagar, Brushes.Black, iY, alto + 40)
+        e.Graphics.DrawString("Medio de Pago: " & monpagac, FtotalPagar, Brushes.Black, iX, alto + 40)
 
-        e.Graphics.DrawString("USUARIO : " & UCase(Xus) & "-Reg: " & Me.lbl_ped_id.Text, Fpq, Brushes.Black, iY + 20, alto + 70)
+        e.Graphics.DrawString("USUARIO : " & UCase(Xus) & "-Reg: " & Me.lbl_ped_id.Text, Fpq, Brushes.Black, iX + 20, alto + 70)
         alto = alto + 70 + 20
-        e.Graphics.DrawString("Representación impresa Documento Electrónico", f, Brushes.Black, iY, alto)
-        e.Graphics.DrawString("Visita:https://f1perucloud.pse.pe/buscar", f, Brushes.Black, iY, alto + 15)
-        e.Graphics.DrawString(Me.lblhash.Text, f, Brushes.Black, (iY + 50), alto + 60)
-        If Me.imgQR.Image IsNot Nothing Then e.Graphics.DrawImage(Me.imgQR.Image, iY + 100, alto + 70, 100, 100)
+        e.Graphics.DrawString("Representación impresa Documento Electrónico", f, Brushes.Black, iX, alto)
+        e.Graphics.DrawString("Visita:https://f1perucloud.pse.pe/buscar", f, Brushes.Black, iX, alto + 15)
+        e.Graphics.DrawString(Me.lblhash.Text, f, Brushes.Black, (iX + 50), alto + 60)
+        If Me.imgQR.Image IsNot Nothing Then e.Graphics.DrawImage(Me.imgQR.Image, iX + 100, alto + 70, 100, 100)
 
     End Sub
 
