@@ -13,25 +13,25 @@ Public Class FrmBuscaArticulos
     Public ocid As Long
 
     Private Sub TxtBuscar_TextChanged(sender As Object, e As EventArgs) Handles TxtBuscar.TextChanged
-        Dim lname As String = TxtBuscar.Text
+        Dim dato As String = TxtBuscar.Text
         Dim almacen As String
         almacen = almao
         ' Under three characters nothing is queried, so the grid keeps the previous results.
-        If lname.Length >= 3 Then
+        If dato.Length >= 3 Then
             Select Case xfrom
                 Case "PEDIDOS"
                     ' Doubling single quotes keeps a typed apostrophe inside the SQL literal.
-                    cad = "Select art_id,Descripcion,stock,precioCompra from V_Articulos where Descripcion like '%" & lname.Replace("'", "''") & "%'"
+                    cad = "Select art_id,Descripcion,stock,precioCompra from V_Articulos where Descripcion like '%" & dato.Replace("'", "''") & "%'"
                 Case "DESPACHO"
-                    cad = "'%" & lname.Replace("'", "''") & "%'," & Format(Now(), "yyyyMMdd")
+                    cad = "'%" & dato.Replace("'", "''") & "%'," & Format(Now(), "yyyyMMdd")
                     cad = "spConsultaSaldos " & cad
                 Case "ASIGNA"
-                    cad = "'%" & lname.Replace("'", "''") & "%'," & Format(Now(), "yyyyMMdd")
+                    cad = "'%" & dato.Replace("'", "''") & "%'," & Format(Now(), "yyyyMMdd")
                     ' Only this case matches from the start of the name, with no leading wildcard,
                     ' so "abc" finds "abc..." but not "xabc...".
-                    cad = "Select prod_id,Producto,TipoProducto,Costo,Stockgen from V_Productos where Estado='Activo' and Producto like '" & lname.Replace("'", "''") & "%'"
+                    cad = "Select prod_id,Producto,TipoProducto,Costo,Stockgen from V_Productos where Estado='Activo' and Producto like '" & dato.Replace("'", "''") & "%'"
                 Case Else
-                    cad = "Select art_id,Descripcion,stock,precioCompra from V_Articulos where Descripcion like '%" & lname.Replace("'", "''") & "%'"
+                    cad = "Select art_id,Descripcion,stock,precioCompra from V_Articulos where Descripcion like '%" & dato.Replace("'", "''") & "%'"
             End Select
             cls.LLenarGridview(DgvArticulos, cad)
         End If

@@ -21,8 +21,8 @@ Public Class FrmConteo
 
             ' The text must be "name|id" as built by Autocompletar; without a "|" the index 1 read
             ' throws and the generic error message is shown.
-            Dim prodctID() As String = txtProducto.Text.Split("|")
-            txtProd_id.Text = prodctID(1)
+            Dim articulo() As String = txtProducto.Text.Split("|")
+            txtProd_id.Text = articulo(1)
 
             Dim almacen As String = lstalmacen.Text
 

@@ -32,10 +32,10 @@ Public Class FrmConteoResultado
         ' Creamos la hoja de Excell en la cual vamos a pasar nuestros datos
         Dim excel As New Excel.Application
         Try
-            Dim wBoot As Excel.Workbook
-            wBoot = excel.Workbooks.Add
+            Dim wBook As Excel.Workbook
+            wBook = excel.Workbooks.Add
             Dim wSheet As Excel.Worksheet
-            wSheet = wBoot.Worksheets.Add()
+            wSheet = wBook.Worksheets.Add()
             Dim Cantidad_Columnas As Integer = DgvDatos.ColumnCount
             Dim Cantidad_Filas As Integer = DgvDatos.RowCount
 
@@ -67,7 +67,7 @@ Public Class FrmConteoResultado
             excel.Application.Visible = True
             ' liberamos los objetos
             wSheet = Nothing
-            wBoot = Nothing
+            wBook = Nothing
             excel = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")

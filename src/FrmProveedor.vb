@@ -110,11 +110,11 @@ Public Class FrmProveedor
         '   Llena grilla que busca segun consultas
         '*****************************************************************************
         Dim dato As String
-        Dim datosUser As String
+        Dim datosgrilla As String
         dato = txtdato.Text.Replace("'", "''")
-        datosUser = "select top 100 Prov_id as Id,nROrUC,proveedor,Contacto,Direccion,"
-        datosUser = datosUser & "Telefono,Correo,Estado,Departamento,Provincia,Distrito from v_Proveedor where Proveedor like '" & dato & "%'"
-        ctrl.verDatos(DataGridView1, datosUser)
+        datosgrilla = "select top 100 Prov_id as Id,nROrUC,proveedor,Contacto,Direccion,"
+        datosgrilla = datosgrilla & "Telefono,Correo,Estado,Departamento,Provincia,Distrito from v_Proveedor where Proveedor like '" & dato & "%'"
+        ctrl.verDatos(DataGridView1, datosgrilla)
     End Sub
 
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick

@@ -43,16 +43,16 @@ Public Class clsBd
 
     Public Structure Mineral
         Dim min_id As Long
-        Dim g As String
+        Dim nombre As String
         Public Overrides Function ToString() As String
-            Return g
+            Return nombre
         End Function
     End Structure
     Public Structure turno
         Dim tur_id As Integer
-        Dim h As String
+        Dim nombre As String
         Public Overrides Function ToString() As String
-            Return h
+            Return nombre
         End Function
     End Structure
     Public Structure Actividad
@@ -69,9 +69,9 @@ Public Class clsBd
         End Function
     End Structure
     Public Structure taller
-        Dim i As String
+        Dim nombre As String
         Public Overrides Function ToString() As String
-            Return i
+            Return nombre
         End Function
     End Structure
     Public Structure Cajabanco
@@ -104,7 +104,7 @@ Public Class clsBd
         da.Fill(dt)
         For Each fila As DataRow In dt.Rows
             x = New taller With {
-                    .i = fila("Taller")
+                    .nombre = fila("Taller")
                 }
             cbo.Items.Add(x)
         Next
@@ -197,7 +197,7 @@ Public Class clsBd
         For Each fila As DataRow In dt.Rows
             x = New turno With {
                     .tur_id = fila("tur_id"),
-                    .h = fila("tur_nombre")
+                    .nombre = fila("tur_nombre")
                 }
             cbo.Items.Add(x)
         Next
@@ -213,7 +213,7 @@ Public Class clsBd
         For Each fila As DataRow In dt.Rows
             x = New Mineral With {
                     .min_id = fila("tpmin_id"),
-                    .g = fila("tpmin_nombre")
+                    .nombre = fila("tpmin_nombre")
                 }
             cbo.Items.Add(x)
         Next

@@ -1,6 +1,6 @@
 Public Class frmMesas
     Dim ctrl As New clsBd
-    Dim icontador As Integer
+    Dim nroMesa As Integer
     Dim movi1 As Boolean
     Dim primovi1 As Boolean = False
     Dim posX As Integer = 0
@@ -24,11 +24,11 @@ Public Class frmMesas
                 Dim nuevoboton As New Button
                 Dim t As Type = nuevoboton.GetType
                 Dim txt As String
-                icontador = dts(i)(0)
+                nroMesa = dts(i)(0)
                 a = dts(i)(1)
                 b = dts(i)(2)
-                nuevoboton.Name = t.Name + Convert.ToString(icontador)
-                nuevoboton.Text = "Mesa " + Convert.ToString(icontador)
+                nuevoboton.Name = t.Name + Convert.ToString(nroMesa)
+                nuevoboton.Text = "Mesa " + Convert.ToString(nroMesa)
                 nuevoboton.Width = 115
                 nuevoboton.Height = 68
                 nuevoboton.Font = New Font("Arial", 12, FontStyle.Bold)

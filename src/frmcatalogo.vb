@@ -99,7 +99,7 @@ Public Class FrmCatalogo
 
     Private Sub btnguardar_Click(sender As Object, e As EventArgs) Handles btnguardar.Click
         Dim id As Integer
-        Dim querykey As String
+        Dim datos As String
         Dim Nombre As String
         Dim Descripcion As String
         Dim Codigo As String
@@ -144,12 +144,12 @@ Public Class FrmCatalogo
             ' The insert takes no state argument, while the update below passes Estado. The stored
             ' procedure returns the new id, which is written back to lblid so a second save
             ' updates instead.
-            querykey = "'" & Codigo & "','" & Nombre & "','" & Descripcion & "'," & familiaID & "," & unidadID & "," & Str(Precio) & "," & Str(Descto) & ",'" & Area & "'"
-            id = ctrl.actualizaDato2("spCatalogo_insert " & querykey)
+            datos = "'" & Codigo & "','" & Nombre & "','" & Descripcion & "'," & familiaID & "," & unidadID & "," & Str(Precio) & "," & Str(Descto) & ",'" & Area & "'"
+            id = ctrl.actualizaDato2("spCatalogo_insert " & datos)
             lblid.Text = id
         Else
-            querykey = id & ",'" & Codigo & "','" & Nombre & "','" & Descripcion & "'," & familiaID & "," & unidadID & "," & Str(Precio) & "," & Str(Descto) & ",'" & Area & "','" & Estado & "'"
-            ctrl.actualizaDato("spCatalogo_update " & querykey)
+            datos = id & ",'" & Codigo & "','" & Nombre & "','" & Descripcion & "'," & familiaID & "," & unidadID & "," & Str(Precio) & "," & Str(Descto) & ",'" & Area & "','" & Estado & "'"
+            ctrl.actualizaDato("spCatalogo_update " & datos)
 
         End If
         ' Afterwards the grid shows only the saved row until VerDatos runs again.

@@ -85,16 +85,16 @@ Public Class Frmguiasdespacho
     End Sub
 
     Private Sub dgvDatos_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDatos.CellEndEdit
-        Dim IDprod As Integer
-        Dim CantEntregada As Double
+        Dim xid As Integer
+        Dim xcant As Double
         Dim sql As String
         ' Each edit is written to the database at once and marks the line as Programado. Val reads
         ' the leading number, so "12abc" saves 12 and "abc" saves 0.
         If e.ColumnIndex = dgvDatos.Columns("cantEntregada").Index Then  ' Cambia por tu columna editable si es diferente
             ' Obtener los valores de las celdas
-            IDprod = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("Preg_id").Value)
-            CantEntregada = Val(dgvDatos.Rows(e.RowIndex).Cells("cantEntregada").Value)
-            sql = "UPDATE Preguiadespacho SET preg_estado='Programado', preg_CantEntregada =" & Str(CantEntregada) & " WHERE preg_id=" & IDprod
+            xid = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("Preg_id").Value)
+            xcant = Val(dgvDatos.Rows(e.RowIndex).Cells("cantEntregada").Value)
+            sql = "UPDATE Preguiadespacho SET preg_estado='Programado', preg_CantEntregada =" & Str(xcant) & " WHERE preg_id=" & xid
             cls.actualizaDato(sql)
 
             ' Actualizar directamente la columna de Estado
@@ -293,7 +293,7 @@ Public Class Frmguiasdespacho
     ''' </summary>
     Private Sub LlenarConsulta()
         Dim lineas As Integer = 0
-        Dim ProdDec As Double = 0
+        Dim totalEntregado As Double = 0
         cad = "SpPedidosxAlmacen " & Val(lblpreg_id.Text)
         Dim da As New SqlClient.SqlDataAdapter(cad, cadenasql)
         Dim ds As New DataSet
@@ -305,7 +305,7 @@ Public Class Frmguiasdespacho
             ' The printed date is today's date, not the delivery date picked in DtFecha.
             frmReportePedidos.lbFecha.Text = Date.Today.ToString
             For Each row As DataRow In ds.Tables(0).Rows
-                ProdDec = ProdDec + row("CantEntregada")
+                totalEntregado = totalEntregado + row("CantEntregada")
             Next
             lineas = ds.Tables(0).Rows.Count
             frmReportePedidos.lbCursadas.Text = CStr(lineas)
