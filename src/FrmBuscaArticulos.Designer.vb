@@ -28,7 +28,7 @@ Partial Class FrmBuscaArticulos
         Me.DgvArticulos = New System.Windows.Forms.DataGridView()
         Me.art_id = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Articulo = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.art_precioCompra = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.art_tipo = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.costo = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Stockgen = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.BtnAceptar = New System.Windows.Forms.Button()
@@ -69,7 +69,7 @@ Partial Class FrmBuscaArticulos
         Me.DgvArticulos.AllowUserToDeleteRows = False
         Me.DgvArticulos.AllowUserToOrderColumns = True
         Me.DgvArticulos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DgvArticulos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.art_id, Me.Articulo, Me.art_precioCompra, Me.costo, Me.Stockgen})
+        Me.DgvArticulos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.art_id, Me.Articulo, Me.art_tipo, Me.costo, Me.Stockgen})
         Me.DgvArticulos.Location = New System.Drawing.Point(3, 37)
         Me.DgvArticulos.Name = "DgvArticulos"
         Me.DgvArticulos.ReadOnly = True
@@ -96,14 +96,14 @@ Partial Class FrmBuscaArticulos
         Me.Articulo.ReadOnly = True
         Me.Articulo.Width = 320
         '
-        'art_precioCompra
+        'art_tipo
         '
-        Me.art_precioCompra.DataPropertyName = "TipoProducto"
-        Me.art_precioCompra.HeaderText = "Tipo"
-        Me.art_precioCompra.MinimumWidth = 6
-        Me.art_precioCompra.Name = "art_precioCompra"
-        Me.art_precioCompra.ReadOnly = True
-        Me.art_precioCompra.Width = 125
+        Me.art_tipo.DataPropertyName = "TipoProducto"
+        Me.art_tipo.HeaderText = "Tipo"
+        Me.art_tipo.MinimumWidth = 6
+        Me.art_tipo.Name = "art_tipo"
+        Me.art_tipo.ReadOnly = True
+        Me.art_tipo.Width = 125
         '
         'costo
         '
@@ -176,7 +176,7 @@ Partial Class FrmBuscaArticulos
     Friend WithEvents BtnCancelar As Button
     Friend WithEvents art_id As DataGridViewTextBoxColumn
     Friend WithEvents Articulo As DataGridViewTextBoxColumn
-    Friend WithEvents art_precioCompra As DataGridViewTextBoxColumn
+    Friend WithEvents art_tipo As DataGridViewTextBoxColumn
     Friend WithEvents costo As DataGridViewTextBoxColumn
     Friend WithEvents Stockgen As DataGridViewTextBoxColumn
 End Class

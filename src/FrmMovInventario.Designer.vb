@@ -43,12 +43,12 @@ Partial Class FrmMovInventario
         Me.ColumnHeader6 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader8 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.DgvGuiaSalida = New System.Windows.Forms.DataGridView()
-        Me.OtArtId = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.MovInvId = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Fecha = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.origen = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Area = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Motivo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.AlmacenOrigen = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.AlmacenDestino = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Estado = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Observa = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Estadomov = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.TipoInvId = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.TM = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -251,7 +251,7 @@ Partial Class FrmMovInventario
         Me.DgvGuiaSalida.AllowUserToDeleteRows = False
         Me.DgvGuiaSalida.AllowUserToOrderColumns = True
         Me.DgvGuiaSalida.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DgvGuiaSalida.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.OtArtId, Me.Fecha, Me.origen, Me.Area, Me.AlmacenDestino, Me.Estado, Me.Estadomov, Me.TipoInvId, Me.TM, Me.Numdoc, Me.Agrupacion})
+        Me.DgvGuiaSalida.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.MovInvId, Me.Fecha, Me.Motivo, Me.AlmacenOrigen, Me.AlmacenDestino, Me.Observa, Me.Estadomov, Me.TipoInvId, Me.TM, Me.Numdoc, Me.Agrupacion})
         Me.DgvGuiaSalida.Location = New System.Drawing.Point(3, 81)
         Me.DgvGuiaSalida.Margin = New System.Windows.Forms.Padding(4)
         Me.DgvGuiaSalida.Name = "DgvGuiaSalida"
@@ -262,14 +262,14 @@ Partial Class FrmMovInventario
         Me.DgvGuiaSalida.Size = New System.Drawing.Size(1113, 403)
         Me.DgvGuiaSalida.TabIndex = 2
         '
-        'OtArtId
+        'MovInvId
         '
-        Me.OtArtId.DataPropertyName = "movinv_id"
-        Me.OtArtId.HeaderText = "Codigo"
-        Me.OtArtId.MinimumWidth = 2
-        Me.OtArtId.Name = "OtArtId"
-        Me.OtArtId.ReadOnly = True
-        Me.OtArtId.Width = 2
+        Me.MovInvId.DataPropertyName = "movinv_id"
+        Me.MovInvId.HeaderText = "Codigo"
+        Me.MovInvId.MinimumWidth = 2
+        Me.MovInvId.Name = "MovInvId"
+        Me.MovInvId.ReadOnly = True
+        Me.MovInvId.Width = 2
         '
         'Fecha
         '
@@ -280,23 +280,23 @@ Partial Class FrmMovInventario
         Me.Fecha.ReadOnly = True
         Me.Fecha.Width = 125
         '
-        'origen
+        'Motivo
         '
-        Me.origen.DataPropertyName = "Motivo"
-        Me.origen.HeaderText = "Motivo"
-        Me.origen.MinimumWidth = 6
-        Me.origen.Name = "origen"
-        Me.origen.ReadOnly = True
-        Me.origen.Width = 125
+        Me.Motivo.DataPropertyName = "Motivo"
+        Me.Motivo.HeaderText = "Motivo"
+        Me.Motivo.MinimumWidth = 6
+        Me.Motivo.Name = "Motivo"
+        Me.Motivo.ReadOnly = True
+        Me.Motivo.Width = 125
         '
-        'Area
+        'AlmacenOrigen
         '
-        Me.Area.DataPropertyName = "Origen"
-        Me.Area.HeaderText = "AlmacenOrigen"
-        Me.Area.MinimumWidth = 6
-        Me.Area.Name = "Area"
-        Me.Area.ReadOnly = True
-        Me.Area.Width = 120
+        Me.AlmacenOrigen.DataPropertyName = "Origen"
+        Me.AlmacenOrigen.HeaderText = "AlmacenOrigen"
+        Me.AlmacenOrigen.MinimumWidth = 6
+        Me.AlmacenOrigen.Name = "AlmacenOrigen"
+        Me.AlmacenOrigen.ReadOnly = True
+        Me.AlmacenOrigen.Width = 120
         '
         'AlmacenDestino
         '
@@ -307,14 +307,14 @@ Partial Class FrmMovInventario
         Me.AlmacenDestino.ReadOnly = True
         Me.AlmacenDestino.Width = 125
         '
-        'Estado
+        'Observa
         '
-        Me.Estado.DataPropertyName = "Observa"
-        Me.Estado.HeaderText = "Observa"
-        Me.Estado.MinimumWidth = 6
-        Me.Estado.Name = "Estado"
-        Me.Estado.ReadOnly = True
-        Me.Estado.Width = 200
+        Me.Observa.DataPropertyName = "Observa"
+        Me.Observa.HeaderText = "Observa"
+        Me.Observa.MinimumWidth = 6
+        Me.Observa.Name = "Observa"
+        Me.Observa.ReadOnly = True
+        Me.Observa.Width = 200
         '
         'Estadomov
         '
@@ -401,12 +401,12 @@ Partial Class FrmMovInventario
     Friend WithEvents BtnEliminar As Button
     Friend WithEvents btnTraslados As Button
     Friend WithEvents btnmistraslados As Button
-    Friend WithEvents OtArtId As DataGridViewTextBoxColumn
+    Friend WithEvents MovInvId As DataGridViewTextBoxColumn
     Friend WithEvents Fecha As DataGridViewTextBoxColumn
-    Friend WithEvents origen As DataGridViewTextBoxColumn
-    Friend WithEvents Area As DataGridViewTextBoxColumn
+    Friend WithEvents Motivo As DataGridViewTextBoxColumn
+    Friend WithEvents AlmacenOrigen As DataGridViewTextBoxColumn
     Friend WithEvents AlmacenDestino As DataGridViewTextBoxColumn
-    Friend WithEvents Estado As DataGridViewTextBoxColumn
+    Friend WithEvents Observa As DataGridViewTextBoxColumn
     Friend WithEvents Estadomov As DataGridViewTextBoxColumn
     Friend WithEvents TipoInvId As DataGridViewTextBoxColumn
     Friend WithEvents TM As DataGridViewTextBoxColumn

@@ -31,7 +31,7 @@ Partial Class frmControlPrestamo
         Me.Label3 = New System.Windows.Forms.Label()
         Me.dtfecha1 = New System.Windows.Forms.DateTimePicker()
         Me.Dtfecha2 = New System.Windows.Forms.DateTimePicker()
-        Me.cboempleador = New System.Windows.Forms.ComboBox()
+        Me.cboempleado = New System.Windows.Forms.ComboBox()
         Me.chktodos = New System.Windows.Forms.CheckBox()
         Me.dgvDatos = New System.Windows.Forms.DataGridView()
         Me.GroupBox1.SuspendLayout()
@@ -81,7 +81,7 @@ Partial Class frmControlPrestamo
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.chktodos)
-        Me.GroupBox1.Controls.Add(Me.cboempleador)
+        Me.GroupBox1.Controls.Add(Me.cboempleado)
         Me.GroupBox1.Controls.Add(Me.Dtfecha2)
         Me.GroupBox1.Controls.Add(Me.dtfecha1)
         Me.GroupBox1.Controls.Add(Me.Label3)
@@ -129,13 +129,13 @@ Partial Class frmControlPrestamo
         Me.Dtfecha2.Size = New System.Drawing.Size(200, 22)
         Me.Dtfecha2.TabIndex = 6
         '
-        'cboempleador
+        'cboempleado
         '
-        Me.cboempleador.FormattingEnabled = True
-        Me.cboempleador.Location = New System.Drawing.Point(367, 33)
-        Me.cboempleador.Name = "cboempleador"
-        Me.cboempleador.Size = New System.Drawing.Size(201, 24)
-        Me.cboempleador.TabIndex = 7
+        Me.cboempleado.FormattingEnabled = True
+        Me.cboempleado.Location = New System.Drawing.Point(367, 33)
+        Me.cboempleado.Name = "cboempleado"
+        Me.cboempleado.Size = New System.Drawing.Size(201, 24)
+        Me.cboempleado.TabIndex = 7
         '
         'chktodos
         '
@@ -180,7 +180,7 @@ Partial Class frmControlPrestamo
     Friend WithEvents Label1 As Label
     Friend WithEvents GroupBox1 As GroupBox
     Friend WithEvents chktodos As CheckBox
-    Friend WithEvents cboempleador As ComboBox
+    Friend WithEvents cboempleado As ComboBox
     Friend WithEvents Dtfecha2 As DateTimePicker
     Friend WithEvents dtfecha1 As DateTimePicker
     Friend WithEvents Label3 As Label

@@ -25,12 +25,12 @@ Partial Class frmReportePedidos
         Me.LabelEmpresa = New System.Windows.Forms.Label()
         Me.LabelFecha = New System.Windows.Forms.Label()
         Me.lbFecha = New System.Windows.Forms.Label()
-        Me.LabelEstudiante = New System.Windows.Forms.Label()
+        Me.LabelAlmacen = New System.Windows.Forms.Label()
         Me.lbAlmacen = New System.Windows.Forms.Label()
         Me.LineaTop = New System.Windows.Forms.Label()
         Me.LineaFondo = New System.Windows.Forms.Label()
-        Me.LabelCursadas = New System.Windows.Forms.Label()
-        Me.lbCursadas = New System.Windows.Forms.Label()
+        Me.LabelItems = New System.Windows.Forms.Label()
+        Me.lbItems = New System.Windows.Forms.Label()
         Me.Labelresponsable = New System.Windows.Forms.Label()
         Me.Labellineafirma = New System.Windows.Forms.Label()
         Me.LabelPagina = New System.Windows.Forms.Label()
@@ -65,12 +65,12 @@ Partial Class frmReportePedidos
         Me.lbFecha.Size = New System.Drawing.Size(200, 20)
         Me.lbFecha.Text = ""
         '
-        'LabelEstudiante
+        'LabelAlmacen
         '
-        Me.LabelEstudiante.Location = New System.Drawing.Point(40, 100)
-        Me.LabelEstudiante.Name = "LabelEstudiante"
-        Me.LabelEstudiante.Size = New System.Drawing.Size(80, 20)
-        Me.LabelEstudiante.Text = "Almacen :"
+        Me.LabelAlmacen.Location = New System.Drawing.Point(40, 100)
+        Me.LabelAlmacen.Name = "LabelAlmacen"
+        Me.LabelAlmacen.Size = New System.Drawing.Size(80, 20)
+        Me.LabelAlmacen.Text = "Almacen :"
         '
         'lbAlmacen
         '
@@ -93,19 +93,19 @@ Partial Class frmReportePedidos
         Me.LineaFondo.Size = New System.Drawing.Size(520, 20)
         Me.LineaFondo.Text = "_____________________________________________________________________________________"
         '
-        'LabelCursadas
+        'LabelItems
         '
-        Me.LabelCursadas.Location = New System.Drawing.Point(40, 275)
-        Me.LabelCursadas.Name = "LabelCursadas"
-        Me.LabelCursadas.Size = New System.Drawing.Size(110, 20)
-        Me.LabelCursadas.Text = "Nro. de items :"
+        Me.LabelItems.Location = New System.Drawing.Point(40, 275)
+        Me.LabelItems.Name = "LabelItems"
+        Me.LabelItems.Size = New System.Drawing.Size(110, 20)
+        Me.LabelItems.Text = "Nro. de items :"
         '
-        'lbCursadas
+        'lbItems
         '
-        Me.lbCursadas.Location = New System.Drawing.Point(150, 275)
-        Me.lbCursadas.Name = "lbCursadas"
-        Me.lbCursadas.Size = New System.Drawing.Size(60, 20)
-        Me.lbCursadas.Text = "0"
+        Me.lbItems.Location = New System.Drawing.Point(150, 275)
+        Me.lbItems.Name = "lbItems"
+        Me.lbItems.Size = New System.Drawing.Size(60, 20)
+        Me.lbItems.Text = "0"
         '
         'Labelresponsable
         '
@@ -180,12 +180,12 @@ Partial Class frmReportePedidos
         Me.Controls.Add(Me.LabelEmpresa)
         Me.Controls.Add(Me.LabelFecha)
         Me.Controls.Add(Me.lbFecha)
-        Me.Controls.Add(Me.LabelEstudiante)
+        Me.Controls.Add(Me.LabelAlmacen)
         Me.Controls.Add(Me.lbAlmacen)
         Me.Controls.Add(Me.LineaTop)
         Me.Controls.Add(Me.LineaFondo)
-        Me.Controls.Add(Me.LabelCursadas)
-        Me.Controls.Add(Me.lbCursadas)
+        Me.Controls.Add(Me.LabelItems)
+        Me.Controls.Add(Me.lbItems)
         Me.Controls.Add(Me.Labelresponsable)
         Me.Controls.Add(Me.Labellineafirma)
         Me.Controls.Add(Me.LabelPagina)
@@ -206,12 +206,12 @@ Partial Class frmReportePedidos
     Friend WithEvents LabelEmpresa As Label
     Friend WithEvents LabelFecha As Label
     Friend WithEvents lbFecha As Label
-    Friend WithEvents LabelEstudiante As Label
+    Friend WithEvents LabelAlmacen As Label
     Friend WithEvents lbAlmacen As Label
     Friend WithEvents LineaTop As Label
     Friend WithEvents LineaFondo As Label
-    Friend WithEvents LabelCursadas As Label
-    Friend WithEvents lbCursadas As Label
+    Friend WithEvents LabelItems As Label
+    Friend WithEvents lbItems As Label
     Friend WithEvents Labelresponsable As Label
     Friend WithEvents Labellineafirma As Label
     Friend WithEvents LabelPagina As Label

@@ -227,7 +227,7 @@ Public Class Frmguiasdespacho
             e.Graphics.DrawString(frmReportePedidos.LabelEmpresa.Text, font, Brushes.Black, frmReportePedidos.LabelEmpresa.Left, frmReportePedidos.LabelEmpresa.Top)
             e.Graphics.DrawString(frmReportePedidos.LabelFecha.Text, fontBold, Brushes.Black, frmReportePedidos.LabelFecha.Left, frmReportePedidos.LabelFecha.Top)
             e.Graphics.DrawString(frmReportePedidos.lbFecha.Text, fontNormal, Brushes.Black, frmReportePedidos.lbFecha.Left, frmReportePedidos.lbFecha.Top)
-            e.Graphics.DrawString(frmReportePedidos.LabelEstudiante.Text, fontBold, Brushes.Black, frmReportePedidos.LabelEstudiante.Left, frmReportePedidos.LabelEstudiante.Top)
+            e.Graphics.DrawString(frmReportePedidos.LabelAlmacen.Text, fontBold, Brushes.Black, frmReportePedidos.LabelAlmacen.Left, frmReportePedidos.LabelAlmacen.Top)
             e.Graphics.DrawString(frmReportePedidos.lbAlmacen.Text, fontNormal, Brushes.Black, frmReportePedidos.lbAlmacen.Left, frmReportePedidos.lbAlmacen.Top)
 
             PosicionSinEncabezado = frmReportePedidos.Punto1.Top
@@ -269,7 +269,7 @@ Public Class Frmguiasdespacho
             e.Graphics.DrawString(frmReportePedidos.DataGridView1.Rows(printLine).Cells("Observa").Value.ToString(), fontNormal,
             Brushes.Black, frmReportePedidos.Punto5.Left, linea)
 
-            linea = linea + frmReportePedidos.LabelEstudiante.Height
+            linea = linea + frmReportePedidos.LabelAlmacen.Height
 
             printLine += 1
             Contador += 1
@@ -279,9 +279,9 @@ Public Class Frmguiasdespacho
         ' the last row was printed.
         If Contador >= frmReportePedidos.DataGridView1.Rows.Count Then
             e.Graphics.DrawString(frmReportePedidos.LineaFondo.Text, fontNormal, Brushes.Black, frmReportePedidos.LineaFondo.Left, linea)
-            e.Graphics.DrawString(frmReportePedidos.LabelCursadas.Text, fontBold, Brushes.Black, frmReportePedidos.LabelCursadas.Left, linea + 15)
+            e.Graphics.DrawString(frmReportePedidos.LabelItems.Text, fontBold, Brushes.Black, frmReportePedidos.LabelItems.Left, linea + 15)
             e.Graphics.DrawString(frmReportePedidos.Labellineafirma.Text, fontBold, Brushes.Black, frmReportePedidos.Labellineafirma.Left, linea + 45)
-            e.Graphics.DrawString(frmReportePedidos.lbCursadas.Text, fontNormal, Brushes.Black, frmReportePedidos.lbCursadas.Left, linea + 15)
+            e.Graphics.DrawString(frmReportePedidos.lbItems.Text, fontNormal, Brushes.Black, frmReportePedidos.lbItems.Left, linea + 15)
             e.Graphics.DrawString(frmReportePedidos.Labelresponsable.Text, fontNormal, Brushes.Black, frmReportePedidos.Labelresponsable.Left, linea + 30)
         End If
 
@@ -308,7 +308,7 @@ Public Class Frmguiasdespacho
                 totalEntregado = totalEntregado + row("CantEntregada")
             Next
             lineas = ds.Tables(0).Rows.Count
-            frmReportePedidos.lbCursadas.Text = CStr(lineas)
+            frmReportePedidos.lbItems.Text = CStr(lineas)
         Else
 
         End If

@@ -63,7 +63,7 @@ Public Class EgresosTests
 
             Principal.ConsulataDePrestamosYAdelantosToolStripMenuItem.PerformClick()
             Dim p = MyProject.Forms.frmControlPrestamo
-            p.cboempleador.SelectedIndex = p.cboempleador.FindStringExact("LUIS TORRES PAZ")
+            p.cboempleado.SelectedIndex = p.cboempleado.FindStringExact("LUIS TORRES PAZ")
             p.btnconsultar.PerformClick()
             Assert.Contains(concepto, Columna(p.dgvDatos, "Concepto"))
             Assert.Equal({"LUIS TORRES PAZ"}, Columna(p.dgvDatos, "Empleado").Distinct())
