@@ -86,13 +86,13 @@ Public Class FrmCompras
                 ' another brand gets its own line.
                 If Val(fila.Cells("colProdID").Value) = fm.prod_id And
                Val(fila.Cells("colMarcaId").Value) = fm.prod_marca_id Then
-                    fila.Cells("colCantidad").Value = Val(fila.Cells("colCantidad").Value) + CDbl(fm.cantidad)
+                    fila.Cells("colCantidad").Value = Val(fila.Cells("colCantidad").Value) + fm.cantidad
                     ' The merged line takes this dialog's cost and adds its discount to the line's.
                     ' For example, 2 on the line with discount 1 plus 3 more at cost 10 with
                     ' discount 5 gives quantity 5, discount 6 and subtotal 44.
                     fila.Cells("colCosto").Value = fm.costo
-                    fila.Cells("colDescto").Value = Val(fila.Cells("colDescto").Value) + CDbl(fm.descuento)
-                    fila.Cells("colSubtotal").Value = (Val(fila.Cells("colCantidad").Value) * CDbl(fm.costo)) - Val(fila.Cells("colDescto").Value)
+                    fila.Cells("colDescto").Value = Val(fila.Cells("colDescto").Value) + fm.descuento
+                    fila.Cells("colSubtotal").Value = (Val(fila.Cells("colCantidad").Value) * fm.costo) - Val(fila.Cells("colDescto").Value)
                     CalcularTotales()
                     ' Stopping at the first match keeps at most one row per product and brand.
                     Exit Sub

@@ -67,17 +67,15 @@ Public Class FrmEnvioDocsSunat
             End If
 
             Dim objReader As New System.IO.StreamReader(rutafile)
+            ' The text goes out as StreamReader decoded it, accents and ñ included.
             Dim stringtext As String = objReader.ReadToEnd
 
             objReader.Dispose()
-            ' The text goes out as StreamReader decoded it, accents and ñ included.
-            Dim response As String = stringtext
-
 
             Try
                 client.Headers.Add(HttpRequestHeader.ContentType, "text/plain")
                 client.Headers.Add(HttpRequestHeader.Authorization, "Token token=" & token)
-                Return client.UploadString(ruta, "POST", response)
+                Return client.UploadString(ruta, "POST", stringtext)
             Catch e As WebException
                 If e.Response Is Nothing Then Return "ERROR: " & e.Message
                 Return (New StreamReader(e.Response.GetResponseStream())).ReadToEnd

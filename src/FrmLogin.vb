@@ -45,7 +45,7 @@ Public Class FrmLogin
         Try
             clasegen.LlenarArea(cbolocal, sqlocal)
         Catch ex As Exception
-            MsgBox(Err.Description.ToString)
+            MsgBox(Err.Description)
         End Try
     End Sub
 

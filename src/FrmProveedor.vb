@@ -71,7 +71,7 @@ Public Class FrmProveedor
             txtid.Text = cod
         Else
             ' modificar
-            cod = CStr(Val(txtid.Text))
+            cod = Val(txtid.Text)
             Dim datos As String = cod & ",'" & prov & "','" & doc & "','" & contacto & "'," &
                 xUbigeo & ",'" & direccion & "','" & telef &
                 "','" & Correo & "','" & estado & "'"

@@ -140,8 +140,6 @@ Public Class FrmconsultaCobranza
         igv = FormatNumber(Math.Round(total / 1.105 * 0.105, 2), 2, , TriState.True, TriState.True)
         '----------------------IMPRESION -----------------------------
 
-        Dim ppp As PrintDocument = CType(sender, PrintDocument)
-
         Dim fuente As Font = New Font("Arial", 8, FontStyle.Regular)
         Dim fuente2 As Font = New Font("Arial", 8, FontStyle.Bold)
         Dim fuente3 As Font = New Font("Arial", 7, FontStyle.Regular)
@@ -229,31 +227,16 @@ Public Class FrmconsultaCobranza
     End Sub
 
     Sub generaqr(ByVal cadenaqr As String)
-        Dim texto As String
-
-        texto = cadenaqr
-
         ' The QR image goes into imgQR as UTF-8 bytes at scale 2.
         Dim QrEncoder As New QRCodeEncoder
         QrEncoder.QRCodeEncodeMode = QRCodeEncoder.ENCODE_MODE.BYTE
-        QrEncoder.QRCodeScale = Integer.Parse("2")
-
-        Select Case "Bajo (15%)"
-            Case "Bajo (7%)"
-                QrEncoder.QRCodeErrorCorrect = QRCodeEncoder.ERROR_CORRECTION.L
-            Case "Medio (15%)"
-                QrEncoder.QRCodeErrorCorrect = QRCodeEncoder.ERROR_CORRECTION.M
-            Case "Alto (25%)"
-                QrEncoder.QRCodeErrorCorrect = QRCodeEncoder.ERROR_CORRECTION.Q
-            Case "Muy alto (30%)"
-                QrEncoder.QRCodeErrorCorrect = QRCodeEncoder.ERROR_CORRECTION.H
-        End Select
+        QrEncoder.QRCodeScale = 2
 
         QrEncoder.QRCodeVersion = 0
 
         ' If encoding fails, the error is shown and imgQR keeps its previous image.
         Try
-            imgQR.Image = QrEncoder.Encode(texto, System.Text.Encoding.UTF8)
+            imgQR.Image = QrEncoder.Encode(cadenaqr, System.Text.Encoding.UTF8)
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, Nothing)
             Return

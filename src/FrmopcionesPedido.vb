@@ -123,7 +123,6 @@ Public Class FrmopcionesPedido
             Return
         End If
         e.PageSettings.Margins.Left = 0
-        Dim docToPrint As PrintDocument = DirectCast(sender, PrintDocument)
 
         Dim printFont As Font = New Font("Arial", 12, FontStyle.Bold)
         Dim alto As Single = printFont.GetHeight(e.Graphics) - 16
@@ -262,7 +261,7 @@ Public Class FrmopcionesPedido
             ' below, pressing Cobrar again is refused by the check at the top of this method.
             GeneraTXT(idP, SerieTicket, IdCobranza) 'Generamos el archivo Txt para enviar a la Sunat
             'Verificamos si se creo el archivo txt antes del envio():
-            Dim vResp() As String = VerificarFile(SerieTicket, IdCobranza).ToString.Split("|")
+            Dim vResp() As String = VerificarFile(SerieTicket, IdCobranza).Split("|")
             If UCase(vResp(0)) = "ERROR" Then
                 MsgBox("Error :" & vResp(1))
                 Return
@@ -297,7 +296,7 @@ Public Class FrmopcionesPedido
 
             GeneraTXT(idP, SerieTicket, IdCobranza) 'Generamos el archivo Txt para enviar a la Sunat
             'Verificamos si se creo el archivo txt antes del envio():
-            Dim vResp() As String = VerificarFile(SerieTicket, IdCobranza).ToString.Split("|")
+            Dim vResp() As String = VerificarFile(SerieTicket, IdCobranza).Split("|")
             If UCase(vResp(0)) = "ERROR" Then
                 MsgBox("Error :" & vResp(1))
                 Return
@@ -396,20 +395,17 @@ Public Class FrmopcionesPedido
             Dim sql As String
             Dim sTxt As System.IO.StreamReader
             sTxt = New System.IO.StreamReader(rutafile)
-            Dim datos As String = sTxt.ReadToEnd
             ' StreamReader has already decoded the file, so the text goes out as read, accents and
             ' ñ included.
-            Dim postxt = datos
+            Dim datos As String = sTxt.ReadToEnd
             sTxt.Dispose()
 
             Dim aceptado As Boolean
-            Dim jsonEnviar As String = postxt
             Try
                 ' The body is the raw pipe-delimited text, hence text/plain.
                 client.Headers.Add(HttpRequestHeader.ContentType, "text/plain")
                 client.Headers.Add(HttpRequestHeader.Authorization, ("Token token=" & token))
-                Dim response = client.UploadString(ruta, "POST", jsonEnviar)
-                resp = response
+                resp = client.UploadString(ruta, "POST", datos)
                 ' A reply that starts with "error", or has no QR marker, is not an accepted document.
                 If Microsoft.VisualBasic.Left(resp, 5).ToUpper() = "ERROR" Or InStr(resp, "cadena_para_codigo_qr|") = 0 Then
                     aceptado = False
@@ -622,7 +618,6 @@ Public Class FrmopcionesPedido
         ' down must match the 1.105 and 0.105 used here.
         Dim subtotal As Double = FormatNumber(Math.Round(ttotal / 1.105, 2), 2, , TriState.True, TriState.True)
         Dim IGV As Double = FormatNumber(Math.Round(ttotal / 1.105 * 0.105, 2), 2, , TriState.True, TriState.True)
-        Dim docToPrint As PrintDocument = DirectCast(sender, PrintDocument)
         Dim tipodoc As String
         tipodoc = lbltipodoc.Text
         Dim printFont As Font = New Font("Arial", 12, FontStyle.Bold)
@@ -691,30 +686,14 @@ Public Class FrmopcionesPedido
 
     Public Sub generaqr(ByVal cadenaqr As String)
 
-        Dim cadenaGenerar As String
-        cadenaGenerar = cadenaqr
         ''Codificacion
         Dim CodificarQR As New QRCodeEncoder
         'Tipo de Codificación
         CodificarQR.QRCodeEncodeMode = QRCodeEncoder.ENCODE_MODE.BYTE
 
         'Escala de la imagen
-        Dim escala As String = "2"
-
         ' With a scale of 2, each QR module is drawn as 2×2 pixels.
-        CodificarQR.QRCodeScale = Integer.Parse(escala)
-        'Nivel de corrección
-        Dim nivel As String = ("Bajo (15%)")
-        Select Case nivel
-            Case "Bajo (7%)"
-                CodificarQR.QRCodeErrorCorrect = QRCodeEncoder.ERROR_CORRECTION.L
-            Case "Medio (15%)"
-                CodificarQR.QRCodeErrorCorrect = QRCodeEncoder.ERROR_CORRECTION.M
-            Case "Alto (25%)"
-                CodificarQR.QRCodeErrorCorrect = QRCodeEncoder.ERROR_CORRECTION.Q
-            Case "Muy alto (30%)"
-                CodificarQR.QRCodeErrorCorrect = QRCodeEncoder.ERROR_CORRECTION.H
-        End Select
+        CodificarQR.QRCodeScale = 2
         'Version del QR
         CodificarQR.QRCodeVersion = 0
 
@@ -723,7 +702,7 @@ Public Class FrmopcionesPedido
         CodificarQR.QRCodeForegroundColor = System.Drawing.Color.FromArgb(colorQR)
         Try
             ' If encoding fails, imgQR keeps whatever image it had before.
-            imgQR.Image = CodificarQR.Encode(cadenaGenerar, System.Text.Encoding.UTF8)
+            imgQR.Image = CodificarQR.Encode(cadenaqr, System.Text.Encoding.UTF8)
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical)
             facok = False

@@ -90,7 +90,6 @@ Partial Public Class MDIPrincipal
         e.PageSettings.Margins.Bottom = 2 ' MARGEN INFERIOR
 
 
-        Dim prd As PrintDocument = CType(sender, System.Drawing.Printing.PrintDocument)
 
         Dim fuente2 As New Font("Arial", 12, FontStyle.Bold)
         e.Graphics.DrawString(LblImpresora.Text & "--> ", Font9Negri, Brushes.Black, x + 20, y)
@@ -218,7 +217,6 @@ Partial Public Class MDIPrincipal
 
         e.PageSettings.Margins.Left = 0 ' MARGEN IZQUIERDO EN CERO
 
-        Dim prd As PrintDocument = CType(sender, System.Drawing.Printing.PrintDocument)
 
         Dim fuente2 As New Font("Arial", 12, FontStyle.Bold)
         y = fuente2.GetHeight(e.Graphics) - 16

@@ -93,7 +93,7 @@ Public Class ValeSorteo
         curY += 15
 
         For i = 0 To arrCondiciones.Count - 1
-            e.Graphics.DrawString("- " + arrCondiciones(i).ToString, tipoFuente6, Brushes.Black, xpos + 5, curY)
+            e.Graphics.DrawString("- " + arrCondiciones(i), tipoFuente6, Brushes.Black, xpos + 5, curY)
             curY += tipoFuente6.GetHeight(e.Graphics) + 2
         Next
         curY += 5
