@@ -7,8 +7,8 @@ Imports System.Text
 Imports Newtonsoft.Json
 
 Public Class clsBd
-    Dim Cn As New SqlConnection(SellaTec.modgen.cadenasql)
-    Dim cadserver As String = SellaTec.modgen.cadenasql
+    Dim Cn As New SqlConnection(cadenasql)
+    Dim cadserver As String = cadenasql
     Public Structure Area
         Dim loc_id As Long
         Dim nomlocal As String
@@ -137,7 +137,7 @@ Public Class clsBd
     Public Sub LlenarArea(ByRef xcombo As ComboBox, cad As String)
 
         Dim x As Area
-        Dim da As New SqlDataAdapter(cad, SellaTec.modgen.cadenasql)
+        Dim da As New SqlDataAdapter(cad, cadenasql)
         Dim dt As New DataTable 'y una tabla
         da.Fill(dt)
         For Each fila As DataRow In dt.Rows
@@ -237,34 +237,34 @@ Public Class clsBd
     End Sub
     Public Function ValidaUser(cadsql As String, nlocal As String) As Boolean
 
-        If SellaTec.modgen.cadenasql = "" Then
+        If cadenasql = "" Then
         Else
-            Dim da As New SqlDataAdapter(cadsql, SellaTec.modgen.cadenasql)
+            Dim da As New SqlDataAdapter(cadsql, cadenasql)
             Dim dt As New DataTable
             da.Fill(dt)
             If dt.Rows.Count > 0 Then
-                SellaTec.modgen.xus_id = dt.Rows(0).Item(0)
-                SellaTec.modgen.Xus = dt.Rows(0).Item(1)
-                SellaTec.modgen.xlocalus = dt.Rows(0).Item(4)
-                SellaTec.modgen.xcopera = dt.Rows(0).Item(5)
+                xus_id = dt.Rows(0).Item(0)
+                Xus = dt.Rows(0).Item(1)
+                xlocalus = dt.Rows(0).Item(4)
+                xcopera = dt.Rows(0).Item(5)
 
-                If UCase(SellaTec.modgen.xcopera) = "CAJA" Then
-                    SellaTec.modgen.xloc_id = buscarDato("Select loc_id From Locales Where loc_nombre='" & Replace(SellaTec.modgen.xlocalus, "'", "''") & "'")
-                    SellaTec.modgen.codEstab = buscarDato("Select loc_codestab From Locales Where loc_nombre='" & Replace(SellaTec.modgen.xlocalus, "'", "''") & "'")
-                    SellaTec.modgen.xnivel = dt.Rows(0).Item(6)
-                    SellaTec.modgen.xlocal = SellaTec.modgen.xlocalus
+                If UCase(xcopera) = "CAJA" Then
+                    xloc_id = buscarDato("Select loc_id From Locales Where loc_nombre='" & Replace(xlocalus, "'", "''") & "'")
+                    codEstab = buscarDato("Select loc_codestab From Locales Where loc_nombre='" & Replace(xlocalus, "'", "''") & "'")
+                    xnivel = dt.Rows(0).Item(6)
+                    xlocal = xlocalus
                 Else
-                    SellaTec.modgen.xloc_id = buscarDato("Select loc_id From Locales Where loc_nombre='" & Replace(SellaTec.modgen.xlocal, "'", "''") & "'")
-                    SellaTec.modgen.codEstab = buscarDato("Select loc_codestab From Locales Where loc_nombre='" & Replace(SellaTec.modgen.xlocal, "'", "''") & "'")
-                    SellaTec.modgen.xnivel = dt.Rows(0).Item(6)
+                    xloc_id = buscarDato("Select loc_id From Locales Where loc_nombre='" & Replace(xlocal, "'", "''") & "'")
+                    codEstab = buscarDato("Select loc_codestab From Locales Where loc_nombre='" & Replace(xlocal, "'", "''") & "'")
+                    xnivel = dt.Rows(0).Item(6)
                 End If
 
                 Return True
             Else
-                SellaTec.modgen.xus_id = 0
-                SellaTec.modgen.Xus = ""
-                SellaTec.modgen.xloc_id = 0
-                SellaTec.modgen.xlocal = ""
+                xus_id = 0
+                Xus = ""
+                xloc_id = 0
+                xlocal = ""
                 Return False
             End If
         End If
@@ -276,7 +276,7 @@ Public Class clsBd
         Dim da As New SqlDataAdapter(cadsql, cadserver)
         Dim dt As New DataTable
         da.Fill(dt)
-        SellaTec.modgen.registrosGrilla = dt.Rows.Count
+        registrosGrilla = dt.Rows.Count
         Dgv1.DataSource = dt
         Try
             If dt.Rows.Count = 0 Then
@@ -307,7 +307,7 @@ Public Class clsBd
                     da.Fill(dt)
 
                     ' Actualizar el contador de registros
-                    SellaTec.modgen.registrosGrilla = dt.Rows.Count
+                    registrosGrilla = dt.Rows.Count
 
                     ' Enlazar la tabla de datos al DataGridView
                     Dgv1.DataSource = dt
@@ -364,7 +364,7 @@ Public Class clsBd
     End Sub
     Public Sub actualizaDato(ByVal sql As String)
 
-        Using Cn As New SqlConnection(SellaTec.modgen.cadenasql)
+        Using Cn As New SqlConnection(cadenasql)
             If Cn.State = ConnectionState.Closed Then Cn.Open()
             Dim cmd As New SqlCommand(sql, Cn)
             cmd.ExecuteNonQuery()
@@ -374,7 +374,7 @@ Public Class clsBd
     End Sub
     Public Function actualizaDato2(ByVal sql As String)
 
-        Using Cn As New SqlConnection(SellaTec.modgen.cadenasql)
+        Using Cn As New SqlConnection(cadenasql)
             If Cn.State = ConnectionState.Closed Then Cn.Open()
             Dim retornar As String
             Dim cmd As New SqlCommand(sql, Cn)
@@ -386,12 +386,12 @@ Public Class clsBd
     End Function
     Public Function buscarDato(cadsql As String) As Double
 
-        Dim da As New SqlDataAdapter(cadsql, SellaTec.modgen.cadenasql)
+        Dim da As New SqlDataAdapter(cadsql, cadenasql)
         Dim dt As New DataTable
         da.Fill(dt)
 
         If dt.Rows.Count > 0 Then
-            Return CStr(dt.Rows(0).Item(0).ToString)
+            Return dt.Rows(0).Item(0).ToString
         Else
             Return 0
         End If
@@ -399,7 +399,7 @@ Public Class clsBd
     End Function
     Public Function BuscarDatoX(cadsql As String)
 
-        Dim da As New SqlDataAdapter(cadsql, SellaTec.modgen.cadenasql)
+        Dim da As New SqlDataAdapter(cadsql, cadenasql)
         Dim dt As New DataTable
         da.Fill(dt)
 
@@ -422,7 +422,7 @@ Public Class clsBd
     End Sub
     Public Sub LlenarCBO(ByRef combo As ComboBox, cadsql As String)
 
-        Dim da As New SqlDataAdapter(cadsql, SellaTec.modgen.cadenasql)
+        Dim da As New SqlDataAdapter(cadsql, cadenasql)
         Dim dt As New DataTable
         da.Fill(dt)
         Dim fila As Integer
@@ -489,7 +489,7 @@ Public Class clsBd
     End Function
     Public Function buscarDatostr(cadsql As String) As String
 
-        Dim da As New SqlDataAdapter(cadsql, SellaTec.modgen.cadenasql)
+        Dim da As New SqlDataAdapter(cadsql, cadenasql)
         Dim dt As New DataTable
         da.Fill(dt)
 
@@ -524,7 +524,7 @@ Public Class clsBd
     End Function
     Public Function LlenarDT(cadsql As String) As DataTable
 
-        Dim da As New SqlDataAdapter(cadsql, modgen.cadenasql)
+        Dim da As New SqlDataAdapter(cadsql, cadenasql)
         Dim dt As New DataTable
         da.Fill(dt)
 
@@ -828,9 +828,7 @@ Public Class clsBd
                     Dim responseObject As Object = JsonConvert.DeserializeObject(responseContent)
 
                     ' Extraer el token del campo "token" de la respuesta
-                    Dim token As String = responseObject("token").ToString()
-
-                    Return token
+                    Return responseObject("token").ToString()
                 Else
                     ' Si la solicitud no fue exitosa, devolver el error
                     Return String.Format("Error: {0} - {1}", responseMessage.StatusCode, responseMessage.ReasonPhrase)
