@@ -98,7 +98,7 @@ Public Class FrmProveedor
         '*******************************************************************
         '   Procedimiento que pasa el foco a la grilla
         '*******************************************************************
-        If e.KeyChar = Chr(13) Then DataGridView1.Focus()
+        If e.KeyChar = ControlChars.Cr Then DataGridView1.Focus()
     End Sub
 
     Private Sub txtdato_LostFocus(sender As Object, e As EventArgs) Handles txtdato.LostFocus
@@ -122,27 +122,27 @@ Public Class FrmProveedor
     End Sub
 
     Private Sub txtNombre_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNombre.KeyPress
-        If e.KeyChar = Chr(13) Then txtdoc.Focus()
+        If e.KeyChar = ControlChars.Cr Then txtdoc.Focus()
     End Sub
 
     Private Sub txtdoc_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtdoc.KeyPress
-        If e.KeyChar = Chr(13) Then txtcontacto.Focus()
+        If e.KeyChar = ControlChars.Cr Then txtcontacto.Focus()
     End Sub
 
     Private Sub txtcontacto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtcontacto.KeyPress
-        If e.KeyChar = Chr(13) Then txtdireccion.Focus()
+        If e.KeyChar = ControlChars.Cr Then txtdireccion.Focus()
     End Sub
 
     Private Sub txtdireccion_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtdireccion.KeyPress
-        If e.KeyChar = Chr(13) Then txttelefono.Focus()
+        If e.KeyChar = ControlChars.Cr Then txttelefono.Focus()
     End Sub
 
     Private Sub txttelefono_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txttelefono.KeyPress
-        If e.KeyChar = Chr(13) Then txtcorreo.Focus()
+        If e.KeyChar = ControlChars.Cr Then txtcorreo.Focus()
     End Sub
 
     Private Sub txtcorreo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtcorreo.KeyPress
-        If e.KeyChar = Chr(13) Then cboestado.Focus()
+        If e.KeyChar = ControlChars.Cr Then cboestado.Focus()
     End Sub
 
     Private Sub cboestado_LostFocus(sender As Object, e As EventArgs) Handles cboestado.LostFocus

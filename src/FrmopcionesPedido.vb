@@ -18,8 +18,8 @@ Public Class FrmopcionesPedido
     ''' These are stored as ARGB integers: opaque white for the background and opaque black for the
     ''' modules.
     ''' </summary>
-    Dim colorFondoQR As Integer = Color.FromArgb(255, 255, 255, 255).ToArgb
-    Dim colorQR As Integer = Color.FromArgb(255, 000, 000, 000).ToArgb
+    Dim colorFondoQR As Integer = Color.White.ToArgb
+    Dim colorQR As Integer = Color.Black.ToArgb
     Private Sub btnregresar_Click(sender As Object, e As EventArgs) Handles btnregresar.Click
         Me.Close()
     End Sub
@@ -523,7 +523,7 @@ Public Class FrmopcionesPedido
     Private Sub txtDocumento_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtDocumento.KeyPress
         Dim sSql As String
         Dim DT As New DataTable
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             sSql = "Select cli_id,Cliente,Direccion,Correo,telefono from V_Clientes Where Ruc_Dni='" & Replace(txtDocumento.Text, "'", "''") & "'"
             DT = ctrl.LlenarDT((sSql))
             ' Only a customer found here re-enables Cobrar after Boleta or Factura disabled it.

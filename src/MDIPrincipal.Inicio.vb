@@ -52,8 +52,8 @@ Partial Public Class MDIPrincipal
         grpPedido.Visible = True
     End Sub
     Private Sub txtTelefono_KeyDown(sender As Object, e As KeyEventArgs) Handles txtTelefono.KeyDown
-        ' Key code 13 is Enter; the lookup runs only when Enter is pressed.
-        If e.KeyCode = 13 Then
+        ' The lookup runs only when Enter is pressed.
+        If e.KeyCode = Keys.Enter Then
             Dim comando, telefono As String
             telefono = txtTelefono.Text
             'BUSCA TELEFONO DEL CLIENTE.
