@@ -50,23 +50,23 @@ Partial Public Class MDIPrincipal
     End Sub
 
     Private Sub btnofertas_Click(sender As Object, e As EventArgs) Handles btnofertas.Click
-        verCatalogo("Ofertas")
+        VerCatalogo("Ofertas")
     End Sub
 
     Private Sub btnbebidas_Click(sender As Object, e As EventArgs) Handles btnbebidas.Click
-        verCatalogo("Bebidas")
+        VerCatalogo("Bebidas")
     End Sub
 
     Private Sub btncarta_Click(sender As Object, e As EventArgs) Handles btncarta.Click
-        verCatalogo("Carta")
+        VerCatalogo("Carta")
     End Sub
 
     Private Sub btnparrilla_Click(sender As Object, e As EventArgs) Handles btnparrilla.Click
-        verCatalogo("Parrillas")
+        VerCatalogo("Parrillas")
     End Sub
 
     Private Sub btnotros_Click(sender As Object, e As EventArgs) Handles btnotros.Click
-        verCatalogo("Otros")
+        VerCatalogo("Otros")
     End Sub
 
     Private Sub StatusStrip_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles StatusStrip.ItemClicked
@@ -112,15 +112,12 @@ Partial Public Class MDIPrincipal
         Dim catalogoId As Integer
         Dim imp As Double
         Dim cantidad As Integer
-        Dim total As Double
         Dim subtotal As Double
         Dim igv As Double
         Dim producto As String
         Dim area As String
-        Dim categoria As String
         Dim descripcion As String
         Dim precio As Double
-        Dim preciotem As Double
         Dim descto As Double
 
         ' Val reads only leading digits, so "12abc" gives 12 and "abc" gives 0, which is rejected.
@@ -187,7 +184,6 @@ Partial Public Class MDIPrincipal
             lblPrecio.Text = ""
             lblproducto.Text = ""
             btnagregar.Enabled = False
-            lblproducto.Text = ""
             txtPrecioTemp.Text = ""
             txtPrecioTemp.Visible = False
 
@@ -349,8 +345,6 @@ Partial Public Class MDIPrincipal
     End Sub
 
     Private Sub btnQuitaritem_Click(sender As Object, e As EventArgs) Handles btnQuitaritem.Click
-        Dim itemProd As Integer
-        Dim itmX As ListViewItem = New ListViewItem
         Dim cant As Integer
 
         Dim total As Double
@@ -361,7 +355,6 @@ Partial Public Class MDIPrincipal
 
         Try
 
-            itemProd = Val(lstVdetalle.SelectedItems.Item(0).Text)
             cant = lstVdetalle.SelectedItems.Item(0).SubItems.Item(2).Text
             precio = CDbl(lstVdetalle.SelectedItems.Item(0).SubItems.Item(3).Text)
             descto = CDbl(lstVdetalle.SelectedItems.Item(0).SubItems.Item(8).Text)

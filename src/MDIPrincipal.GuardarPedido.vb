@@ -2,10 +2,8 @@ Imports System.Drawing.Printing
 Partial Public Class MDIPrincipal
 
     Private Sub btnGuardar_Click(sender As Object, e As EventArgs) Handles btnGuardar.Click
-        Dim nreg, tipidoc, treg, catalogoId As Integer
+        Dim tipidoc, catalogoId As Integer
         Dim v_sdetalle As String
-        Dim olsvProd As ListViewItem
-        Dim est_id, tp As Byte
         Dim cantidad, precio As Double
         Dim ped_id As Long
         ped_id = Val(lbl_ped_id.Text)
@@ -23,7 +21,7 @@ Partial Public Class MDIPrincipal
         Dim aplicadescto As Byte
         If chkDescto.Checked Then aplicadescto = 1 Else aplicadescto = 0
 
-        Dim subtotal, igv, descto, precioDescto, montoDescto As Double
+        Dim precioDescto, montoDescto As Double
         Dim valMsg
         If Val(lbltotal.Text) = 0 Then
             valMsg = MsgBox("El monto de la comanda esta en cero desea continuar...?",
@@ -113,7 +111,7 @@ Partial Public Class MDIPrincipal
         Dim v_squery As String
         Dim ped_id As Long
         Dim ldatos As New DataTable
-        Dim subtotal, igv, factortasa As Double
+        Dim subtotal, igv As Double
         Dim Estado As String
         Dim descuento As Boolean
         Try

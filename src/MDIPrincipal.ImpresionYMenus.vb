@@ -110,7 +110,6 @@ Partial Public Class MDIPrincipal
         e.Graphics.DrawString("--------------------------------------------------------------------", Font8Normal, Brushes.Black, x, y + 22)
         y += 35
 
-        Dim j As Integer = 0
 
         Dim n0 As Integer
 
@@ -266,9 +265,7 @@ Partial Public Class MDIPrincipal
         e.Graphics.DrawString("--------------------------------------------------------------------", sFont, Brushes.Black, x, y + 22)
         y += 35
 
-        Dim TipoDcta As String
 
-        Dim j As Integer = 0
 
         Dim n0 As Integer
         Dim dcto As Double
@@ -281,7 +278,6 @@ Partial Public Class MDIPrincipal
             e.Graphics.DrawString(Microsoft.VisualBasic.Left(items.SubItems(1).Text, 24), sFont3, Brushes.Black, x + 20, y)
 
             If chkDescto.Checked Then
-                TipoDcta = "SI"
                 dcto = Format(Val(items.SubItems(8).Text), "##,##0.00")
 
                 e.Graphics.DrawString(Format(Val(items.SubItems(8).Text), "##,##0.00"), sFont3, Brushes.Black, x + 185, y)
@@ -291,7 +287,6 @@ Partial Public Class MDIPrincipal
                 ' 2 × 15.50 prints 31.00. Without discount, column 4 is printed as stored.
                 e.Graphics.DrawString(Format(Val(items.SubItems(2).Text) * dcto, "##,##0.00"), sFont3, Brushes.Black, x + 220, y)
             Else
-                TipoDcta = "NO"
                 e.Graphics.DrawString(Format(Val(items.SubItems(3).Text), "##,##0.00"), sFont3, Brushes.Black, x + 185, y)   'PRECIO 
                 e.Graphics.DrawString(Format(Val(items.SubItems(4).Text), "##,##0.00"), sFont3, Brushes.Black, x + 220, y)
             End If

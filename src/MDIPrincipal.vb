@@ -117,11 +117,6 @@ Partial Public Class MDIPrincipal
     ''' </summary>
     Private totalPedido As Double
     ''' <summary>
-    ''' Long defaults to 0, so the form starts with ped_id at 0 until code assigns it. Any check for
-    ''' "no current order" has to agree with that starting value.
-    ''' </summary>
-    Private ped_id As Long
-    ''' <summary>
     ''' NroDoc, Fpago and NroOrden start as Nothing, not as empty strings. Calling a String method
     ''' on them before assignment throws NullReferenceException, while comparing with = treats
     ''' Nothing and "" as equal.
