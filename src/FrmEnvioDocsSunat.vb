@@ -17,7 +17,7 @@ Public Class FrmEnvioDocsSunat
     Public Sub VerificarArchivo()
         Dim ruc As String
         ruc = "10123456789"
-        Dim nombretxt, nombredoc As String
+        Dim nombretxt As String
         Dim serie As String = txtserie.Text
         Dim nro As String = txtNumero.Text
         ' Pads the number to eight digits and keeps the last eight, so "F001" and "25" give
@@ -29,23 +29,19 @@ Public Class FrmEnvioDocsSunat
             Case "F"
                 doc = serie & "-" & Strings.Right("00000000" & nro, 8)
                 nombretxt = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & ruc & "-" & doc & ".txt"
-                nombredoc = ruc & "-" & doc
             Case "B"
                 doc = serie & "-" & Strings.Right("00000000" & nro, 8)
                 nombretxt = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & ruc & "-" & doc & ".txt"
-                nombredoc = ruc & "-" & doc
             Case "FA"
                 doc = serie & "-" & Strings.Right("00000000" & nro, 8)
                 nombretxt = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & ruc & "-" & doc & ".txt"
-                nombredoc = ruc & "-" & doc
             Case Else
                 txtdocEnvio.Text = "Error de serie"
                 txtrutaEnvio.Text = ""
                 Exit Sub
         End Select
 
-        ' The send fields are filled only when GeneraTXT has already written this file. Windows
-        ' paths ignore case, so both folder spellings match.
+        ' The send fields are filled only when GeneraTXT has already written this file.
         If File.Exists(nombretxt) Then
             txtdocEnvio.Text = doc
             txtrutaEnvio.Text = nombretxt
@@ -93,15 +89,14 @@ Public Class FrmEnvioDocsSunat
     End Sub
 
     Private Sub btnenviar_Click(sender As Object, e As EventArgs) Handles btnenviar.Click
-        Dim venta, sql, Respuesta As String
+        Dim sql, Respuesta As String
         Dim NroVenta As Long
         NroVenta = Val(txtNroventa.Text)
-        venta = txtdocEnvio.Text
         Dim RutaArchivo As String = txtrutaEnvio.Text
         Dim response As String
         response = sendTxt(RutaArchivo)
         lblmensaje.Text = response
-        ' Checked before Substring, because sendTxt returns Nothing for an empty path.
+        ' sendTxt returns Nothing for an empty path, and then nothing is stored.
         If response Is Nothing Then Exit Sub
         ' A reply whose first five characters read "error" in any case, or that has no QR marker
         ' (an empty or other error body), is stored whole as the failure status.
@@ -144,7 +139,7 @@ Public Class FrmEnvioDocsSunat
             ' NUBEFACT rows are keyed by the sale number stored in the estado column.
             sql = "Select estado From NUBEFACT Where estado='" & NroVenta & "'"
             estado = cls.buscarDatostr(sql)
-            If estado = "" Or estado = "" Then
+            If estado = "" Then
                 sql = "spGeneraFactElectronicaNubeFact " & NroVenta
                 cls.actualizaDato2(sql)
             End If
@@ -184,7 +179,6 @@ Public Class FrmEnvioDocsSunat
                 ' Database nulls arrive as DBNull, not Nothing, so they are written as empty
                 ' values.
                 If cell.Value IsNot Nothing Then
-                    dgsunat.Columns(0).HeaderCell.ToString()
                     implinea = implinea + dgsunat.Columns(contador).HeaderText.ToString + "|" + cell.Value.ToString + "|"
                     implinea = implinea + Environment.NewLine
                 End If
@@ -211,10 +205,6 @@ Public Class FrmEnvioDocsSunat
             'Añadiendo una nueva linea para cada fila
             implinea = implinea + Environment.NewLine
         Next
-        Dim sfd As New SaveFileDialog()
-        sfd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-        sfd.Filter = "Archivos CSV(*.csv)|*.csv"
-        sfd.FilterIndex = 2
         'Genero el txt de envio a la sunat
         Dim sw As IO.TextWriter = New IO.StreamWriter(nombretxt)
         sw.Write(implinea)

@@ -178,7 +178,6 @@ Public Class FrmconsultaCobranza
         e.Graphics.DrawString("--------------------------------------------------------------------", fuente, System.Drawing.Brushes.Black, posicion, startyY + 22)
         startyY = startyY + 22 + 10
 
-        Dim TotKg As Integer = 0
 
         For i As Integer = 0 To dtdetalle.Rows.Count - 1
 

@@ -150,7 +150,6 @@ Public Class FrmopcionesPedido
         e.Graphics.DrawString("--------------------------------------------------------------------", f, Brushes.Black, iX, alto + 22)
         alto = alto + 35
 
-        Dim indice As Integer = 0
         For i = 0 To DT.Rows.Count - 1
             ' Quantity is shown with one decimal, so 2 prints as "2.0". Product names are cut to
             ' 24 characters.
@@ -347,7 +346,6 @@ Public Class FrmopcionesPedido
         ' from the one written.
         Dim rucEmisor As String = "20100000001"
         Dim rutaFile As String
-        Dim identificador As String
         Dim numSerie As String = Serie
         Dim numDoc As String = numero
         ' The number is zero-padded to 8 digits, so "B001" and "123" give "B001-00000123". Only
@@ -359,18 +357,13 @@ Public Class FrmopcionesPedido
         ' Error result.
         If letraSerie = "F" Then
             newDoc = numSerie & "-" & Microsoft.VisualBasic.Right("00000000" & numDoc, 8)
-            ' Windows paths ignore case, so this branch and the B branch name the same folder that
-            ' GeneraTXT writes to.
             rutaFile = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & rucEmisor & "-" & newDoc & ".txt"
-            identificador = rucEmisor & "-" & newDoc
         ElseIf letraSerie = "B" Then
             newDoc = numSerie & "-" & Microsoft.VisualBasic.Right("00000000" & numDoc, 8)
             rutaFile = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & rucEmisor & "-" & newDoc & ".txt"
-            identificador = rucEmisor & "-" & newDoc
         ElseIf letraSerie = "FA" Then
             newDoc = numSerie & "-" & Microsoft.VisualBasic.Right("00000000" & numDoc, 8)
             rutaFile = System.Configuration.ConfigurationManager.AppSettings("CarpetaFacturador") & rucEmisor & "-" & newDoc & ".txt"
-            identificador = rucEmisor & "-" & newDoc
         Else
             Return "Error| Serie  no valida Verifica"
         End If
@@ -467,7 +460,6 @@ Public Class FrmopcionesPedido
         For Each Row As DataGridViewRow In dgSunat.Rows
             For Each Cell As DataGridViewCell In Row.Cells
                 If Cell.Value IsNot Nothing Then
-                    dgSunat.Columns(0).HeaderCell.ToString()
                     ' Each non-empty header cell becomes its own line of the form
                     ' column_name|value|. The column is looked up by contador, which moves in step
                     ' with the cells of the first row.
@@ -493,11 +485,6 @@ Public Class FrmopcionesPedido
             Next Cell
             cadFinal += Environment.NewLine
         Next Row
-
-        Dim saveFile As New SaveFileDialog
-        saveFile.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-        saveFile.Filter = "Archivos CSV(*.csv)|*.csv"
-        saveFile.FilterIndex = 2
 
         ' This overwrites any existing file with the same name, writing UTF-8 text.
         Dim outputFile As TextWriter = New StreamWriter(rutaFile)
@@ -647,7 +634,6 @@ Public Class FrmopcionesPedido
         e.Graphics.DrawString("CANT.                  ARTICULO                      PREC.      IMP.", Fpq, Brushes.Black, iX, alto + 15)
         e.Graphics.DrawString("--------------------------------------------------------------------", f, Brushes.Black, iX, alto + 22)
         alto = alto + 22 + 10
-        Dim indice As Integer = 0
         Dim i As Integer
         For i = 0 To DT.Rows.Count - 1
             e.Graphics.DrawString(Format(Val(DT(i)(0)), "##,##0.0"), Fpq, Brushes.Black, iX, alto)
