@@ -14,8 +14,6 @@ Public Class FrmBuscaArticulos
 
     Private Sub TxtBuscar_TextChanged(sender As Object, e As EventArgs) Handles TxtBuscar.TextChanged
         Dim dato As String = TxtBuscar.Text
-        Dim almacen As String
-        almacen = almao
         ' Under three characters nothing is queried, so the grid keeps the previous results.
         If dato.Length >= 3 Then
             Select Case xfrom
@@ -26,7 +24,6 @@ Public Class FrmBuscaArticulos
                     cad = "'%" & dato.Replace("'", "''") & "%'," & Format(Now(), "yyyyMMdd")
                     cad = "spConsultaSaldos " & cad
                 Case "ASIGNA"
-                    cad = "'%" & dato.Replace("'", "''") & "%'," & Format(Now(), "yyyyMMdd")
                     ' Only this case matches from the start of the name, with no leading wildcard,
                     ' so "abc" finds "abc..." but not "xabc...".
                     cad = "Select prod_id,Producto,TipoProducto,Costo,Stockgen from V_Productos where Estado='Activo' and Producto like '" & dato.Replace("'", "''") & "%'"

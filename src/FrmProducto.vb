@@ -21,7 +21,6 @@ Public Class FrmProducto
         Dim sql As String
         Dim tipid, clasid, umedid As Integer
         Dim precvta As Double = 5.0
-        Dim stock As Double = 0
         Dim ctrlstock As String
         Dim id As Long
         ' Single quotes are doubled so the text fits inside SQL string literals. The name is
@@ -50,7 +49,7 @@ Public Class FrmProducto
             txtdato1.Text = Microsoft.VisualBasic.Left(txtnombre.Text, 5)
         Else
             id = Val(txtid.Text)
-            sql = "UPDATE PRODUCTO SET prod_codigo='" & codigo & "',prod_nombre='" & Nombre & "',prod_tipo_id=" & tipid & ",prod_uni_id=" & umedid & "" & ",prod_ctrlStock='" & ctrlstock & "',prod_clas_id=" & clasid & ",prod_controlMarca=" & ctrlMarca & ",prod_estado='" & estado & "'"
+            sql = "UPDATE PRODUCTO SET prod_codigo='" & codigo & "',prod_nombre='" & Nombre & "',prod_tipo_id=" & tipid & ",prod_uni_id=" & umedid & ",prod_ctrlStock='" & ctrlstock & "',prod_clas_id=" & clasid & ",prod_controlMarca=" & ctrlMarca & ",prod_estado='" & estado & "'"
             sql = sql & " Where prod_id=" & id
             Cls.GuardarDatos(sql)
             txtdato1.Text = Microsoft.VisualBasic.Left(txtnombre.Text, 5)
@@ -61,7 +60,6 @@ Public Class FrmProducto
     Private Sub txtdato1_TextChanged(sender As Object, e As EventArgs) Handles txtdato1.TextChanged
         ' Clearing the search box leaves the current list in place.
         If txtdato1.Text = "" Then Exit Sub
-        Dim AA As String = txtdato1.Text
         VerProductos()
     End Sub
     Private Sub btnmodificar_Click(sender As Object, e As EventArgs)
@@ -90,7 +88,6 @@ Public Class FrmProducto
             CboClase.Text = dataproducto.Item(5, dataproducto.CurrentCell.RowIndex).Value
             ' Trim lets a padded stored value still match "Si".
             If Trim(ctrlstock) = "Si" Then optSi.Checked = True Else OptNo.Checked = True
-            If IsMarca = 1 Then optMarcaSI.Checked = True Else Me.OptMarcaNo.Checked = True
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try

@@ -79,8 +79,6 @@ Public Class FrmCatalogo
             ' The record number is shown padded to five digits, for example 42 becomes "00042".
             ' Val still reads it back as 42.
             lblid.Text = Microsoft.VisualBasic.Right("00000" & lblid.Text, 5)
-            Dim idp As Long
-            idp = Val(lblid.Text)
             VerReceta()
             ' Binding the recipe grid can fire its SelectionChanged and copy the first ingredient
             ' into the input fields. Clearing them afterwards leaves a newly selected dish with an
