@@ -12,7 +12,6 @@ Public Class FrmAsignacionArticulos
     Public Traslado As Boolean
 
     Private Sub FrmAsignacionArticulos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim xid As Long = Val(lblid.Text)
 
         cad = "Select Loc_Nombre from Locales where loc_estado  ='Activo'"
         ' The CAJA role is compared in upper case, so any casing matches. It gets fixed origin and
@@ -74,8 +73,6 @@ Public Class FrmAsignacionArticulos
 
             End If
         End If
-        If NroMov = 1 Then
-        End If
         BtnGuardar.Enabled = True
     End Sub
 
@@ -95,8 +92,6 @@ Public Class FrmAsignacionArticulos
         Dim nrodoc As String = Replace(TxtNroDoc.Text, "'", "''")
         Dim xtipoinvid As Integer
         Dim xtipdoc As Integer = 13
-        Dim xopera As Integer = 0
-        Dim xporservi As Double = 0
         Dim i As Integer
         Dim xprec As Double
         Dim xcant As Double
@@ -113,7 +108,6 @@ Public Class FrmAsignacionArticulos
             Exit Sub
         End If
 
-        cad = "Select "
         If Traslado Then
             ' The store names are compared as exact text.
             If CboalmacenO.Text = cboAlmacenD.Text Then
@@ -224,7 +218,6 @@ Public Class FrmAsignacionArticulos
     Sub verDatos()
         Dim cad As String
         Dim xid As Long = Val(lblid.Text)
-        Dim xdoc As String = TxtNroDoc.Text
         Dim xtipoinvid As Integer = Val(LblTipoInvId.Text)
 
         cad = "Select prod_id,Articulo,cantidad,Precio from V_Inventario Where doc_id=" & xid & " and TipoInv_Id=" & xtipoinvid
@@ -289,7 +282,6 @@ Public Class FrmAsignacionArticulos
         Dim codigo As Long = Val(Txtart_id.Text)
         Dim articulo As String = TxtArticulo.Text
         Dim costo As Double = Val(txtcosto.Text)
-        Dim stock As Double = Val(txtstock.Text)
         Dim cantidad As Double = Val(TxtCantidad.Text)
 
         ' Val gives 0 for an empty or non-numeric code or quantity, so these are rejected. A
@@ -310,7 +302,6 @@ Public Class FrmAsignacionArticulos
         TxtCantidad.Text = ""
         TxtArticulo.Text = ""
         txtstock.Text = ""
-        TxtCantidad.Text = ""
         Txtart_id.Text = ""
         Txtart_id.Focus()
 

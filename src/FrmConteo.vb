@@ -73,12 +73,6 @@ Public Class FrmConteo
 
             ' Reloads the grid for the current store and date.
             lstalmacen_SelectedIndexChanged(sender, e)
-            If conteo = 0 Then
-                Exit Sub
-            End If
-            If almacen = "" Then
-                Exit Sub
-            End If
 
         Catch ex As Exception
             MsgBox("Ocurrio problemas en el registro o es un erro de formato", MsgBoxStyle.Critical, "ERROR CAUSADO")

@@ -20,9 +20,6 @@ Public Class FrmKardex
 
             cls.LLenarGridview2(dgvKardex, "spReporteKardexInsumo", parametros)
 
-            Dim DT As New DataTable
-
-
             LblSaldo.Text = "SALDO ACT: " & cls.buscarDatostr("spStockArt " & almacen & "," & producto)
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Error")
@@ -58,7 +55,6 @@ Public Class FrmKardex
     End Sub
 
     Private Sub btnSaldos_Click(sender As Object, e As EventArgs) Handles btnSaldos.Click
-        Dim sql As String
         Dim almacen As Byte = cls.buscarDato("Select loc_id from Locales Where loc_nombre='" & cboAlmacen.Text.Replace("'", "''") & "'")
         Dim parametros As New List(Of SqlParameter)
         parametros.Add(New SqlParameter("@AlmacenID", almacen))

@@ -7,8 +7,6 @@ Public Class FrmMovInventario
         Dim STRSQL, Fecha$, Almacen$
         Fecha$ = Format(Me.dtfecha.Value, "yyyyMMdd")
         STRSQL = "select movinv_id, Fecha,Motivo,Origen,Destino,observa,estado,tipoinvid,Nromov,Numdoc,Agrupacion from V_MovInventario "
-        Dim ANIO As Integer = dtfecha.Value.Year
-        Dim Mes As Integer = dtfecha.Value.Month
 
         If chktodos.Checked = True Then
             Almacen$ = ""
@@ -60,7 +58,6 @@ Public Class FrmMovInventario
     ''' the user drags them into. Adding or moving a designer column shifts every index.
     ''' </summary>
     Private Sub DgvGuiaSalida_DoubleClick(sender As Object, e As EventArgs) Handles DgvGuiaSalida.DoubleClick
-        Dim Tipo$ = ""
         ' AllowUserToAddRows is off, so zero rows means nothing was loaded.
         If Me.DgvGuiaSalida.Rows.Count < 1 Then Exit Sub
         Dim IdSalida As Long = Val("" & DgvGuiaSalida.Item(0, DgvGuiaSalida.CurrentCell.RowIndex).Value)
@@ -174,8 +171,6 @@ Public Class FrmMovInventario
         Dim STRSQL, Fecha$, Almacen$
         Fecha$ = Format(Me.dtfecha.Value, "yyyyMMdd")
         STRSQL = "select movinv_id, Fecha,Motivo,Origen,Destino,observa,estado,tipoinvid,Nromov,Numdoc,Agrupacion from V_MovInventario "
-        Dim ANIO As Integer = dtfecha.Value.Year
-        Dim Mes As Integer = dtfecha.Value.Month
         Formulario = "TRASLADOS"
 
         If chktodos.Checked = True Then

@@ -62,8 +62,6 @@ Public Class FrmStockArticulos
         For i = 0 To dt.Rows.Count - 1
             miCol.Add(dt(i)("prod_nombre").ToString())
         Next
-
-        Exit Sub
     End Sub
 
     Private Sub opttodos_CheckedChanged(sender As Object, e As EventArgs) Handles opttodos.CheckedChanged
