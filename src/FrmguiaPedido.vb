@@ -46,7 +46,6 @@ Public Class FrmguiaPedido
         Dim xfch As String = Format(dtfecha.Value, "yyyyMMdd")
         Dim movalmacen As Integer
         Dim movtipodestinoalm As Integer
-        Dim xmovest As String = "Activo"
         Dim obsTransferencia As String = "Pedido a Almacen Central"
         Dim tipoinv As String = "Pedido"
         Dim xtipo As Integer
@@ -108,7 +107,6 @@ Public Class FrmguiaPedido
 
     Private Sub ListCat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListCat.SelectedIndexChanged
         Dim xalmacen As String = cbolocal.Text
-        Dim xfch As String = Format(dtfecha.Value, "yyyyMMdd")
         Dim xloc_id As Integer = cls.buscarid("Select loc_id From Locales Where loc_nombre='" & Replace(xalmacen, "'", "''") & "'")
         Dim xcat As String
         ' tipo_id must fit in a Byte (0 to 255). A larger id raises an overflow when it is
@@ -174,10 +172,6 @@ Public Class FrmguiaPedido
     End Sub
 
     Private Sub btnConfirmar_Click(sender As Object, e As EventArgs) Handles btnConfirmar.Click
-
-        Dim xfcha As String = Format(dtfecha.Value, "yyyyMMdd HH:mm")
-        Dim xfch As String = Format(dtfecha.Value, "yyyyMMdd")
-        Dim xalmacen As String = cbolocal.Text
 
         If dgvDatos.Rows.Count = 0 Then
             MsgBox("No hay detalles para guardar", vbCritical, "E R R OR")

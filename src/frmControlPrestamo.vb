@@ -2,7 +2,6 @@ Imports System.Data.SqlClient
 
 Public Class frmControlPrestamo
     Dim cls As New clsBd
-    Dim cad As String
     Private Sub frmControlPrestamo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         cls.LlenarCBO2(cboempleado, "Select emp_id, empdatos From V_Empleados Order by empdatos")
     End Sub

@@ -22,13 +22,10 @@ Public Class frmPedidosyTraslados
 
     Sub VerMovis()
         Dim fecha, origen As String
-        Dim year, mes As Integer
         Dim SQLbusc = "SElect movinv_id, Fecha,Motivo,Origen,Destino,Estado,observa,TipoInvID,NroMov from V_MovInventario "
         ' Both sides are compared as yyyyMMdd text, so every movement on the chosen day matches
         ' whatever its time of day.
         fecha = Format(dtfecha.Value, "yyyyMMdd")
-        year = dtfecha.Value.Year
-        mes = dtfecha.Value.Month
         ' With all stores checked, every motive is listed, not only PEDIDO, and no sort order is
         ' given.
         If chktodos.Checked = True Then

@@ -35,7 +35,6 @@ Public Class Frmguiasdespacho
 
     Private Sub btnVerPedido_Click(sender As Object, e As EventArgs) Handles btnVerPedido.Click
         Dim Local As String = cbolocal.Text
-        Dim sfecha As String = Format(DtFecha.Value, "yyyyMMdd")
         Dim xid As Integer = cls.buscarid("Select loc_id From Locales Where loc_nombre='" & Replace(Local, "'", "''") & "'")
 
         ' For an Integer, Nothing is 0, so this rejects a store name that gives an id of 0.
@@ -60,7 +59,6 @@ Public Class Frmguiasdespacho
 
     Private Sub ListCat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListCat.SelectedIndexChanged
         Dim Local As String = cbolocal.Text
-        Dim sfecha As String = Format(DtFecha.Value, "yyyyMMdd")
         Dim xid As Integer = cls.buscarid("Select loc_id From Locales Where loc_nombre='" & Replace(Local, "'", "''") & "'")
         Dim xtipo As String
         ' A tipo_id above 255 does not fit in a Byte and throws an OverflowException on
@@ -90,7 +88,7 @@ Public Class Frmguiasdespacho
         Dim sql As String
         ' Each edit is written to the database at once and marks the line as Programado. Val reads
         ' the leading number, so "12abc" saves 12 and "abc" saves 0.
-        If e.ColumnIndex = dgvDatos.Columns("cantEntregada").Index Then  ' Cambia por tu columna editable si es diferente
+        If e.ColumnIndex = dgvDatos.Columns("cantEntregada").Index Then
             ' Obtener los valores de las celdas
             xid = Convert.ToInt32(dgvDatos.Rows(e.RowIndex).Cells("Preg_id").Value)
             xcant = Val(dgvDatos.Rows(e.RowIndex).Cells("cantEntregada").Value)
@@ -121,7 +119,7 @@ Public Class Frmguiasdespacho
 
     Private Sub dgvDatos_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvDatos.CellFormatting
         ' Verificar si la columna "cantEntregada" es la que está siendo formateada
-        If e.ColumnIndex = dgvDatos.Columns("cantEntregada").Index Then  ' Cambia esto por el nombre real de tu columna editable
+        If e.ColumnIndex = dgvDatos.Columns("cantEntregada").Index Then
             ' Verificar si el valor es numérico (cantidad entregada)
             If e.Value IsNot Nothing AndAlso IsNumeric(e.Value) AndAlso Convert.ToInt32(e.Value) > 0 Then
                 ' Si la cantidad es mayor que 0, aplicar el color a la celda
@@ -134,20 +132,11 @@ Public Class Frmguiasdespacho
     End Sub
 
     Private Sub btnGenerarguia_Click(sender As Object, e As EventArgs) Handles btnGenerarguia.Click
-        Dim M As String
         Dim local As String
-        Dim xt As String
-        Dim scomen As String
-        Dim sfechaentrega As String
         Dim IDALmO As Integer
         Dim IdAlmD As Integer
         Dim XESt As String
         Dim Scoment As String
-        Dim fechalarga As String
-        Dim sfecha As String
-        sfechaentrega = Format(Me.DtFecha.Value, "yyyyMMdd HH:mm")
-        sfecha = Format(Me.DtFecha.Value, "yyyyMMdd")
-        xt = "Transferencia"
         local = cbolocal.Text
         If dgvDatos.Rows.Count = 0 Then
             MsgBox("No hay detalles para guardar", MsgBoxStyle.Critical, "E R R OR")
@@ -213,7 +202,6 @@ Public Class Frmguiasdespacho
 
     Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim font As New Font("Microsoft Sans Serif", 16)
-        Dim font2 As New Font("Microsoft Sans Serif", 14)
         Dim fontBold As New Font("Microsoft Sans Serif", 9, FontStyle.Bold)
         Dim fontNormal As New Font("Microsoft Sans Serif", 9)
         frmReportePedidos.lbNumeroPagina.Text = CInt(frmReportePedidos.lbNumeroPagina.Text) + 1
@@ -241,7 +229,6 @@ Public Class Frmguiasdespacho
         e.Graphics.DrawString("Pedido", fontNormal, Brushes.Black, frmReportePedidos.Punto4.Left, (PosicionSinEncabezado - 30))
         e.Graphics.DrawString("Observacion", fontNormal, Brushes.Black, frmReportePedidos.Punto5.Left, (PosicionSinEncabezado - 30))
         e.Graphics.DrawString(frmReportePedidos.LineaTop.Text, fontNormal, Brushes.Black, frmReportePedidos.LineaTop.Left, (PosicionSinEncabezado - 20))
-        Dim IDfilax As Integer = frmReportePedidos.Punto1.Left
         Dim linea As Integer = PosicionSinEncabezado
         'En este bucle se establecen todos los datos a reportar en el PrintPage.
 
