@@ -2,7 +2,7 @@
 Partial Class FrmNuevaDir
     Inherits System.Windows.Forms.Form
 
-    'Form esinvalida a Dispose para limpiar la lista de componentes.
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
